@@ -1,0 +1,302 @@
+Imports System
+Imports System.Data
+Imports System.Data.SqlClient
+Imports Microsoft.Win32
+Imports System.Xml.XPath
+Imports Dart.PowerTCP.Ftp
+
+Partial Public Class Display1A
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Reads the first WeatherData row whose Zip equals xWeatherZipCode3 into the per-period
+    ''' fields. When no row matches, nothing is assigned, so the fields keep the values from the
+    ''' last successful load, or Nothing before the first one.
+    ''' </summary>
+    Private Sub Get3HourForecasts_C()
+        Dim cnSqlConnection As SqlConnection
+        Dim strSqlConnectionString As String
+        ' |DataDirectory| resolves to the application's data directory. User Instance=True
+        ' attaches ixsaVex.mdf to a per-user SQL Server Express instance, so the local
+        ' SQLEXPRESS instance must be installed.
+        strSqlConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        cnSqlConnection = New SqlConnection(strSqlConnectionString)
+        Try
+            Dim strSelect As String
+            Dim daforecasts As SqlDataAdapter
+            Dim ds As DataSet
+            Dim tRows As Integer
+
+            ' The ZIP goes in as a parameter rather than being spliced into the text. Every column
+            ' read below by name must stay in this list, or Item throws, the Catch logs it, and
+            ' the fields assigned before that point keep their new values.
+            strSelect = "SELECT Day1, Wx1, TempF1, TempC1, Time1, Icon1, " &
+            "Day2, Wx2, TempF2, TempC2, Time2, Icon2, " &
+            "Day3, Wx3, TempF3, TempC3, Time3, Icon3, " &
+            "Day4, Wx4, TempF4, TempC4, Time4, Icon4, " &
+            "Day5, Wx5, TempF5, TempC5, Time5, Icon5, " &
+            "Day6, Wx6, TempF6, TempC6, Time6, Icon6, " &
+            "Day7, Wx7, TempF7, TempC7, Time7, Icon7 FROM WeatherData " &
+            "WHERE Zip = @Zip"
+
+            daforecasts = New SqlDataAdapter(strSelect, cnSqlConnection)
+            ' Nothing is swapped for an empty string because a parameter whose value is Nothing is
+            ' not sent, and the query then fails as missing @Zip. With no ZIP set, only rows whose
+            ' Zip is an empty string match.
+            daforecasts.SelectCommand.Parameters.AddWithValue("@Zip", If(xWeatherZipCode3, ""))
+
+            ds = New DataSet
+            ' Fill opens the connection itself when it is closed and closes it again afterwards,
+            ' so no explicit Open is needed.
+            daforecasts.Fill(ds, "daForecasts")
+
+            tRows = ds.Tables("daForecasts").Rows.Count
+
+            ' Only Rows(0) is read. If several rows share the ZIP, the rest are ignored, and with
+            ' no ORDER BY the row that comes first is not fixed.
+            If tRows <> 0 Then
+                ' NULL becomes an empty string because converting DBNull to String throws
+                ' InvalidCastException. The display can then treat "" as "no value" for every
+                ' period field.
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Day1")) Then
+                    xDay1_C = ""
+                Else
+                    ' The value is converted from Object to String by late binding, so a numeric
+                    ' column arrives as text, for example 72 becomes "72".
+                    xDay1_C = ds.Tables("daForecasts").Rows(0).Item("Day1")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Wx1")) Then
+                    xWx1_C = ""
+                Else
+                    xWx1_C = ds.Tables("daForecasts").Rows(0).Item("Wx1")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempF1")) Then
+                    xTempF1_C = ""
+                Else
+                    xTempF1_C = ds.Tables("daForecasts").Rows(0).Item("TempF1")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Time1")) Then
+                    xTime1_C = ""
+                Else
+                    xTime1_C = ds.Tables("daForecasts").Rows(0).Item("Time1")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Icon1")) Then
+                    xIcon1_C = ""
+                Else
+                    xIcon1_C = ds.Tables("daForecasts").Rows(0).Item("Icon1")
+                End If
+
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Day2")) Then
+                    xDay2_C = ""
+                Else
+                    xDay2_C = ds.Tables("daForecasts").Rows(0).Item("Day2")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Wx2")) Then
+                    xWx2_C = ""
+                Else
+                    xWx2_C = ds.Tables("daForecasts").Rows(0).Item("Wx2")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempF2")) Then
+                    xTempF2_C = ""
+                Else
+                    xTempF2_C = ds.Tables("daForecasts").Rows(0).Item("TempF2")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Time2")) Then
+                    xTime2_C = ""
+                Else
+                    xTime2_C = ds.Tables("daForecasts").Rows(0).Item("Time2")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Icon2")) Then
+                    xIcon2_C = ""
+                Else
+                    xIcon2_C = ds.Tables("daForecasts").Rows(0).Item("Icon2")
+                End If
+
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Day3")) Then
+                    xDay3_C = ""
+                Else
+                    xDay3_C = ds.Tables("daForecasts").Rows(0).Item("Day3")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Wx3")) Then
+                    xWx3_C = ""
+                Else
+                    xWx3_C = ds.Tables("daForecasts").Rows(0).Item("Wx3")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempF3")) Then
+                    xTempF3_C = ""
+                Else
+                    xTempF3_C = ds.Tables("daForecasts").Rows(0).Item("TempF3")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Time3")) Then
+                    xTime3_C = ""
+                Else
+                    xTime3_C = ds.Tables("daForecasts").Rows(0).Item("Time3")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Icon3")) Then
+                    xIcon3_C = ""
+                Else
+                    xIcon3_C = ds.Tables("daForecasts").Rows(0).Item("Icon3")
+                End If
+
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Day4")) Then
+                    xDay4_C = ""
+                Else
+                    xDay4_C = ds.Tables("daForecasts").Rows(0).Item("Day4")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Wx4")) Then
+                    xWx4_C = ""
+                Else
+                    xWx4_C = ds.Tables("daForecasts").Rows(0).Item("Wx4")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempF4")) Then
+                    xTempF4_C = ""
+                Else
+                    xTempF4_C = ds.Tables("daForecasts").Rows(0).Item("TempF4")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Time4")) Then
+                    xTime4_C = ""
+                Else
+                    xTime4_C = ds.Tables("daForecasts").Rows(0).Item("Time4")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Icon4")) Then
+                    xIcon4_C = ""
+                Else
+                    xIcon4_C = ds.Tables("daForecasts").Rows(0).Item("Icon4")
+                End If
+
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Day5")) Then
+                    xDay5_C = ""
+                Else
+                    xDay5_C = ds.Tables("daForecasts").Rows(0).Item("Day5")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Wx5")) Then
+                    xWx5_C = ""
+                Else
+                    xWx5_C = ds.Tables("daForecasts").Rows(0).Item("Wx5")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempF5")) Then
+                    xTempF5_C = ""
+                Else
+                    xTempF5_C = ds.Tables("daForecasts").Rows(0).Item("TempF5")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Time5")) Then
+                    xTime5_C = ""
+                Else
+                    xTime5_C = ds.Tables("daForecasts").Rows(0).Item("Time5")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Icon5")) Then
+                    xIcon5_C = ""
+                Else
+                    xIcon5_C = ds.Tables("daForecasts").Rows(0).Item("Icon5")
+                End If
+
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Day6")) Then
+                    xDay6_C = ""
+                Else
+                    xDay6_C = ds.Tables("daForecasts").Rows(0).Item("Day6")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Wx6")) Then
+                    xWx6_C = ""
+                Else
+                    xWx6_C = ds.Tables("daForecasts").Rows(0).Item("Wx6")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempF6")) Then
+                    xTempF6_C = ""
+                Else
+                    xTempF6_C = ds.Tables("daForecasts").Rows(0).Item("TempF6")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Time6")) Then
+                    xTime6_C = ""
+                Else
+                    xTime6_C = ds.Tables("daForecasts").Rows(0).Item("Time6")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Icon6")) Then
+                    xIcon6_C = ""
+                Else
+                    xIcon6_C = ds.Tables("daForecasts").Rows(0).Item("Icon6")
+                End If
+
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Day7")) Then
+                    xDay7_C = ""
+                Else
+                    xDay7_C = ds.Tables("daForecasts").Rows(0).Item("Day7")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Wx7")) Then
+                    xWx7_C = ""
+                Else
+                    xWx7_C = ds.Tables("daForecasts").Rows(0).Item("Wx7")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempF7")) Then
+                    xTempF7_C = ""
+                Else
+                    xTempF7_C = ds.Tables("daForecasts").Rows(0).Item("TempF7")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Time7")) Then
+                    xTime7_C = ""
+                Else
+                    xTime7_C = ds.Tables("daForecasts").Rows(0).Item("Time7")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("Icon7")) Then
+                    xIcon7_C = ""
+                Else
+                    xIcon7_C = ds.Tables("daForecasts").Rows(0).Item("Icon7")
+                End If
+
+                ' The Celsius values are read after all seven periods rather than alongside each
+                ' one. Order does not matter here, because every lookup is by column name, not by
+                ' position in the SELECT.
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempC1")) Then
+                    xTempC1_C = ""
+                Else
+                    xTempC1_C = ds.Tables("daForecasts").Rows(0).Item("TempC1")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempC2")) Then
+                    xTempC2_C = ""
+                Else
+                    xTempC2_C = ds.Tables("daForecasts").Rows(0).Item("TempC2")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempC3")) Then
+                    xTempC3_C = ""
+                Else
+                    xTempC3_C = ds.Tables("daForecasts").Rows(0).Item("TempC3")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempC4")) Then
+                    xTempC4_C = ""
+                Else
+                    xTempC4_C = ds.Tables("daForecasts").Rows(0).Item("TempC4")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempC5")) Then
+                    xTempC5_C = ""
+                Else
+                    xTempC5_C = ds.Tables("daForecasts").Rows(0).Item("TempC5")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempC6")) Then
+                    xTempC6_C = ""
+                Else
+                    xTempC6_C = ds.Tables("daForecasts").Rows(0).Item("TempC6")
+                End If
+                If IsDBNull(ds.Tables("daForecasts").Rows(0).Item("TempC7")) Then
+                    xTempC7_C = ""
+                Else
+                    xTempC7_C = ds.Tables("daForecasts").Rows(0).Item("TempC7")
+                End If
+            End If
+
+            cnSqlConnection.Close()
+
+        Catch ex As Exception
+            ' The connection is closed here too, so the error path also leaves it closed. Closing
+            ' an already closed SqlConnection does not throw.
+            cnSqlConnection.Close()
+            System.Console.WriteLine(ex.Message)
+            ' xFunctionName and xValue are form-level fields shared with other methods, so they
+            ' are overwritten on each logged error.
+            xFunctionName = "Get3HourForecasts_C"
+            xValue = "Error: " & ex.Message
+            ' Errors are reported, not rethrown, so a failed load leaves the screen showing
+            ' whatever forecast it already had. This call needs the Main form to exist.
+            My.Forms.Main.UpdateStatusLog(xFunctionName, xValue)
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,16 @@
+''' <summary>
+''' Shown when the monthly plan has expired. Both buttons end the whole application, not just this
+''' form.
+''' </summary>
+Public Class RenewMonthlyPlan
+
+    Private Sub btnPurchase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPurchase.Click
+        ' Launch the website and log user in
+        System.Diagnostics.Process.Start("http://www.signage-portal.example/Remote-Service/Login.aspx")
+        Application.Exit()
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Application.Exit()
+    End Sub
+End Class
