@@ -21,7 +21,7 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Imaging
 
 Imports System.Data.Sql
-Imports System.Threading.ThreadStart
+Imports System.Threading
 Imports System.Security
 Imports System.Security.AccessControl
 

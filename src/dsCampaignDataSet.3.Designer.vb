@@ -9,7 +9,7 @@ Partial Public Class dsCampaignDataSet
         Implements Global.System.Collections.IEnumerable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Function AddCampaignRow( _
+        Public Overloads Function AddCampaignRow( _
                     ByVal Status As String,  _
                     ByVal AdType As String,  _
                     ByVal Orientation As String,  _
