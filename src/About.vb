@@ -49,9 +49,9 @@ Public Class About
     Dim xActivation As String = ""
     Dim xActivationFolioNumber As String = ""
 
-    Dim condbixsaVex As New OleDbConnection
-    Dim dadbixsaVex As New OleDbDataAdapter
-    Dim cbdbixsaVex As New OleDbCommandBuilder
+    Dim condbixsaVex As New SqlConnection
+    Dim dadbixsaVex As New SqlDataAdapter
+    Dim cbdbixsaVex As New SqlCommandBuilder
     Dim dtLocation As New DataTable
 
     Dim rowPosition As Integer = 0
@@ -67,8 +67,7 @@ Public Class About
 
     Private Sub About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim conString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+            Dim conString As String = My.Settings.ixsaVexConnectionString
             Dim con As New SqlConnection(conString)
             Dim sqlSelectLocation As String = "SELECT LocUniqueID, Licensed, AccountType, FreeDemo, DemoDaysUsed, Email " & _
                 "FROM Location " & _
@@ -222,13 +221,13 @@ gotoBottom:
 
             'get data from the ixsaVex Service database
             Try
-                condbixsaVex.ConnectionString = "Provider=sqloledb;Data Source=ixsaVex-net.example,1500\DPService;Network Library=DBMSSOCN;Initial Catalog=ixsaVexService;User ID=ixsaVexClient;Password=<password>;"
+                condbixsaVex.ConnectionString = My.Settings.LicenseServiceConnectionString
                 condbixsaVex.Open()
-                xLocationQuery = "SELECT TOP 1 MemberID, MacAddress, LicUsed, LicType, Email FROM LicenseFolio WHERE FolioNumber = ?"
+                xLocationQuery = "SELECT TOP 1 MemberID, MacAddress, LicUsed, LicType, Email FROM LicenseFolio WHERE FolioNumber = @FolioNumber"
                 Console.WriteLine(xLocationQuery)
-                dadbixsaVex = New OleDbDataAdapter(xLocationQuery, condbixsaVex)
-                dadbixsaVex.SelectCommand.Parameters.AddWithValue("?", If(xFolioNumber1, ""))
-                cbdbixsaVex = New OleDbCommandBuilder(dadbixsaVex)
+                dadbixsaVex = New SqlDataAdapter(xLocationQuery, condbixsaVex)
+                dadbixsaVex.SelectCommand.Parameters.AddWithValue("@FolioNumber", If(xFolioNumber1, ""))
+                cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
                 dadbixsaVex.Fill(dtLocation)
                 condbixsaVex.Close()
                 condbixsaVex.Dispose()
@@ -319,7 +318,7 @@ gotoBottom:
 
             If xRegister = True Then
                 'SEND DATA TO DPTELLME NOW TRACKING DATABASE - LICENSE NUMBER TO COMPANY NAME
-                Dim conString3 As String = "Data Source=ixsaVex-net.example,1500\DPService;Network Library=DBMSSOCN;Initial Catalog=dPTellMe_Now;User ID=ixsaVexDirect;Password=<password>;"
+                Dim conString3 As String = My.Settings.LicenseTrackingConnectionString
                 Dim con3 As New SqlConnection(conString3)
                 Dim sqlThatsWhatItIs As String = "INSERT INTO ThatsWhatItIs (MemberID, MacAddress, LicUsed, Version, FolioNumber) " & _
                     "VALUES(@MemberID, @MacAddress, 1, @Version, @FolioNumber)"
@@ -335,8 +334,7 @@ gotoBottom:
                 cmdThatsWhatItIs.Connection.Close()
                 con3.Close()
                 'SEND DATA TO ixsaVex DATABASE 
-                Dim conString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+                Dim conString As String = My.Settings.ixsaVexConnectionString
                 Dim con As New SqlConnection(conString)
                 Dim sqlText As String = ""
 
@@ -419,8 +417,7 @@ gotoBottom:
                 Dim enableST As Boolean = False
                 Dim interval As Integer
                 'get values in the Location table
-                Dim conString2 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+                Dim conString2 As String = My.Settings.ixsaVexConnectionString
                 Dim con2 As New SqlConnection(conString2)
                 Dim sqlSelect As String = "SELECT isActive, SyncFrequency " & _
                     "FROM Location " & _

@@ -102,7 +102,7 @@ Partial Public Class AddContent
         ' values they held before.
         Try
 
-            Dim connstring As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connstring As String = My.Settings.ixsaVexConnectionString
             Dim conn As SqlConnection = New SqlConnection(connstring)
             ' Reads the single Location row with ID '1'. If that row is missing, Rows(0) throws
             ' and the catch below handles it.

@@ -10,6 +10,13 @@ Partial Public Class AddContent
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Called by Finish once the title and layout are set: runs the insert below.
+    ''' </summary>
+    Private Sub CreateContent()
+        Me.AddContent()
+    End Sub
+
+    ''' <summary>
     ''' Inserts one Campaign row holding up to four ads under the next free CampaignID, sets
     ''' xContentCreated and logs the outcome. It exits early without inserting when xLayout is
     ''' empty.
@@ -68,7 +75,7 @@ Partial Public Class AddContent
 
 
         'get campaign id number
-        strConnection = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        strConnection = My.Settings.ixsaVexConnectionString
         objConnection = New SqlClient.SqlConnection(strConnection)
         ' The next ID is read as the current maximum plus one. The read and the later insert are
         ' separate statements.
@@ -123,7 +130,7 @@ Partial Public Class AddContent
             Dim objConnection1 As SqlClient.SqlConnection
             Dim strConnect1 As String
 
-            strConnect1 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            strConnect1 = My.Settings.ixsaVexConnectionString
             objConnection1 = New SqlClient.SqlConnection(strConnect1)
 
             'by default insert all fields 

@@ -125,7 +125,7 @@ Public Class CampaignShowFlash
             Dim conn As SqlConnection
             ' Attaches ixsaVex.mdf from |DataDirectory| as a SQL Express user instance under
             ' Windows authentication.
-            Dim myConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim myConnectionString As String = My.Settings.ixsaVexConnectionString
             conn = New SqlConnection(myConnectionString)
             Dim sqlstring As String
             sqlstring = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

@@ -27,7 +27,7 @@ Public Class CampaignShowPicture
     Private Sub ShowPicture()
         Try
             ' Get Campaign record
-            Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connectionString As String = My.Settings.ixsaVexConnectionString
             Dim sqlConnection As New SqlClient.SqlConnection(connectionString)
             Dim sqlCommand As String = "SELECT AdFileName, PanelA_BGColor FROM Campaign WHERE CampaignID = @CampaignID"
             Dim da As New SqlClient.SqlDataAdapter(sqlCommand, sqlConnection)

@@ -25,7 +25,7 @@ Public Class CampaignShowVideo
     Private Sub ShowVideo()
         Try
             ' Get Campaign record
-            Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connectionString As String = My.Settings.ixsaVexConnectionString
             Dim sqlConnection As New SqlClient.SqlConnection(connectionString)
             Dim sqlCommand As String = "SELECT AdFileName FROM Campaign WHERE CampaignID = @CampaignID"
             Dim da As New SqlClient.SqlDataAdapter(sqlCommand, sqlConnection)

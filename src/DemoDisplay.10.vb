@@ -21,8 +21,7 @@ Partial Public Class DemoDisplay
         Dim cn As SqlConnection
         ' |DataDirectory| expands to the AppDomain DataDirectory setting. User Instance attaches
         ' the .mdf under the Windows user running the screen.
-        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-                            & "Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
         cn = New SqlConnection(connectionString)
 

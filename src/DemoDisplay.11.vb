@@ -19,8 +19,7 @@ Partial Public Class DemoDisplay
         Dim dsNoaaData As DataSet
         Dim iNoaaDataQty As Integer
         Dim connectionString As String
-        connectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-         "Integrated Security=True;User Instance=True"
+        connectionString = My.Settings.ixsaVexConnectionString
 
         cnnNoaa = New SqlClient.SqlConnection(connectionString)
         Try

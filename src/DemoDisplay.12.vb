@@ -29,8 +29,7 @@ Partial Public Class DemoDisplay
         Dim daConnection As System.Data.SqlClient.SqlConnection
         ' |DataDirectory| is replaced at connect time by the application's data directory, so the
         ' .mdf file must sit there.
-        daConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                            "Integrated Security=True;User Instance=True"
+        daConnectionString = My.Settings.ixsaVexConnectionString
         daConnection = New System.Data.SqlClient.SqlConnection(daConnectionString)
 
         'Fetch 3 hour forecast record for the specified location zip code

@@ -32,9 +32,7 @@ Partial Public Class DemoDisplay
         ' With User Instance=True, SQL Server Express attaches ixsaVex.mdf in a per-user
         ' instance. |DataDirectory| resolves to the application's data directory, so the file must
         ' be there at run time.
-        strConnection = "Data Source=.\SQLEXPRESS;" & _
-"AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-"Integrated Security=True;User Instance=True"
+        strConnection = My.Settings.ixsaVexConnectionString
         ' The connection is created before the Try so the Catch can close it. A malformed
         ' connection string throws here, outside the Catch, and is not written to the status log.
         Dim objCon As New SqlConnection(strConnection)

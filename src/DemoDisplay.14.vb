@@ -12,7 +12,7 @@ Partial Public Class DemoDisplay
     Private Sub Get7DaysForecasts_C()
         ' The database file is attached from the application's |DataDirectory| to the local
         ' SQLEXPRESS instance as a user instance, using the Windows login of the running process.
-        Dim strPathToDatabase As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim strPathToDatabase As String = My.Settings.ixsaVexConnectionString
         ' The connection is created outside the Try so the Catch block can close it. Fill opens it
         ' and closes it again itself, since it is not already open.
         Dim objDatabaseConnection As New SqlConnection(strPathToDatabase)

@@ -8,7 +8,7 @@ Partial Public Class DemoDisplay
     ''' </summary>
     Private Sub Get7DaysForecasts_D()
         'Connection to SQL Express Instance
-        Dim sConnStr As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim sConnStr As String = My.Settings.ixsaVexConnectionString
 
         'Connection object
         Dim connection As New SqlClient.SqlConnection(sConnStr)

@@ -23,7 +23,7 @@ Partial Public Class DemoDisplay
 
         ' User Instance with AttachDbFilename attaches the local .mdf file, and |DataDirectory|
         ' resolves to the application's data directory.
-        Dim sConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
         ' Fill opens and closes a closed connection by itself, so the Close calls below only
         ' matter when the connection was left open.
         Dim connection As New SqlClient.SqlConnection(sConnectionString)
@@ -331,7 +331,7 @@ Partial Public Class DemoDisplay
             AxShockwaveFlash2.Location = New Point(0, 0)
         End If
 
-        Dim sConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim connection As New SqlClient.SqlConnection(sConnectionString)
         Dim taView As SqlClient.SqlDataAdapter
         Dim ds As DataSet

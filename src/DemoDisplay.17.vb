@@ -34,7 +34,7 @@ Partial Public Class DemoDisplay
 
         ' Begin by loading an Ad.
 
-        Dim xConnString3 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnString3 As String = My.Settings.ixsaVexConnectionString
         ' The adapter's Fill opens this connection and closes it again if it was closed. The later
         ' Close calls therefore also cover the error path.
         Dim xConnect3 As New SqlConnection(xConnString3)
@@ -342,7 +342,7 @@ Partial Public Class DemoDisplay
 
         ' Begin by loading an Ad.
 
-        Dim xConnString4 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnString4 As String = My.Settings.ixsaVexConnectionString
         Dim xConnect4 As New SqlConnection(xConnString4)
 
         Try

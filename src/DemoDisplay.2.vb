@@ -22,7 +22,7 @@ Partial Public Class DemoDisplay
             DisplayBrowser4.Hide()
 
             'Get AccountType
-            Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connectionString As String = My.Settings.ixsaVexConnectionString
             Dim connection As New SqlConnection(connectionString)
             Dim sqlCommand As String = "SELECT AccountType FROM Location WHERE LocationID = '1'"
             Dim da As New SqlDataAdapter(sqlCommand, connection)

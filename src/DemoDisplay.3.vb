@@ -36,7 +36,7 @@ Partial Public Class DemoDisplay
 			Dim xConnStr As String
 			' The .mdf is attached from |DataDirectory| as a SQL Express user instance with
 			' Windows authentication, so the file must be in that folder when this runs.
-			xConnStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+			xConnStr = My.Settings.ixsaVexConnectionString
 
 			xConn = New SqlConnection(xConnStr)
 			Dim xSQL As String

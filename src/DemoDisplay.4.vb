@@ -26,7 +26,7 @@ Partial Public Class DemoDisplay
             ' User Instance attaches ixsaVex.mdf from the application's DataDirectory to the
             ' local SQLEXPRESS instance under the current Windows account. The database file must
             ' be present there.
-            Dim sConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
             Dim sqlConnection As New SqlClient.SqlConnection(sConnectionString)
             Dim strSql As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
             Dim CampaignDataAdapter As New SqlClient.SqlDataAdapter(strSql, sqlConnection)

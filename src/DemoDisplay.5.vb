@@ -29,7 +29,7 @@ Partial Public Class DemoDisplay
 
             ' |DataDirectory| is expanded by ADO.NET when the connection opens. User Instance
             ' attaches the .mdf under the current Windows user.
-            Dim oConnected4 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim oConnected4 As String = My.Settings.ixsaVexConnectionString
 
             Dim oConnect4 As New SqlConnection(oConnected4)
             ' SELECT * returns every column, and every column name read below must exist in

@@ -25,7 +25,7 @@ Partial Public Class DemoDisplay
 
         ' User Instance attaches ixsaVex.mdf from the application's data directory under the
         ' current Windows account.
-        Dim myDataBase As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim myDataBase As String = My.Settings.ixsaVexConnectionString
         Dim myConnection As New SqlClient.SqlConnection(myDataBase)
 
         Try
@@ -211,7 +211,7 @@ Partial Public Class DemoDisplay
             AxShockwaveFlash3.Location = New Point(0, 0)
         End If
 
-        Dim myDataBase As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim myDataBase As String = My.Settings.ixsaVexConnectionString
         Dim myConnection As New SqlClient.SqlConnection(myDataBase)
 
         Try

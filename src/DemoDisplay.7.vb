@@ -23,8 +23,7 @@ Partial Public Class DemoDisplay
         End If
 
         '------ Get Campaign settings -----
-        Dim xConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+        Dim xConnString As String = My.Settings.ixsaVexConnectionString
         Dim xConn As New System.Data.SqlClient.SqlConnection(xConnString)
         ' If no campaign row matches, every campaign field keeps its value from the previous call.
         Try
@@ -132,8 +131,7 @@ Partial Public Class DemoDisplay
     ''' categories 2, 3 and 4 into their own fields.
     ''' </summary>
     Private Sub GetNews_A()
-        Dim xConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+        Dim xConnString As String = My.Settings.ixsaVexConnectionString
         Dim xConn As New System.Data.SqlClient.SqlConnection(xConnString)
 
         ' The fields are cleared first, so an empty result or a failed query leaves blanks instead
@@ -179,8 +177,7 @@ Partial Public Class DemoDisplay
         End Try
     End Sub
     Private Sub GetNews_B()
-        Dim xConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+        Dim xConnString As String = My.Settings.ixsaVexConnectionString
         Dim xConn As New System.Data.SqlClient.SqlConnection(xConnString)
 
         xHeadline_B = ""
@@ -218,8 +215,7 @@ Partial Public Class DemoDisplay
         End Try
     End Sub
     Private Sub GetNews_C()
-        Dim xConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+        Dim xConnString As String = My.Settings.ixsaVexConnectionString
         Dim xConn As New System.Data.SqlClient.SqlConnection(xConnString)
 
         xHeadline_C = ""
@@ -257,8 +253,7 @@ Partial Public Class DemoDisplay
         End Try
     End Sub
     Private Sub GetNews_D()
-        Dim xConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+        Dim xConnString As String = My.Settings.ixsaVexConnectionString
         Dim xConn As New System.Data.SqlClient.SqlConnection(xConnString)
 
         xHeadline_D = ""

@@ -8,7 +8,7 @@ Partial Public Class DemoDisplay
     Private Sub GetTodaysForecasts_A()
 
         'SELECT Weather Data
-        Dim vrConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim vrConnectionString As String = My.Settings.ixsaVexConnectionString
         ' Created before the Try so that the Catch can close it as well.
         Dim vrConnection As New System.Data.SqlClient.SqlConnection(vrConnectionString)
 
@@ -144,7 +144,7 @@ Partial Public Class DemoDisplay
     Private Sub GetTodaysForecasts_B()
 
         'SELECT Weather Data
-        Dim vrConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim vrConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim vrConnection As New System.Data.SqlClient.SqlConnection(vrConnectionString)
 
         Try
@@ -268,7 +268,7 @@ Partial Public Class DemoDisplay
     Private Sub GetTodaysForecasts_C()
 
         'SELECT Weather Data
-        Dim vrConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim vrConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim vrConnection As New System.Data.SqlClient.SqlConnection(vrConnectionString)
 
         Try
@@ -392,7 +392,7 @@ Partial Public Class DemoDisplay
     Private Sub GetTodaysForecasts_D()
 
         'SELECT Weather Data
-        Dim vrConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim vrConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim vrConnection As New System.Data.SqlClient.SqlConnection(vrConnectionString)
 
         Try

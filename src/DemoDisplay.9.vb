@@ -10,8 +10,7 @@ Partial Public Class DemoDisplay
     Private Sub Get3HourForecasts_A()
         ' The database is the file ixsaVex.mdf in the application's data directory. It is
         ' attached to the local SQL Server Express instance with Windows authentication.
-        Dim xDBConnection As String = _
-                "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xDBConnection As String = My.Settings.ixsaVexConnectionString
         'Connect to the SQL Database
         Dim xCon As New SqlConnection(xDBConnection)
         Try

@@ -16,7 +16,7 @@ Partial Public Class DemoDisplay
         ' Attaches the .mdf from the application's data directory as a SQL Server Express user
         ' instance under Windows authentication, so the database file must be reachable from that
         ' directory at run time.
-        SQLString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        SQLString = My.Settings.ixsaVexConnectionString
         SQLConn = New SqlConnection(SQLString)
         Try
             Dim SQLcmd As String

@@ -15,7 +15,7 @@ Partial Public Class Display
     ''' </summary>
     Private Sub Get3HourForecasts_C()
         'Connecting to database                
-        Dim xConnection1 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnection1 As String = My.Settings.ixsaVexConnectionString
         Dim sqlConnection1 As New SqlConnection(xConnection1)
         Try
 

@@ -11,7 +11,7 @@ Partial Public Class Display
         Dim connectionString As String
         ' The User Instance connection attaches ixsaVex.mdf from |DataDirectory|, which
         ' resolves to the application's data directory at run time.
-        connectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        connectionString = My.Settings.ixsaVexConnectionString
 
         dbConnection = New SqlClient.SqlConnection(connectionString)
         Try

@@ -15,7 +15,7 @@ Partial Public Class Display
     '
     Private Sub Get7DaysForecasts_A()
         '
-        Dim xSQLcn As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xSQLcn As String = My.Settings.ixsaVexConnectionString
         Dim SQLcn As New SqlClient.SqlConnection(xSQLcn)
         '
         Try

@@ -20,7 +20,7 @@ Partial Public Class Display
     Private Sub Get7DaysForecasts_B()
         ' User Instance with AttachDbFilename attaches the .mdf under the current Windows account.
         ' ADO.NET replaces |DataDirectory| with the application domain's data directory.
-        Dim connectionString7 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connectionString7 As String = My.Settings.ixsaVexConnectionString
         Dim conn7 As New SqlClient.SqlConnection(connectionString7)
         Try
             ' Each column named here must exist in WeatherData, or Fill throws and the catch block

@@ -28,7 +28,7 @@ Partial Public Class Display
         ' User Instance with AttachDbFilename attaches the .mdf under |DataDirectory| to a
         ' per-user SQL Server Express instance. Integrated Security means the current Windows
         ' account must be able to open it.
-        xConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xConnectionString = My.Settings.ixsaVexConnectionString
         xConnection = New SqlClient.SqlConnection(xConnectionString)
 
         Try

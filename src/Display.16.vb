@@ -36,7 +36,7 @@ Partial Public Class Display
         Dim intMaxRows As Integer
 
         'Open Connection
-        strConn = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        strConn = My.Settings.ixsaVexConnectionString
         cnDataBase = New SqlConnection(strConn)
 
         Try 'Create SQL request
@@ -264,7 +264,7 @@ Partial Public Class Display
         Dim intMaxRows As Integer
 
         'Open Connection
-        strConn = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        strConn = My.Settings.ixsaVexConnectionString
         cnDataBase = New SqlConnection(strConn)
 
         Try 'Create SQL request

@@ -34,7 +34,7 @@ Partial Public Class Display
         End If
 
         'Open database for campaign
-        Dim xConnection As New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim xConnection As New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         ' If the query throws or finds no row, every campaign field keeps its value from the
         ' previous call, and the panel still plays with those values.
@@ -347,7 +347,7 @@ Partial Public Class Display
         End If
 
         'Open database for campaign
-        Dim xConnection As New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim xConnection As New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         ' On a failed query or a missing row, the D fields keep their earlier values and the panel
         ' still plays.

@@ -27,11 +27,7 @@ Partial Public Class Display
         ' User Instance=True attaches the .mdf in a per-user child instance of SQL Express.
         ' |DataDirectory| resolves to the application folder unless the AppDomain sets it
         ' otherwise.
-        Dim sConnectionString As String = _
-            "Data Source=.\SQLEXPRESS;" & _
-            "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;" & _
-            "User Instance=True"
+        Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
 
         Dim sSQLHoroscope As String
 
@@ -172,11 +168,7 @@ Partial Public Class Display
         ' Same as GetHoroscope_A but fills set B.
         Dim cn As SqlConnection
 
-        Dim sConnectionString As String = _
-            "Data Source=.\SQLEXPRESS;" & _
-            "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;" & _
-            "User Instance=True"
+        Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
 
         Dim sSQLHoroscope As String
 
@@ -302,11 +294,7 @@ Partial Public Class Display
         ' Same as GetHoroscope_A but fills set C.
         Dim cn As SqlConnection
 
-        Dim sConnectionString As String = _
-            "Data Source=.\SQLEXPRESS;" & _
-            "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;" & _
-            "User Instance=True"
+        Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
 
         Dim sSQLHoroscope As String
 
@@ -432,11 +420,7 @@ Partial Public Class Display
         ' Same as GetHoroscope_A but fills set D.
         Dim cn As SqlConnection
 
-        Dim sConnectionString As String = _
-            "Data Source=.\SQLEXPRESS;" & _
-            "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;" & _
-            "User Instance=True"
+        Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
 
         Dim sSQLHoroscope As String
 

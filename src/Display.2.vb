@@ -48,7 +48,7 @@ Partial Public Class Display
             ' |DataDirectory| is resolved by ADO.NET to the application's data directory. The
             ' database file is attached to a SQL Express user instance under the current Windows
             ' login.
-            Dim xConnStr As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim xConnStr As String = My.Settings.ixsaVexConnectionString
             Dim xSQLConn As SqlConnection = New SqlConnection(xConnStr)
             Dim xSQLStr1 As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
             Dim xDataAdapter1 As SqlDataAdapter = New SqlDataAdapter(xSQLStr1, xSQLConn)

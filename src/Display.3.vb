@@ -26,9 +26,7 @@ Partial Public Class Display
             End If
             ' User Instance attaches ixsaVex.mdf from the application's data directory to the
             ' local SQLEXPRESS instance under the current Windows account.
-            Dim cString As String = _
-            "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated " & _
-            "Security=True;User Instance=True"
+            Dim cString As String = My.Settings.ixsaVexConnectionString
             ' The connection is not opened here; the adapter's Fill opens it and closes it again
             ' when it finds it closed.
             Dim cn As New SqlConnection(cString)

@@ -25,7 +25,7 @@ Partial Public Class Display
             End If
 
             'FOR ADMIN READ ONLY DISPLAY
-            Dim xString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim xString As String = My.Settings.ixsaVexConnectionString
             Dim SourceConnection As SqlConnection = New SqlConnection(xString)
             Dim selectCommand As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
             Dim myDA As SqlDataAdapter = New SqlDataAdapter(selectCommand, SourceConnection)

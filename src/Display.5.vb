@@ -28,8 +28,7 @@ Partial Public Class Display
             AxShockwaveFlash3.Location = New Point(0, 0)
         End If
 
-        Dim objConnection As New SqlConnection _
-        ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim objConnection As New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         Try
             Dim strSelect As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
@@ -220,8 +219,7 @@ Partial Public Class Display
             AxShockwaveFlash4.Location = New Point(0, 0)
         End If
 
-        Dim objConnection As New SqlConnection _
-             ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim objConnection As New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         Try
             Dim strSelect As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
@@ -375,8 +373,7 @@ Partial Public Class Display
     ''' when xNewsWithImage1 is set.
     ''' </summary>
     Private Sub GetNews_A()
-        Dim objConnection As New SqlConnection _
-        ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim objConnection As New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         ' The fields are cleared first, so an empty category or a failed query yields blank text
         ' and no image rather than the previous story.
@@ -448,8 +445,7 @@ Partial Public Class Display
     ''' fields.
     ''' </summary>
     Private Sub GetNews_B()
-        Dim objConnection As New SqlConnection _
-        ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim objConnection As New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         ' The fields are cleared first so a failure or an empty result never shows a stale story.
         xHeadline_B = ""

@@ -11,7 +11,7 @@ Partial Public Class Display
         Dim xcsMain As String
         Dim xMainConn As SqlConnection
         '
-        xcsMain = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xcsMain = My.Settings.ixsaVexConnectionString
         xMainConn = New SqlConnection(xcsMain)
         '
         xHeadline_C = ""
@@ -94,7 +94,7 @@ Partial Public Class Display
         Dim xcsMain As String
         Dim xMainConn As SqlConnection
         '
-        xcsMain = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xcsMain = My.Settings.ixsaVexConnectionString
         xMainConn = New SqlConnection(xcsMain)
         '
         xHeadline_D = ""

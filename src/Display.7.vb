@@ -15,7 +15,7 @@ Partial Public Class Display
         ' |DataDirectory| is replaced at run time by the application's data directory, and User
         ' Instance attaches the .mdf to a per-user SQL Server Express instance. Each call builds
         ' and drops its own connection from this string.
-        xLocation_objectConnection_weatherData = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xLocation_objectConnection_weatherData = My.Settings.ixsaVexConnectionString
         objectConnection_weatherData = New SqlConnection(xLocation_objectConnection_weatherData)
         Try
             Dim myCommand As String
@@ -129,7 +129,7 @@ Partial Public Class Display
     Private Sub GetTodaysForecasts_B()
         Dim objectConnection_weatherData As SqlConnection
         Dim xLocation_objectConnection_weatherData As String
-        xLocation_objectConnection_weatherData = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xLocation_objectConnection_weatherData = My.Settings.ixsaVexConnectionString
         objectConnection_weatherData = New SqlConnection(xLocation_objectConnection_weatherData)
         Try
             Dim myCommand As String
@@ -216,7 +216,7 @@ Partial Public Class Display
     Private Sub GetTodaysForecasts_C()
         Dim objectConnection_weatherData As SqlConnection
         Dim xLocation_objectConnection_weatherData As String
-        xLocation_objectConnection_weatherData = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xLocation_objectConnection_weatherData = My.Settings.ixsaVexConnectionString
         objectConnection_weatherData = New SqlConnection(xLocation_objectConnection_weatherData)
         Try
             Dim myCommand As String
@@ -303,7 +303,7 @@ Partial Public Class Display
     Private Sub GetTodaysForecasts_D()
         Dim objectConnection_weatherData As SqlConnection
         Dim xLocation_objectConnection_weatherData As String
-        xLocation_objectConnection_weatherData = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xLocation_objectConnection_weatherData = My.Settings.ixsaVexConnectionString
         objectConnection_weatherData = New SqlConnection(xLocation_objectConnection_weatherData)
         Try
             Dim myCommand As String

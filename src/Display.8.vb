@@ -18,8 +18,7 @@ Partial Public Class Display
   Private Sub Get3HourForecasts_A()
     ' |DataDirectory| is resolved at runtime from the application domain's DataDirectory setting,
     ' so the .mdf path depends on where the program runs.
-    Dim cnDataDirectory As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                                    "Integrated Security=True;User Instance=True"
+    Dim cnDataDirectory As String = My.Settings.ixsaVexConnectionString
     Dim cnData As New SqlConnection(cnDataDirectory)
     Try
       Dim daFind As String = "SELECT Day1, Wx1, TempF1, TempC1, Time1, Icon1, Day2, Wx2, TempF2, TempC2, Time2, Icon2, " & _

@@ -19,11 +19,7 @@ Partial Public Class Display
         Dim ds As DataSet
         ' AttachDbFilename resolves |DataDirectory| at run time and attaches the file to a SQL
         ' Server Express user instance, so the .mdf must be present there.
-        Dim strConnectionString As String = _
-            "Data Source=.\SQLEXPRESS;" & _
-            "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;" & _
-            "User Instance=True"
+        Dim strConnectionString As String = My.Settings.ixsaVexConnectionString
 
         conData = New SqlClient.SqlConnection(strConnectionString)
 

@@ -16,7 +16,7 @@ Partial Public Class Display1A
         ' Attaches the .mdf found under |DataDirectory| to a local SQL Express user instance with
         ' Windows authentication. The file must exist there and the account must be allowed to
         ' create a user instance.
-        connectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        connectionString = My.Settings.ixsaVexConnectionString
 
         Dim dbConnection As SqlConnection
         ' Created outside the Try, so a malformed connection string throws to the caller instead

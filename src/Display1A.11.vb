@@ -19,7 +19,7 @@ Partial Public Class Display1A
         ' |DataDirectory| resolves to the application's data directory. User Instance=True
         ' attaches ixsaVex.mdf to a per-user SQL Server Express instance, so the local
         ' SQLEXPRESS instance must be installed.
-        strSqlConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        strSqlConnectionString = My.Settings.ixsaVexConnectionString
         cnSqlConnection = New SqlConnection(strSqlConnectionString)
         Try
             Dim strSelect As String

@@ -14,7 +14,7 @@ Partial Public Class Display1A
         Dim MyConnection As SqlConnection
         ' |DataDirectory| is replaced at run time with the application's data directory, so the
         ' .mdf path is not fixed in the code.
-        Dim DBConnection As String = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim DBConnection As String = (My.Settings.ixsaVexConnectionString)
         MyConnection = New SqlConnection(DBConnection)
         Try
             ' Each column name here must match a Rows(0)(...) lookup below. A misspelled or

@@ -12,7 +12,7 @@ Partial Public Class Display1A
         Dim cnWeatherData As SqlConnection
         ' |DataDirectory| is resolved when the program runs. User Instance=True attaches the .mdf
         ' to a per-user SQL Express instance rather than a shared database.
-        Dim xConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnString As String = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here. SqlDataAdapter.Fill opens a closed connection
         ' itself and closes it again when it finishes.
         cnWeatherData = New SqlConnection(xConnString)

@@ -14,9 +14,7 @@ Partial Public Class Display1A
 
         ' User Instance attaches the .mdf through a per-user SQL Express instance. ADO.NET expands
         ' |DataDirectory| to the application's data directory at connection time.
-        Dim connectionString As String = "Data Source=.\SQLEXPRESS;" _
-           & "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-           & "Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
         Dim conn As SqlClient.SqlConnection = New SqlClient.SqlConnection(connectionString)
 
         Try

@@ -25,7 +25,7 @@ Partial Public Class Display1A
     Private Sub Get7DaysForecasts_C()
         ' AttachDbFilename with |DataDirectory| resolves the .mdf path against the application
         ' domain's data directory, so the database file must be there at run time.
-        Dim xSQLConnectString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xSQLConnectString As String = My.Settings.ixsaVexConnectionString
         Dim cnnDB As New SqlConnection(xSQLConnectString)
         Try
             Dim SQLString As String

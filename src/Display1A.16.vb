@@ -27,7 +27,7 @@ Partial Public Class Display1A
         ' run for the current Windows user, and this requires Integrated Security. ADO.NET
         ' replaces |DataDirectory| with the AppDomain's data directory, which for a desktop app
         ' defaults to the executable's folder.
-        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here. Fill opens it because it starts closed, and Fill
         ' closes it again before returning.
         Dim connection As New SqlConnection(connectionString)

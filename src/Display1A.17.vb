@@ -31,7 +31,7 @@ Partial Public Class Display1A
         ' STEP 2 ----------------------------------------------------------------------------------
         Dim xConnect As SqlConnection
         Dim xConnectionString As String
-        xConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xConnectionString = My.Settings.ixsaVexConnectionString
         xConnect = New SqlConnection(xConnectionString)
         Try
             Dim xAdapter1 As SqlDataAdapter
@@ -317,7 +317,7 @@ Partial Public Class Display1A
         ' STEP 2 ----------------------------------------------------------------------------------
         Dim xConnect As SqlConnection
         Dim xConnectionString As String
-        xConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xConnectionString = My.Settings.ixsaVexConnectionString
         xConnect = New SqlConnection(xConnectionString)
         Try
             Dim xAdapter1 As SqlDataAdapter

@@ -61,7 +61,7 @@ Partial Public Class Display1A
 
         ' Attaches the local ixsaVex.mdf from the application's data directory in a user
         ' instance of SQL Express, using Windows authentication.
-        SQLConnectionStr3 = "Data Source=.\SQLEXPRESS;" & "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & "Integrated Security=True;" & "User Instance=True"
+        SQLConnectionStr3 = My.Settings.ixsaVexConnectionString
 
         SQLConnection3 = New SqlConnection(SQLConnectionStr3)
 
@@ -400,7 +400,7 @@ Partial Public Class Display1A
             Me.AxShockwaveFlash4.Location = New Point(0, 0)
         End If
 
-        SQLConnectionStr4 = "Data Source=.\SQLEXPRESS;" & "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & "Integrated Security=True;" & "User Instance=True"
+        SQLConnectionStr4 = My.Settings.ixsaVexConnectionString
 
         SQLConnection4 = New SqlConnection(SQLConnectionStr4)
 

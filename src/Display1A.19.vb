@@ -25,8 +25,7 @@ Partial Public Class Display1A
         Dim conHoroscope_A As SqlConnection
 
         ' Connection String
-        Dim strConnect As String = _
-            "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim strConnect As String = My.Settings.ixsaVexConnectionString
 
         ' create connection object
         conHoroscope_A = New _
@@ -169,8 +168,7 @@ Partial Public Class Display1A
         Dim conHoroscope_B As SqlConnection
 
         ' Connection String
-        Dim strConnect As String = _
-            "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim strConnect As String = My.Settings.ixsaVexConnectionString
 
         ' create connection object
         conHoroscope_B = New _
@@ -300,8 +298,7 @@ Partial Public Class Display1A
         Dim conHoroscope_C As SqlConnection
 
         ' Connection String
-        Dim strConnect As String = _
-            "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim strConnect As String = My.Settings.ixsaVexConnectionString
 
         ' create connection object
         conHoroscope_C = New _
@@ -431,8 +428,7 @@ Partial Public Class Display1A
         Dim conHoroscope_D As SqlConnection
 
         ' Connection String
-        Dim strConnect As String = _
-            "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim strConnect As String = My.Settings.ixsaVexConnectionString
 
         ' create connection object
         conHoroscope_D = New _

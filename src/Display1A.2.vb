@@ -31,7 +31,7 @@ Partial Public Class Display1A
             ' |DataDirectory| is expanded by ADO.NET to the application's data directory. The
             ' database file is attached to a local SQL Express user instance under the current
             ' Windows login.
-            strConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            strConnectionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(strConnectionString)
             Dim strSQL As String
             strSQL = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

@@ -37,7 +37,7 @@ Partial Public Class Display1A
             ' |DataDirectory| is resolved by ADO.NET to the application's data directory. User
             ' Instance attaches ixsaVex.mdf under the current Windows user, using Integrated
             ' Security.
-            daConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            daConnectionString = My.Settings.ixsaVexConnectionString
             Dim daConnection As SqlConnection = New SqlConnection(daConnectionString)
             Dim daSQLString As String
 

@@ -35,7 +35,7 @@ Partial Public Class Display1A
                 AxShockwaveFlash4.Size = New Size(xDisplayPanelD_W, xDisplayPanelD_H)
                 AxShockwaveFlash4.Location = New Point(0, 0)
             End If
-            Dim xConn As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim xConn As String = My.Settings.ixsaVexConnectionString
             Dim xDBConnection As System.Data.SqlClient.SqlConnection = New System.Data.SqlClient.SqlConnection(xConn)
             Dim xSQLString As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
             Dim xDA As SqlDataAdapter = New SqlDataAdapter(xSQLString, xDBConnection)

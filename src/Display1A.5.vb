@@ -30,7 +30,7 @@ Partial Public Class Display1A
         End If
         ' This attaches the local ixsaVex.mdf from the application data directory through a
         ' SQL Express user instance under the Windows login.
-        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
         Dim xConnection As New SqlClient.SqlConnection(connectionString)
         Dim salesCMD As String
         Try
@@ -217,7 +217,7 @@ Partial Public Class Display1A
             AxShockwaveFlash2.Size = New System.Drawing.Size(xDisplayPanelB_W, xDisplayPanelB_H)
             AxShockwaveFlash2.Location = New System.Drawing.Point(0, 0)
         End If
-        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
         Dim xConnection As New SqlClient.SqlConnection(connectionString)
         Dim salesCMD As String
         Try

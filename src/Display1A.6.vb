@@ -22,7 +22,7 @@ Partial Public Class Display1A
         ' Read Campaign
         '---------------------------
         Dim xCS_Campaign As String
-        xCS_Campaign = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xCS_Campaign = My.Settings.ixsaVexConnectionString
         Dim daCampaignViewConnection As New SqlClient.SqlConnection(xCS_Campaign)
         Try
 
@@ -238,7 +238,7 @@ Partial Public Class Display1A
         ' Read Campaign
         '---------------------------
         Dim xCS_Campaign As String
-        xCS_Campaign = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xCS_Campaign = My.Settings.ixsaVexConnectionString
         Dim daCampaignViewConnection As New SqlClient.SqlConnection(xCS_Campaign)
         Try
 
@@ -419,7 +419,7 @@ Partial Public Class Display1A
     Private Sub GetNews_A()
 
         Dim xCS_NewsData As String
-        xCS_NewsData = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xCS_NewsData = My.Settings.ixsaVexConnectionString
         Dim daNewsDataConnection As New SqlClient.SqlConnection(xCS_NewsData)
 
         ' These are cleared first, so an empty result or a failed query leaves blank text rather
@@ -502,7 +502,7 @@ Partial Public Class Display1A
     Private Sub GetNews_B()
 
         Dim xCS_NewsData As String
-        xCS_NewsData = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xCS_NewsData = My.Settings.ixsaVexConnectionString
         Dim daNewsDataConnection As New SqlClient.SqlConnection(xCS_NewsData)
 
         ' These are cleared first, so an empty result or a failed query leaves blank text.

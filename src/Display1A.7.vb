@@ -10,7 +10,7 @@ Partial Public Class Display1A
     ''' </summary>
     Private Sub GetNews_C()
         ' News/Weather Channel
-        Dim scApp As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim scApp As String = My.Settings.ixsaVexConnectionString
         Dim cn As New SqlConnection(scApp)
 
         ' Cleared first so an empty result or a failure leaves this channel blank instead of
@@ -92,7 +92,7 @@ Partial Public Class Display1A
     ''' </summary>
     Private Sub GetNews_D()
         ' News/Weather Channel
-        Dim scApp As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim scApp As String = My.Settings.ixsaVexConnectionString
         Dim cn As New SqlConnection(scApp)
         xHeadline_D = ""
         xNewsBody_D = ""

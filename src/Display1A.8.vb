@@ -17,9 +17,7 @@ Partial Public Class Display1A
     Private Sub GetTodaysForecasts_A()
 
         '---Read the weather data---
-        Dim connectionString As String = _
-           "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-               + "Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
         Dim connection As SqlConnection = New SqlConnection(connectionString)
         Try
@@ -135,9 +133,7 @@ Partial Public Class Display1A
     Private Sub GetTodaysForecasts_B()
 
         '---Read the weather data---
-        Dim connectionString As String = _
-           "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-               + "Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
         Dim connection As SqlConnection = New SqlConnection(connectionString)
         Try
@@ -242,9 +238,7 @@ Partial Public Class Display1A
     Private Sub GetTodaysForecasts_C()
 
         '---Read the weather data---
-        Dim connectionString As String = _
-           "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-               + "Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
         Dim connection As SqlConnection = New SqlConnection(connectionString)
         Try
@@ -348,9 +342,7 @@ Partial Public Class Display1A
     Private Sub GetTodaysForecasts_D()
 
         '---Read the weather data---
-        Dim connectionString As String = _
-           "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-               + "Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
         Dim connection As SqlConnection = New SqlConnection(connectionString)
         Try

@@ -25,7 +25,7 @@ Partial Public Class Display1A
 
         ' |DataDirectory| resolves to the application's data directory. User Instance attaches the
         ' .mdf under the current Windows user through SQL Server Express.
-        Dim xConnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\" & "ixsaVex.mdf" & ";Integrated Security=True;User Instance=True"
+        Dim xConnection As String = My.Settings.ixsaVexConnectionString
 
         Dim myConnection As New SqlConnection(xConnection)
         Try

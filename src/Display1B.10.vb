@@ -21,7 +21,7 @@ Partial Public Class Display1B
         ' |DataDirectory| is resolved at run time to the application's data directory. With User
         ' Instance=True, the .mdf is attached to a per-user SQL Express instance when the
         ' connection is opened.
-        nnConnectionString2 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        nnConnectionString2 = My.Settings.ixsaVexConnectionString
         Dim nnDBConnection2 As New SqlConnection(nnConnectionString2)
 
         '*** Get the 3-Hour Forecasts data from the WeatherData Table in ixsaVex.mdf

@@ -9,7 +9,7 @@ Partial Public Class Display1B
     Private Sub Get3HourForecasts_D()
         'This subroutine gets the 7 3-hour forecasts from the database
 
-        Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim myConnectionA As New SqlClient.SqlConnection(ConnectionString)
         Try
             ' Every column named here must match a name read from Rows(0) below. A mismatch

@@ -11,7 +11,7 @@ Partial Public Class Display1B
     ''' </summary>
     Private Sub Get7DaysForecasts_A()
         ' Open database
-        Dim xFileName As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xFileName As String = My.Settings.ixsaVexConnectionString
         ' Declared outside the Try so the Catch can still reach and close it.
         Dim conZ As New SqlConnection(xFileName)
         Try

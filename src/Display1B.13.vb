@@ -15,7 +15,7 @@ Partial Public Class Display1B
         Dim ConnectionString11 As String
         ' User Instance with AttachDbFilename attaches the .mdf file under the DataDirectory path
         ' to a per-user SQL Server Express instance on first connect.
-        ConnectionString11 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        ConnectionString11 = My.Settings.ixsaVexConnectionString
         MyCon11 = New SqlConnection(ConnectionString11)
 
         'CREATE DATASET.

@@ -24,7 +24,7 @@ Partial Public Class Display1B
         Dim connetionString7 As String
 
         ' Weather forecast in Celsius
-        connetionString7 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        connetionString7 = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here. Fill opens a closed connection and closes it again
         ' when it finishes.
         cn7 = New SqlConnection(connetionString7)

@@ -13,7 +13,7 @@ Partial Public Class Display1B
         Dim xConnStr As String
         ' The database file path is resolved through |DataDirectory|. The local SQLEXPRESS
         ' instance attaches the file in a user instance under the current Windows login.
-        xConnStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xConnStr = My.Settings.ixsaVexConnectionString
         ' The connection is created before the Try so the Catch can close it. An exception from
         ' this constructor is not caught or logged here.
         xConnection = New SqlClient.SqlConnection(xConnStr)

@@ -26,10 +26,7 @@ Partial Public Class Display1B
         End If
 
         '// first set the current AdName ...
-        Dim xDataSource As String = "Data Source=.\SQLEXPRESS;" & _
-        "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-        "Integrated Security=True;" & _
-        "User Instance=True"
+        Dim xDataSource As String = My.Settings.ixsaVexConnectionString
 
         '// create the connection ...
         Dim xConnect As SqlClient.SqlConnection
@@ -350,10 +347,7 @@ Partial Public Class Display1B
         End If
 
         '// first set the current AdName ...
-        Dim xDataSource As String = "Data Source=.\SQLEXPRESS;" & _
-        "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-        "Integrated Security=True;" & _
-        "User Instance=True"
+        Dim xDataSource As String = My.Settings.ixsaVexConnectionString
 
         '// create the connection ...
         Dim xConnect As SqlClient.SqlConnection

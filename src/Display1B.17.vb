@@ -15,7 +15,7 @@ Partial Public Class Display1B
         AxShockwaveFlash3.Show()
 
         'Get from Database
-        Dim sqlConnH As New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim sqlConnH As New SqlConnection(My.Settings.ixsaVexConnectionString)
         Dim sqlstrH As String
         Dim sqlcmdH As SqlDataAdapter
         Dim dsH As DataSet
@@ -299,7 +299,7 @@ Partial Public Class Display1B
         AxShockwaveFlash4.Show()
 
         'Get from Database
-        Dim sqlConnH As New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim sqlConnH As New SqlConnection(My.Settings.ixsaVexConnectionString)
         Dim sqlstrH As String
         Dim sqlcmdH As SqlDataAdapter
         Dim dsH As DataSet

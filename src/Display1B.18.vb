@@ -9,7 +9,7 @@ Partial Public Class Display1B
         Dim conString_A As String
         ' The database is attached from the application's data directory as a SQL Server Express
         ' user instance, under the current Windows login.
-        conString_A = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        conString_A = My.Settings.ixsaVexConnectionString
         Dim connection_A As New SqlClient.SqlConnection(conString_A)
         Try
             Dim DataAdapter_A As SqlClient.SqlDataAdapter
@@ -137,7 +137,7 @@ Partial Public Class Display1B
     ''' </summary>
     Private Sub GetHoroscope_B()
         Dim conString_B As String
-        conString_B = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        conString_B = My.Settings.ixsaVexConnectionString
         Dim connection_B As New SqlClient.SqlConnection(conString_B)
         Try
             Dim DataAdapter_B As SqlClient.SqlDataAdapter
@@ -250,7 +250,7 @@ Partial Public Class Display1B
     ''' </summary>
     Private Sub GetHoroscope_C()
         Dim conString_C As String
-        conString_C = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        conString_C = My.Settings.ixsaVexConnectionString
         Dim connection_C As New SqlClient.SqlConnection(conString_C)
         Try
             Dim DataAdapter_C As SqlClient.SqlDataAdapter
@@ -363,7 +363,7 @@ Partial Public Class Display1B
     ''' </summary>
     Private Sub GetHoroscope_D()
         Dim conString_D As String
-        conString_D = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        conString_D = My.Settings.ixsaVexConnectionString
         Dim connection_D As New SqlClient.SqlConnection(conString_D)
         Try
             Dim DataAdapter_D As SqlClient.SqlDataAdapter

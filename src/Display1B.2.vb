@@ -27,7 +27,7 @@ Partial Public Class Display1B
             Dim strCnx As String
             ' This attaches the local ixsaVex.mdf from the application's data directory as a
             ' SQL Express user instance, using Windows authentication.
-            strCnx = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            strCnx = My.Settings.ixsaVexConnectionString
             ' The connection is never opened here. SqlDataAdapter.Fill opens a closed connection
             ' for the query and closes it again.
             MyConnection = New SqlConnection(strCnx)

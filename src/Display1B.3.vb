@@ -35,7 +35,7 @@ Partial Public Class Display1B
             End If
 
             'Connect to Database
-            Dim xConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim xConnectionString As String = My.Settings.ixsaVexConnectionString
             ' The connection is not opened here. SqlDataAdapter.Fill opens a closed connection
             ' itself and closes it again when done.
             Dim xConnection As New SqlConnection(xConnectionString)

@@ -32,7 +32,7 @@ Partial Public Class Display1B
 
             ' This attaches ixsaVex.mdf from |DataDirectory| to the local SQL Server Express
             ' instance as a user instance, using the Windows login.
-            Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connectionString As String = My.Settings.ixsaVexConnectionString
             ' The connection is never opened here. Fill opens a closed connection for the read and
             ' closes it again afterwards.
             Dim connection As New SqlConnection(connectionString)

@@ -32,7 +32,7 @@ Partial Public Class Display1B
         '================================================================
         '  Get Campaign Details
         '================================================================
-        connectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        connectionString = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here. SqlDataAdapter.Fill opens a closed connection
         ' itself and closes it again, so the Close calls below are safe to repeat.
         myConnection = New SqlConnection(connectionString)
@@ -269,7 +269,7 @@ Partial Public Class Display1B
         '================================================================
         '  Get Campaign Details
         '================================================================
-        connectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        connectionString = My.Settings.ixsaVexConnectionString
         myConnection = New SqlConnection(connectionString)
 
         Try
@@ -474,7 +474,7 @@ Partial Public Class Display1B
 
         Dim connectionString As String
 
-        connectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        connectionString = My.Settings.ixsaVexConnectionString
         dbConnection = New SqlConnection(connectionString)
 
 
@@ -573,7 +573,7 @@ Partial Public Class Display1B
 
         Dim connectionString As String
 
-        connectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        connectionString = My.Settings.ixsaVexConnectionString
         dbConnection = New SqlConnection(connectionString)
 
 

@@ -8,8 +8,7 @@ Partial Public Class Display1B
     ''' </summary>
     Private Sub GetNews_C()
 
-        Dim VconnectionString As String = _
-              "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim VconnectionString As String = My.Settings.ixsaVexConnectionString
         Dim Vconnection As New SqlConnection(VconnectionString)
 
         ' These are cleared first, so an error or an empty result leaves blank texts rather than
@@ -101,8 +100,7 @@ Partial Public Class Display1B
     ''' </summary>
     Private Sub GetNews_D()
 
-        Dim VconnectionString As String = _
-              "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim VconnectionString As String = My.Settings.ixsaVexConnectionString
         Dim Vconnection As New SqlConnection(VconnectionString)
 
         xHeadline_D = ""

@@ -10,7 +10,7 @@ Partial Public Class Display1B
 		' |DataDirectory| is resolved at run time to the application's data directory, so
 		' ixsaVex.mdf must be there. User Instance=True attaches it in a per-user SQL Server
 		' Express instance under the current Windows login.
-		ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+		ConnectionString = My.Settings.ixsaVexConnectionString
 		Dim myConnection As New SqlClient.SqlConnection(ConnectionString)
 		Try
 			'GET TODAY'S DATA
@@ -127,7 +127,7 @@ Partial Public Class Display1B
 	''' </summary>
 	Private Sub GetTodaysForecasts_B()
 		Dim ConnectionString As String
-		ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+		ConnectionString = My.Settings.ixsaVexConnectionString
 		Dim myConnection As New SqlClient.SqlConnection(ConnectionString)
 		Try
 			'GET TODAY'S DATA
@@ -227,7 +227,7 @@ Partial Public Class Display1B
 	''' </summary>
 	Private Sub GetTodaysForecasts_C()
 		Dim ConnectionString As String
-		ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+		ConnectionString = My.Settings.ixsaVexConnectionString
 		Dim myConnection As New SqlClient.SqlConnection(ConnectionString)
 		Try
 			'GET TODAY'S DATA
@@ -327,7 +327,7 @@ Partial Public Class Display1B
 	''' </summary>
 	Private Sub GetTodaysForecasts_D()
 		Dim ConnectionString As String
-		ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+		ConnectionString = My.Settings.ixsaVexConnectionString
 		Dim myConnection As New SqlClient.SqlConnection(ConnectionString)
 		Try
 			'GET TODAY'S DATA

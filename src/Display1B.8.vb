@@ -14,7 +14,7 @@ Partial Public Class Display1B
         ' The database file is found through |DataDirectory| and attached to a user instance of
         ' the local SQLEXPRESS server, so it is tied to where the application's data directory
         ' points.
-        Dim mySqlString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim mySqlString As String = My.Settings.ixsaVexConnectionString
         mySqlConnection = New SqlConnection(mySqlString)
 
         Try

@@ -13,8 +13,7 @@ Partial Class Display1B
         ' User Instance with AttachDbFilename attaches the ixsaVex.mdf file from the
         ' |DataDirectory| folder to a per-user SQL Express instance. That file must be present
         ' there or the open inside Fill throws and the catch below logs it.
-        myConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\" & _
-            "ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        myConnectionString = My.Settings.ixsaVexConnectionString
         myConnection = New System.Data.SqlClient.SqlConnection(myConnectionString)
         Try
             ' Columns are read below by name, not position, so reordering this list is harmless.

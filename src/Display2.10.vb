@@ -33,7 +33,7 @@ Partial Public Class Display2
             Dim cnString As String
             ' The database file is attached from the application data directory as a per-user
             ' instance of the local SQL Express server.
-            cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnString = My.Settings.ixsaVexConnectionString
             Dim cnDB As New SqlConnection(cnString)
 
             Dim SQL1 As String
@@ -112,7 +112,7 @@ Partial Public Class Display2
             Try
                 ' Loading Campaign Data
                 Dim cnString As String
-                cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                cnString = My.Settings.ixsaVexConnectionString
                 Dim cnDB As New SqlConnection(cnString)
 
                 Dim SQL1 As String
@@ -222,7 +222,7 @@ Partial Public Class Display2
             Try
                 ' Loading Campaign Data
                 Dim cnString As String
-                cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                cnString = My.Settings.ixsaVexConnectionString
                 Dim cnDB As New SqlConnection(cnString)
 
                 Dim SQL1 As String
@@ -306,7 +306,7 @@ Partial Public Class Display2
             Try
                 ' Loading Campaign Data
                 Dim cnString As String
-                cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                cnString = My.Settings.ixsaVexConnectionString
                 Dim cnDB As New SqlConnection(cnString)
 
                 Dim SQL1 As String
@@ -391,7 +391,7 @@ Partial Public Class Display2
             Try
                 ' Loading Campaign Data
                 Dim cnString As String
-                cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                cnString = My.Settings.ixsaVexConnectionString
                 Dim cnDB As New SqlConnection(cnString)
 
                 Dim SQL1 As String
@@ -479,7 +479,7 @@ Partial Public Class Display2
 
             ' <Start> Loading Campaign Data
             Dim cnString As String
-            cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnString = My.Settings.ixsaVexConnectionString
             Dim cnDB As New SqlConnection(cnString)
 
             Dim SQL1 As String

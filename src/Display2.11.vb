@@ -29,7 +29,7 @@ Partial Public Class Display2
         Dim myConn As SqlConnection
         Dim myDataSource As String
 
-        myDataSource = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        myDataSource = My.Settings.ixsaVexConnectionString
         myConn = New SqlConnection(myDataSource)
 
         Try
@@ -225,7 +225,7 @@ Partial Public Class Display2
         Dim myConn As SqlConnection
         Dim myDataSource As String
 
-        myDataSource = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        myDataSource = My.Settings.ixsaVexConnectionString
         myConn = New SqlConnection(myDataSource)
 
         Try
@@ -377,7 +377,7 @@ Partial Public Class Display2
         Dim myConn As SqlConnection
         Dim myDataSource As String
 
-        myDataSource = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        myDataSource = My.Settings.ixsaVexConnectionString
         myConn = New SqlConnection(myDataSource)
 
         ' Clearing first means an empty result or a failed query leaves Panel A blank rather than
@@ -464,7 +464,7 @@ Partial Public Class Display2
         Dim myConn As SqlConnection
         Dim myDataSource As String
 
-        myDataSource = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        myDataSource = My.Settings.ixsaVexConnectionString
         myConn = New SqlConnection(myDataSource)
 
         xHeadline_B = ""

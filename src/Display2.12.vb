@@ -9,9 +9,7 @@ Partial Public Class Display2
     ''' thrown.
     ''' </summary>
     Private Sub GetNews_C()
-        Dim NewsConnectionString As String = _
-            "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;User Instance=True"
+        Dim NewsConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim newsConnection As New SqlConnection(NewsConnectionString)
 
         ' These are cleared before the query, so on an error or an empty category the panel gets
@@ -99,9 +97,7 @@ Partial Public Class Display2
     ''' two in step.
     ''' </summary>
     Private Sub GetNews_D()
-        Dim NewsConnectionString As String = _
-            "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;User Instance=True"
+        Dim NewsConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim newsConnection As New SqlConnection(NewsConnectionString)
 
         xHeadline_D = ""

@@ -30,7 +30,7 @@ Partial Public Class Display2
         Dim ConnectionString As String
         ' ADO.NET resolves |DataDirectory| at run time. User Instance=True attaches
         ' ixsaVex.mdf to a per-user SQL Server Express instance.
-        ConnectionString = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        ConnectionString = (My.Settings.ixsaVexConnectionString)
         ' The connection is created outside the Try, so the Catch can also close it.
         MyConnection = New SqlConnection(ConnectionString)
 

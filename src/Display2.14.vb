@@ -31,8 +31,7 @@ Partial Public Class Display2
 
         '1) OPEN DATA CONNECTION
         '------------------------
-        Dim cnString1 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-           "Integrated Security=True;User Instance=True"
+        Dim cnString1 As String = My.Settings.ixsaVexConnectionString
         Dim cn1 As New SqlConnection(cnString1)
         'The Execution of the SQL Query
         '------------------------------

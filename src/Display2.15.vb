@@ -33,7 +33,7 @@ Partial Public Class Display2
         ' The database is the ixsaVex.mdf file in the application's data directory. It is
         ' attached to the local SQLEXPRESS instance as a user instance under the current Windows
         ' account.
-        Dim pCPConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim pCPConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim cnn As New SqlConnection(pCPConnectionString)
         Try
             Dim strSELECT As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

@@ -24,7 +24,7 @@ Partial Public Class Display2
 
         ' A user instance attaches ixsaVex.mdf from the DataDirectory folder to the local
         ' SQLEXPRESS instance, using Windows authentication.
-        Dim daConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim daConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim daSQLConnection As New SqlConnection(daConnectionString)
         Dim daSQLDataAdapter As SqlDataAdapter
         Dim daDataSet As DataSet

@@ -21,7 +21,7 @@ Partial Public Class Display2
 
         ' User Instance=True attaches ixsaVex.mdf from the |DataDirectory| folder to a
         ' per-user SQL Server Express instance, so the file must be present there at run time.
-        Dim cn As SqlConnection = New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim cn As SqlConnection = New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         Try
 
@@ -148,7 +148,7 @@ Partial Public Class Display2
     ''' </summary>
     Private Sub GetTodaysForecasts_B()
 
-        Dim cn As SqlConnection = New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim cn As SqlConnection = New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         Try
 
@@ -255,7 +255,7 @@ Partial Public Class Display2
     ''' </summary>
     Private Sub GetTodaysForecasts_C()
 
-        Dim cn As SqlConnection = New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim cn As SqlConnection = New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         Try
 
@@ -362,7 +362,7 @@ Partial Public Class Display2
     ''' </summary>
     Private Sub GetTodaysForecasts_D()
 
-        Dim cn As SqlConnection = New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim cn As SqlConnection = New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         Try
 

@@ -12,7 +12,7 @@ Partial Public Class Display2
     Private Sub Get3HourForecasts_A()
         ' |DataDirectory| is replaced at run time with the application's data directory, so the
         ' .mdf file is found relative to the running program.
-        Dim xConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnectionString As String = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here; SqlDataAdapter.Fill opens a closed connection
         ' itself and closes it again when done.
         Dim SQLConnection1 = New SqlConnection(xConnectionString)

@@ -11,8 +11,7 @@ Partial Public Class Display2
 
         ' |DataDirectory| is resolved from the application domain's DataDirectory setting. User
         ' Instance attaches the file under the current Windows user.
-        Const cConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                                      "Integrated Security=True;User Instance=True"
+        Dim cConnString As String = My.Settings.ixsaVexConnectionString
 
         Dim oConnection = New SqlConnection(cConnString)
 

@@ -13,7 +13,7 @@ Partial Public Class Display2
     Private Sub Get3HourForecasts_C()
         ' User Instance with AttachDbFilename attaches the ixsaVex.mdf file found under the
         ' application's DataDirectory to a local SQL Server Express instance.
-        Dim AppConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim AppConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim AppConnection As New SqlConnection(AppConnectionString)
 
         Try

@@ -16,7 +16,7 @@ Partial Public Class Display2
         Dim mySqlConnection As SqlConnection
         ' The database file is attached from the application's data directory as a SQL Server
         ' Express user instance under the current Windows login.
-        Dim strConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim strConnString As String = My.Settings.ixsaVexConnectionString
         mySqlConnection = New SqlConnection(strConnString)
 
         Try

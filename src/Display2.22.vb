@@ -19,7 +19,7 @@ Partial Public Class Display2
 
         ' This is a user instance of SQL Express. |DataDirectory| resolves to the application's
         ' data directory, so ixsaVex.mdf has to be found there at run time.
-        Dim provider1 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim provider1 As String = My.Settings.ixsaVexConnectionString
         Dim oConnection1 As SqlConnection = New SqlConnection(provider1)
 
         Try

@@ -20,7 +20,7 @@ Partial Public Class Display2
     ''' </summary>
     Private Sub Get7DaysForecasts_B()
         'Reads records (7 days forecast) from database table
-        Dim xConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnectionString As String = My.Settings.ixsaVexConnectionString
         ' The connection is not wrapped in Using. Each path below calls Close itself.
         Dim xConnection As New SqlConnection(xConnectionString)
 

@@ -12,7 +12,7 @@ Partial Public Class Display2
         Dim xMySQLServerWeather As String
         ' AttachDbFilename with |DataDirectory| resolves the .mdf path against the application's
         ' data directory, so the file must be there at run time.
-        xMySQLServerWeather = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xMySQLServerWeather = My.Settings.ixsaVexConnectionString
         Dim xMyConnectionWeather As New SqlConnection(xMySQLServerWeather)
         Try
             Dim xMySQLQuery As String

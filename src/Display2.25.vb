@@ -19,7 +19,7 @@ Partial Public Class Display2
     ''' </summary>
     Private Sub Get7DaysForecasts_D()
         'Intent:   Query the forecast data for the weather zip code and populate the 7 Day Forecasts.
-        Dim xConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim xSqlString As String
 
         ' Created outside the Try so the Catch can close it. A malformed connection string throws

@@ -23,7 +23,7 @@ Partial Public Class Display2
         Dim ConStr As String
         ' User Instance attaches ixsaVex.mdf from the application's DataDirectory under the
         ' current Windows account through SQL Server Express.
-        ConStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        ConStr = My.Settings.ixsaVexConnectionString
         Dim MyConnection As New SqlClient.SqlConnection(ConStr)
         Try
 
@@ -308,7 +308,7 @@ Partial Public Class Display2
 
         ' Get the campaign details
         Dim ConStr As String
-        ConStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        ConStr = My.Settings.ixsaVexConnectionString
         Dim MyConnection As New SqlClient.SqlConnection(ConStr)
         Try
             Dim SqlString As String

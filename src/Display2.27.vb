@@ -21,7 +21,7 @@ Partial Public Class Display2
             AxShockwaveFlash3.Location = New System.Drawing.Point(0, 0)
         End If
 
-        Dim xConnCampViewString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnCampViewString As String = My.Settings.ixsaVexConnectionString
         Dim xConnCampView As New System.Data.SqlClient.SqlConnection(xConnCampViewString)
         Try
             Dim xSQL As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
@@ -295,7 +295,7 @@ Partial Public Class Display2
             AxShockwaveFlash4.Location = New System.Drawing.Point(0, 0)
         End If
 
-        Dim xConnCampViewString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnCampViewString As String = My.Settings.ixsaVexConnectionString
         Dim xConnCampView As New System.Data.SqlClient.SqlConnection(xConnCampViewString)
         Try
             Dim xSQL As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

@@ -15,7 +15,7 @@ Partial Public Class Display2
         ' Loads the newest HoroscopeData row into the _A fields. AttachDbFilename with
         ' |DataDirectory| is resolved by ADO.NET when connecting, so the .mdf is found relative to
         ' the application's data directory.
-        Dim sHoroscopeCon As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim sHoroscopeCon As String = My.Settings.ixsaVexConnectionString
         Dim HoroscopeCon As New SqlConnection(sHoroscopeCon)
 
         Try
@@ -143,7 +143,7 @@ Partial Public Class Display2
     ''' leave them unchanged or partly updated in the same way.
     ''' </summary>
     Private Sub GetHoroscope_B()
-        Dim sHoroscopeCon As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim sHoroscopeCon As String = My.Settings.ixsaVexConnectionString
         Dim HoroscopeCon As New SqlConnection(sHoroscopeCon)
 
         Try
@@ -255,7 +255,7 @@ Partial Public Class Display2
     ''' Same query and rules as GetHoroscope_A, but writes the _C fields.
     ''' </summary>
     Private Sub GetHoroscope_C()
-        Dim sHoroscopeCon As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim sHoroscopeCon As String = My.Settings.ixsaVexConnectionString
         Dim HoroscopeCon As New SqlConnection(sHoroscopeCon)
 
         Try
@@ -367,7 +367,7 @@ Partial Public Class Display2
     ''' Same query and rules as GetHoroscope_A, but writes the _D fields.
     ''' </summary>
     Private Sub GetHoroscope_D()
-        Dim sHoroscopeCon As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim sHoroscopeCon As String = My.Settings.ixsaVexConnectionString
         Dim HoroscopeCon As New SqlConnection(sHoroscopeCon)
 
         Try

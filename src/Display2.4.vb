@@ -42,7 +42,7 @@ Partial Public Class Display2
             Dim cnString As String
             'get screen
             'create and open a database connection
-            cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnString = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(cnString)
             Dim daSelectScreen As String
             daSelectScreen = "SELECT LocationName, LocUniqueID, AccountType, DisplayScreen FROM Location WHERE LocationID = '2'"
@@ -78,7 +78,7 @@ Partial Public Class Display2
         Try
             Dim cnString As String
             Dim cn As SqlConnection
-            cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnString = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(cnString)
             Dim cmdString As String
             ' This uses the LocUniqueID read in the block above, so it must stay after that block.
@@ -125,7 +125,7 @@ Partial Public Class Display2
             Dim cnString As String
             'keep screen on
             'create and open a database connection
-            cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnString = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(cnString)
             'check if active subscriber in locations end user table
             Dim daCloseTimer As String
@@ -234,7 +234,7 @@ Partial Public Class Display2
             'set screen state to on on startup or after shutdown
             Dim cn2 As SqlConnection
             Dim cnString2 As String
-            cnString2 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnString2 = My.Settings.ixsaVexConnectionString
             cn2 = New SqlConnection(cnString2)
             Dim cmdString2 As String
             ' This marks the monitor as on in the database each time the display loads.

@@ -52,7 +52,7 @@ Partial Public Class Display2
             ' This connects to a local SQL Server Express user instance that attaches the database
             ' file. |DataDirectory| is resolved from the application domain's DataDirectory
             ' setting.
-            cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnString = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(cnString)
 
             strSQLCmd = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

@@ -29,7 +29,7 @@ Partial Public Class Display2
             End If
 
             ' Campaign Data
-            Dim strConnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim strConnection As String = My.Settings.ixsaVexConnectionString
             ' The connection is not opened here. Fill opens a closed connection itself and closes
             ' it again when done.
             Dim MyConnection As SqlConnection = New SqlConnection(strConnection)

@@ -44,7 +44,7 @@ Partial Public Class Display2
             End If
 
             Dim dbCon2 As SqlConnection
-            Dim dbConStr2 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim dbConStr2 = My.Settings.ixsaVexConnectionString
             dbCon2 = New SqlConnection(dbConStr2)
             Dim daSql3 = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
             Dim Da3 As SqlDataAdapter

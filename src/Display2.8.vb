@@ -37,7 +37,7 @@ Partial Public Class Display2
             ' DataDirectory folder using Windows authentication. The connection is never opened
             ' here because SqlDataAdapter.Fill opens a closed connection and closes it again when
             ' done.
-            Dim sCampaignDB$ = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim sCampaignDB$ = My.Settings.ixsaVexConnectionString
             Dim conn As New SqlConnection(sCampaignDB)
             Dim sSQL$ = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
             Dim daCampaignView As New SqlDataAdapter(sSQL, conn)

@@ -36,7 +36,7 @@ Partial Public Class Display2
 
 
             'retreive data
-            connStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connStr = My.Settings.ixsaVexConnectionString
             conn = New SqlConnection(connStr)
 
             ' The campaign ID is passed as a parameter rather than joined into the SQL text. Only
@@ -145,7 +145,7 @@ Partial Public Class Display2
 
 
             'retreive data
-            connStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connStr = My.Settings.ixsaVexConnectionString
             conn = New SqlConnection(connStr)
 
             ' Reads AdFileName2 and PanelB_BGColor, the panel B columns of the same campaign row.
@@ -230,7 +230,7 @@ Partial Public Class Display2
 
 
             'retreive data
-            connStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connStr = My.Settings.ixsaVexConnectionString
             conn = New SqlConnection(connStr)
 
             ' Reads the panel C columns AdFileName3 and PanelC_BGColor.
@@ -314,7 +314,7 @@ Partial Public Class Display2
             End If
 
             'retreive data
-            connStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connStr = My.Settings.ixsaVexConnectionString
             conn = New SqlConnection(connStr)
 
             ' Reads the panel D columns AdFileName4 and PanelD_BGColor.
@@ -403,7 +403,7 @@ Partial Public Class Display2
             AxWindowsMediaPlayer1.uiMode = "none"
 
             'retreive data
-            connStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connStr = My.Settings.ixsaVexConnectionString
             conn = New SqlConnection(connStr)
 
             ' This query does not read PanelA_BGColor. The form colour set below comes from
@@ -500,7 +500,7 @@ Partial Public Class Display2
             AxWindowsMediaPlayer2.uiMode = "none"
 
             'retreive data
-            connStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connStr = My.Settings.ixsaVexConnectionString
             conn = New SqlConnection(connStr)
 
             ' Reads AdFileName2 only. The panel B colour is not applied to the video.
@@ -583,7 +583,7 @@ Partial Public Class Display2
             AxWindowsMediaPlayer3.uiMode = "none"
 
             'retreive data
-            connStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connStr = My.Settings.ixsaVexConnectionString
             conn = New SqlConnection(connStr)
 
             ' Reads AdFileName3 only. The panel C colour is not applied to the video.

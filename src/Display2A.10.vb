@@ -14,10 +14,7 @@ Partial Public Class Display2A
     Private Sub GetTodaysForecasts_A()
 
         'Declare SQL connector parameter
-        Dim xDBPath As String = "Data Source=.\SQLEXPRESS;" + _
-                             "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" + _
-                             "Integrated Security=True;" + _
-                             "User Instance=True"
+        Dim xDBPath As String = My.Settings.ixsaVexConnectionString
 
         'Create connector object to the database
         Dim myConnection As New SqlClient.SqlConnection(xDBPath)
@@ -157,10 +154,7 @@ Partial Public Class Display2A
     Private Sub GetTodaysForecasts_B()
 
         'Declare SQL connector parameter
-        Dim xDBPath As String = "Data Source=.\SQLEXPRESS;" + _
-                             "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" + _
-                             "Integrated Security=True;" + _
-                             "User Instance=True"
+        Dim xDBPath As String = My.Settings.ixsaVexConnectionString
 
         'Create connector object to the database
         Dim myConnection As New SqlClient.SqlConnection(xDBPath)
@@ -281,10 +275,7 @@ Partial Public Class Display2A
     Private Sub GetTodaysForecasts_C()
 
         'Declare SQL connector parameter
-        Dim xDBPath As String = "Data Source=.\SQLEXPRESS;" + _
-                             "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" + _
-                             "Integrated Security=True;" + _
-                             "User Instance=True"
+        Dim xDBPath As String = My.Settings.ixsaVexConnectionString
 
         'Create connector object to the database
         Dim myConnection As New SqlClient.SqlConnection(xDBPath)
@@ -404,10 +395,7 @@ Partial Public Class Display2A
     Private Sub GetTodaysForecasts_D()
 
         'Declare SQL connector parameter
-        Dim xDBPath As String = "Data Source=.\SQLEXPRESS;" + _
-                             "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" + _
-                             "Integrated Security=True;" + _
-                             "User Instance=True"
+        Dim xDBPath As String = My.Settings.ixsaVexConnectionString
 
         'Create connector object to the database
         Dim myConnection As New SqlClient.SqlConnection(xDBPath)

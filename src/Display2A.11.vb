@@ -12,7 +12,7 @@ Partial Public Class Display2A
         Dim DBConnection As System.Data.SqlClient.SqlConnection
         ' |DataDirectory| is resolved at run time to the application's data directory, where the
         ' attached .mdf file must be.
-        Dim xConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnString As String = My.Settings.ixsaVexConnectionString
         ' The connection is created outside the Try so that the Catch can close it. A malformed
         ' connection string throws here, outside the Try, and reaches the caller.
         DBConnection = New System.Data.SqlClient.SqlConnection(xConnString)

@@ -13,7 +13,7 @@ Partial Public Class Display2A
         Dim xConnection As SqlConnection
         ' The database file is attached from the application's data directory when the connection
         ' opens, using the current Windows account.
-        xConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xConnectionString = My.Settings.ixsaVexConnectionString
         xConnection = New SqlConnection(xConnectionString)
 
         Try

@@ -37,7 +37,7 @@ Partial Public Class Display2A
     ''' </summary>
     Private Sub Get3HourForecasts_C()
         ' 3-HOUR FORECASTS
-        Dim con As New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim con As New SqlConnection(My.Settings.ixsaVexConnectionString)
         Try
             ' Selects 42 columns, 7 periods times 6 values (Day, Wx, TempF, TempC, Time, Icon).
             ' Every name read through Item below must appear here, or the lookup throws and the

@@ -21,7 +21,7 @@ Partial Public Class Display2A
         ' |DataDirectory| is replaced at run time with the application's data directory. User
         ' Instance attaches ixsaVex.mdf to a SQL Express instance run for the current user, so
         ' the file must be present there.
-        cnStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        cnStr = My.Settings.ixsaVexConnectionString
         cn = New SqlConnection(cnStr)
 
         Try

@@ -10,7 +10,7 @@ Partial Public Class Display2A
     ''' to the status log, not rethrown.
     ''' </summary>
     Private Sub Get7DaysForecasts_A()
-        Dim XcurrentConnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim XcurrentConnection As String = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here. Fill opens a closed connection itself and closes it
         ' again when it finishes.
         Dim Xcon As New SqlConnection(XcurrentConnection)

@@ -25,7 +25,7 @@ Partial Public Class Display2A
         Dim MyConnString As String
         ' Uses the local SQL Server Express instance, attaches the .mdf file at run time from the
         ' |DataDirectory| folder, and signs in with the current Windows account.
-        MyConnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        MyConnString = My.Settings.ixsaVexConnectionString
         ' The connection is not opened here. Fill opens a closed connection itself and leaves it
         ' closed again when it finishes.
         conn = New SqlConnection(MyConnString)

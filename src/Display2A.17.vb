@@ -21,9 +21,7 @@ Partial Public Class Display2A
         ' per day plus two Celsius values. The database file is attached from |DataDirectory|
         ' through a SQL Server Express user instance with Windows authentication, so the .mdf must
         ' be present there whenever this runs.
-        Dim MyConString As String = "Data Source=.\SQLEXPRESS;" _
-        + "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-        + "Integrated Security=True;User Instance=True"
+        Dim MyConString As String = My.Settings.ixsaVexConnectionString
 
         ' The connection is not opened here; Fill opens it only for the query and leaves it closed
         ' again, as it found it.

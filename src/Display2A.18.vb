@@ -20,7 +20,7 @@ Partial Public Class Display2A
         End If
 
         Dim xConnect As String
-        xConnect = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xConnect = My.Settings.ixsaVexConnectionString
         ' Pass the Connection string to the SqlConnection Object
         Dim sdcAdd As New SqlClient.SqlConnection(xConnect)
         ' Now Connect.. 
@@ -336,7 +336,7 @@ Partial Public Class Display2A
         End If
 
         Dim xConnect As String
-        xConnect = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xConnect = My.Settings.ixsaVexConnectionString
         ' Pass the Connection string to the SqlConnection Object
         Dim sdcAdd As New SqlClient.SqlConnection(xConnect)
         ' Now Connect.. 

@@ -34,7 +34,7 @@ Partial Public Class Display2A
             AxShockwaveFlash3.Location = New System.Drawing.Point(0, 0)
         End If
 
-        Dim xConnStr As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnStr As String = My.Settings.ixsaVexConnectionString
         Dim xConn As New SqlConnection(xConnStr)
 
         'get teh customer info
@@ -279,7 +279,7 @@ Partial Public Class Display2A
             AxShockwaveFlash4.Location = New System.Drawing.Point(0, 0)
         End If
 
-        Dim xConnStr As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnStr As String = My.Settings.ixsaVexConnectionString
         Dim xConn As New SqlConnection(xConnStr)
 
         'get teh customer info

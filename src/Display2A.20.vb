@@ -24,7 +24,7 @@ Partial Public Class Display2A
     ''' </summary>
     Private Sub GetHoroscope_A()
         'Connect to SQL Server 2008
-        Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim Connection As New SqlConnection(ConnectionString)
         Try
             ' Every slot runs this same query, so all four slots load the same newest row. They
@@ -149,7 +149,7 @@ Partial Public Class Display2A
     ''' </summary>
     Private Sub GetHoroscope_B()
         'Connect to SQL Server 2008
-        Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim Connection As New SqlConnection(ConnectionString)
         Try
             Dim DataAdapter As New SqlDataAdapter("SELECT TOP 1 * FROM HoroscopeData ORDER BY AddedOn DESC", Connection)
@@ -257,7 +257,7 @@ Partial Public Class Display2A
     ''' </summary>
     Private Sub GetHoroscope_C()
         'Connect to SQL Server 2008
-        Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim Connection As New SqlConnection(ConnectionString)
         Try
             Dim DataAdapter As New SqlDataAdapter("SELECT TOP 1 * FROM HoroscopeData ORDER BY AddedOn DESC", Connection)
@@ -365,7 +365,7 @@ Partial Public Class Display2A
     ''' </summary>
     Private Sub GetHoroscope_D()
         'Connect to SQL Server 2008
-        Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim Connection As New SqlConnection(ConnectionString)
         Try
             Dim DataAdapter As New SqlDataAdapter("SELECT TOP 1 * FROM HoroscopeData ORDER BY AddedOn DESC", Connection)

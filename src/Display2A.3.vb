@@ -106,8 +106,7 @@ Partial Public Class Display2A
 
         'Display Screen Number: Get_DisplayScreen
         Try
-            Dim xConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                       "Integrated Security=True;User Instance=True"
+            Dim xConnectionString As String = My.Settings.ixsaVexConnectionString
 
             Dim xConnection As New SqlClient.SqlConnection(xConnectionString)
 
@@ -157,8 +156,7 @@ Partial Public Class Display2A
 
         'Reset any ads to Displayed=False that previous crashed
         Try
-            Dim xConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+            Dim xConnectionString As String = My.Settings.ixsaVexConnectionString
             Dim xConnection As New SqlClient.SqlConnection(xConnectionString)
             ' Ads left marked Displayed by an earlier run are cleared for this location only, so
             ' they can play again.
@@ -208,8 +206,7 @@ Partial Public Class Display2A
 
         'Get Close Timer Frequency: Get_CloseTimer; DPLogo Position and Visible; ShowBanner(s) - Log Update Date
         Try
-            Dim xConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                       "Integrated Security=True;User Instance=True"
+            Dim xConnectionString As String = My.Settings.ixsaVexConnectionString
 
             Dim xConnection As New SqlClient.SqlConnection(xConnectionString)
 
@@ -261,8 +258,7 @@ Partial Public Class Display2A
             End If
 
             'Update Location so that MonitorState = True/On
-            Dim axConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                    "Integrated Security=True;User Instance=True"
+            Dim axConnectionString As String = My.Settings.ixsaVexConnectionString
             Dim axConnection As New SqlClient.SqlConnection(axConnectionString)
             ' Marks this screen as on in the Location row.
             Dim xUpdateString As String = "UPDATE Location SET MonitorState = 1 WHERE LocationID = '2'"

@@ -27,7 +27,7 @@ Partial Public Class Display2A
 
             ' User Instance attaches ixsaVex.mdf from the application's data directory to the
             ' local SQLEXPRESS instance under the current Windows account.
-            Dim conString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim conString As String = My.Settings.ixsaVexConnectionString
             Dim conn As SqlConnection = New SqlConnection(conString)
             Dim xFindRecord As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
             Dim da As SqlDataAdapter = New SqlDataAdapter(xFindRecord, conn)

@@ -36,7 +36,7 @@ Partial Public Class Display2A
             ' ADO.NET replaces |DataDirectory| with the application's data directory at run time.
             ' User Instance attaches ixsaVex.mdf to a per-user SQL Express instance, so no
             ' server-side database setup is needed.
-            xConnStr = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            xConnStr = My.Settings.ixsaVexConnectionString
             objMasterConnection = New SqlConnection(xConnStr)
 
             Dim objDataAdapter As SqlDataAdapter

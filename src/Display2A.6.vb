@@ -37,7 +37,7 @@ Partial Public Class Display2A
 
             ' AttachDbFilename with |DataDirectory| attaches ixsaVex.mdf from the
             ' application's data directory to the local SQL Express instance as a user instance.
-            connectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connectionString = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(connectionString)
 
             Dim queryString As String

@@ -21,7 +21,7 @@ Partial Public Class Display2A
             AxShockwaveFlash1.Location = New Point(0, 0)
         End If
 
-        Dim con As New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim con As New SqlClient.SqlConnection(My.Settings.ixsaVexConnectionString)
         Try
             Dim sqlQuery As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
             Dim cmd As New SqlClient.SqlDataAdapter(sqlQuery, con)
@@ -228,7 +228,7 @@ Partial Public Class Display2A
         End If
 
 
-        Dim con As New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+        Dim con As New SqlClient.SqlConnection(My.Settings.ixsaVexConnectionString)
         Try
             Dim sqlQuery As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"
             Dim cmd As New SqlClient.SqlDataAdapter(sqlQuery, con)

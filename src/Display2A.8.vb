@@ -23,7 +23,7 @@ Partial Public Class Display2A
             AxShockwaveFlash3.Location = New Point(0, 0)
         End If
 
-        Dim connString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connString As String = My.Settings.ixsaVexConnectionString
         Dim myConnection As New SqlConnection(connString)
 
         Try
@@ -150,7 +150,7 @@ Partial Public Class Display2A
             AxShockwaveFlash4.Location = New Point(0, 0)
         End If
 
-        Dim connString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connString As String = My.Settings.ixsaVexConnectionString
         Dim myConnection As New SqlConnection(connString)
 
         Try
@@ -240,7 +240,7 @@ Partial Public Class Display2A
     ''' category has no rows.
     ''' </summary>
     Private Sub GetNews_A()
-        Dim connString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connString As String = My.Settings.ixsaVexConnectionString
         Dim myConnection As New SqlConnection(connString)
 
         ' The fields are cleared first, so an empty result or a failed query leaves blanks rather
@@ -300,7 +300,7 @@ Partial Public Class Display2A
     ''' This works the same as GetNews_A for category 2, filling the _B fields.
     ''' </summary>
     Private Sub GetNews_B()
-        Dim connString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connString As String = My.Settings.ixsaVexConnectionString
         Dim myConnection As New SqlConnection(connString)
 
         xHeadline_B = ""

@@ -9,7 +9,7 @@ Partial Public Class Display2A
 
         Dim connetionString As String
         Dim connection As SqlClient.SqlConnection
-        connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        connetionString = My.Settings.ixsaVexConnectionString
         connection = New SqlClient.SqlConnection(connetionString)
         ' Cleared before the query, so an empty result or any failure leaves slot C with empty
         ' strings rather than the previous item.
@@ -87,7 +87,7 @@ Partial Public Class Display2A
 
         Dim connetionString As String
         Dim connection As SqlClient.SqlConnection
-        connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        connetionString = My.Settings.ixsaVexConnectionString
         connection = New SqlClient.SqlConnection(connetionString)
         xHeadline_D = ""
         xNewsBody_D = ""

@@ -19,7 +19,7 @@ Partial Public Class Display2A
 
         ' ADO.NET resolves |DataDirectory| to the application's data directory. User Instance
         ' attaches the database file to a per-user SQL Server Express instance.
-        Dim xConnectStringWD As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnectStringWD As String = My.Settings.ixsaVexConnectionString
         Dim xConnection1 As New SqlConnection(xConnectStringWD)
 
         Try

@@ -10,7 +10,7 @@ Partial Public Class Display2B
     Private Sub GetNews_C()
 
         Dim objConnection As SqlConnection
-        Dim strDataSource As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim strDataSource As String = My.Settings.ixsaVexConnectionString
         objConnection = New SqlConnection(strDataSource)
 
         ' These are cleared before the query so that an empty result or a failure leaves empty
@@ -93,7 +93,7 @@ Partial Public Class Display2B
     Private Sub GetNews_D()
 
         Dim objConnection As SqlConnection
-        Dim strDataSource As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim strDataSource As String = My.Settings.ixsaVexConnectionString
         objConnection = New SqlConnection(strDataSource)
 
         xHeadline_D = ""

@@ -13,7 +13,7 @@ Partial Public Class Display2B
         ' |DataDirectory| resolves to the application's data directory, which for a Windows Forms
         ' program is the executable's folder unless it is set otherwise. User Instance=True runs a
         ' separate SQL Server Express instance under the current Windows user.
-        Dim myConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim myConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim objConnection As New System.Data.SqlClient.SqlConnection(myConnectionString)
 
         Try
@@ -133,7 +133,7 @@ Partial Public Class Display2B
     ''' Same steps as GetTodaysForecasts_A, but for xWeatherZipCode2, filling the _B fields.
     ''' </summary>
     Private Sub GetTodaysForecasts_B()
-        Dim myConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim myConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim objConnection As New System.Data.SqlClient.SqlConnection(myConnectionString)
 
         Try
@@ -225,7 +225,7 @@ Partial Public Class Display2B
     ''' Same steps as GetTodaysForecasts_A, but for xWeatherZipCode3, filling the _C fields.
     ''' </summary>
     Private Sub GetTodaysForecasts_C()
-        Dim myConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim myConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim objConnection As New System.Data.SqlClient.SqlConnection(myConnectionString)
 
         Try
@@ -316,7 +316,7 @@ Partial Public Class Display2B
     ''' Same steps as GetTodaysForecasts_A, but for xWeatherZipCode4, filling the _D fields.
     ''' </summary>
     Private Sub GetTodaysForecasts_D()
-        Dim myConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim myConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim objConnection As New System.Data.SqlClient.SqlConnection(myConnectionString)
 
         Try

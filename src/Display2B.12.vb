@@ -18,9 +18,7 @@ Partial Public Class Display2B
 
         'define data connection string to the database
 
-        Dim connString As String = _
-            "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-             & "Integrated Security=True;User Instance=True"
+        Dim connString As String = My.Settings.ixsaVexConnectionString
 
         'Connect to the database
         Dim myConnection As New SqlClient.SqlConnection(connString)

@@ -22,7 +22,7 @@ Partial Public Class Display2B
     ''' </summary>
     Private Sub Get3HourForecasts_B()
         ' This function checks to see if certain data is in the db
-        Dim cSQLConnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim cSQLConnection As String = My.Settings.ixsaVexConnectionString
         ' Fill opens the connection itself when it is closed and closes it again afterwards.
         Dim ocnSQLConnection As New SqlConnection(cSQLConnection)
 

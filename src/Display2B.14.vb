@@ -16,7 +16,7 @@ Partial Public Class Display2B
         Dim xConnection As String
         ' This connection string attaches ixsaVex.mdf from the application's data directory as a
         ' user instance under the current Windows login.
-        xConnection = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        xConnection = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here. Fill opens it for the query and closes it again, so
         ' both Close calls below run on a closed connection.
         Dim Conn As SqlConnection = New SqlConnection(xConnection)

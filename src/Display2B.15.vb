@@ -17,7 +17,7 @@ Partial Public Class Display2B
         ' |DataDirectory| is resolved at run time to the application's data directory. The .mdf
         ' file is attached from there to the local SQLEXPRESS instance under the current Windows
         ' account.
-        Dim myConnectString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim myConnectString As String = My.Settings.ixsaVexConnectionString
         xConnection = New SqlConnection(myConnectString)
 
         Try

@@ -19,7 +19,7 @@ Partial Public Class Display2B
 
         ' |DataDirectory| is replaced at connect time by the application domain's data directory.
         ' User Instance attaches the file to a per-user SQL Server Express instance.
-        Dim DatabaseName As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim DatabaseName As String = My.Settings.ixsaVexConnectionString
         Dim Database As New SqlClient.SqlConnection(DatabaseName)
 
         Try

@@ -13,11 +13,7 @@ Partial Public Class Display2B
         ' |DataDirectory| is resolved at run time to the application's data directory. User
         ' Instance=True attaches the .mdf file to a per-user SQL Server Express instance under the
         ' Windows account of the running process.
-        Dim CS As String = _
-          "Data Source=.\SQLEXPRESS;" & _
-          "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-          "Integrated Security=True;" & _
-          "User Instance=True"
+        Dim CS As String = My.Settings.ixsaVexConnectionString
 
         CN = New SqlClient.SqlConnection(CS)
 

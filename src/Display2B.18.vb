@@ -20,9 +20,7 @@ Partial Public Class Display2B
 
         ' Attaches ixsaVex.mdf from the |DataDirectory| folder to a SQL Server Express user
         ' instance, using the Windows login of the running process.
-        Const STRING_CONNECTION As String = "Data Source=" & _
-            ".\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;User Instance=True"
+        Dim STRING_CONNECTION As String = My.Settings.ixsaVexConnectionString
         MyConnection = New SqlClient.SqlConnection(STRING_CONNECTION)
         Try
 

@@ -12,8 +12,7 @@ Partial Public Class Display2B
         Dim sqlConnection1 As SqlConnection
         ' The database file is attached from the DataDirectory folder into a per-user SQL Server
         ' Express instance. The .mdf must be present there for any query to run.
-        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
         sqlConnection1 = New SqlConnection(connectionString)
 
         Try

@@ -27,7 +27,7 @@ Partial Public Class Display2B
         End If
 
         '------------------------------------------------------------------------
-        Dim xConnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnection As String = My.Settings.ixsaVexConnectionString
         Dim MyConnection As SqlConnection = New SqlConnection(xConnection)
         Try
             ' The campaign ID goes in as a parameter rather than being concatenated into the SQL
@@ -314,7 +314,7 @@ Partial Public Class Display2B
         End If
 
         '------------------------------------------------------------------------
-        Dim xConnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim xConnection As String = My.Settings.ixsaVexConnectionString
         Dim MyConnection As SqlConnection = New SqlConnection(xConnection)
         Try
             Dim daSQLCampaign As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

@@ -25,8 +25,7 @@ Partial Public Class Display2B
 
         ' Attaches the local ixsaVex.mdf through a SQL Server Express user instance with Windows
         ' login. Each method builds its own connection.
-        Dim strConnection As String = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" &
-         "Integrated Security=True;User Instance=True")
+        Dim strConnection As String = (My.Settings.ixsaVexConnectionString)
         Dim TheConnection As New System.Data.SqlClient.SqlConnection(strConnection)
 
         Try
@@ -286,8 +285,7 @@ Partial Public Class Display2B
             AxShockwaveFlash4.Location = New Point(0, 0)
         End If
 
-        Dim strConnection As String = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" &
-         "Integrated Security=True;User Instance=True")
+        Dim strConnection As String = (My.Settings.ixsaVexConnectionString)
         Dim TheConnection As New System.Data.SqlClient.SqlConnection(strConnection)
 
         Try

@@ -9,7 +9,7 @@ Partial Public Class Display2B
 
         ' Uses the local SQL Server Express instance and attaches ixsaVex.mdf from the
         ' application's DataDirectory as a user instance, with Windows authentication.
-        Dim _sqlString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim _sqlString As String = My.Settings.ixsaVexConnectionString
         Dim _cnt As New SqlClient.SqlConnection(_sqlString)
 
         Try
@@ -137,7 +137,7 @@ Partial Public Class Display2B
     ''' </summary>
     Private Sub GetHoroscope_B()
 
-        Dim _sqlString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim _sqlString As String = My.Settings.ixsaVexConnectionString
         Dim _cnt As New SqlClient.SqlConnection(_sqlString)
 
         Try
@@ -248,7 +248,7 @@ Partial Public Class Display2B
     ''' </summary>
     Private Sub GetHoroscope_C()
 
-        Dim _sqlString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim _sqlString As String = My.Settings.ixsaVexConnectionString
         Dim _cnt As New SqlClient.SqlConnection(_sqlString)
 
         Try
@@ -359,7 +359,7 @@ Partial Public Class Display2B
     ''' </summary>
     Private Sub GetHoroscope_D()
 
-        Dim _sqlString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim _sqlString As String = My.Settings.ixsaVexConnectionString
         Dim _cnt As New SqlClient.SqlConnection(_sqlString)
 
         Try

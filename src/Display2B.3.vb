@@ -85,7 +85,7 @@ Partial Public Class Display2B
             Dim da_DisplayScreen As SqlDataAdapter
             Dim ds_DisplayScreen As DataSet
 
-            DisplayScreencnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            DisplayScreencnString = My.Settings.ixsaVexConnectionString
             DisplayScreencn = New SqlConnection(DisplayScreencnString)
 
             SQL_DisplayScreen = "SELECT LocationName, LocUniqueID, AccountType, DisplayScreen, TransitionType " & _
@@ -132,7 +132,7 @@ Partial Public Class Display2B
         Try
             Dim CheckAdSpreadcn As SqlConnection
             Dim CheckAdSpreadcnString As String
-            CheckAdSpreadcnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            CheckAdSpreadcnString = My.Settings.ixsaVexConnectionString
             CheckAdSpreadcn = New SqlConnection(CheckAdSpreadcnString)
             Dim cm_CheckAdSpread As SqlCommand
             Dim SQL_CheckAdSpread As String
@@ -185,7 +185,7 @@ Partial Public Class Display2B
             Dim da_getclosetimer As SqlDataAdapter
             Dim ds_getclosetimer As DataSet
 
-            getclosetimercnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            getclosetimercnString = My.Settings.ixsaVexConnectionString
             getclosetimercn = New SqlConnection(getclosetimercnString)
 
             SQL_getclosetimer = "SELECT Licensed, FreeDemo, ShowRunAlert, ShowBanner, ShowTime FROM Location " & _
@@ -231,7 +231,7 @@ Partial Public Class Display2B
 
             Dim ScreenStatecn As SqlConnection
             Dim ScreenStatecnString As String
-            ScreenStatecnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            ScreenStatecnString = My.Settings.ixsaVexConnectionString
             ScreenStatecn = New SqlConnection(ScreenStatecnString)
             Dim cm_ScreenState As SqlCommand
             Dim SQL_ScreenState As String

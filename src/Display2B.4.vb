@@ -77,7 +77,7 @@ Partial Public Class Display2B
             Dim cnUpdateConnection As SqlConnection
             Dim sqlUpdateCommand As String
 
-            MyUpdateConnectString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            MyUpdateConnectString = My.Settings.ixsaVexConnectionString
             cnUpdateConnection = New SqlConnection(MyUpdateConnectString)
             sqlUpdateCommand = "UPDATE AdSpread SET Displayed = 1 WHERE AdSpreadID = @AdSpreadID"
             Console.WriteLine(sqlUpdateCommand)
@@ -117,7 +117,7 @@ Partial Public Class Display2B
             'Get Rows and Check for Rows
             'Note: this is setting up so that by day of week, displayed = 0, PlayListNumber order, UniqueID, ... this way ensures display of ads in the correct order 
 
-            MyConnectString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            MyConnectString = My.Settings.ixsaVexConnectionString
             MyConnection = New SqlConnection(MyConnectString)
             ' DayOfWeek converts to its number as text, Sunday = "0" through Saturday = "6", which
             ' is what the seven checks below compare against. The day comes from CurrDateTime, not
@@ -153,7 +153,7 @@ Partial Public Class Display2B
                     Dim cnUpdateConnection As SqlConnection
                     Dim sqlUpdateCommand As String
 
-                    MyUpdateConnectString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    MyUpdateConnectString = My.Settings.ixsaVexConnectionString
                     cnUpdateConnection = New SqlConnection(MyUpdateConnectString)
                     sqlUpdateCommand = "UPDATE AdSpread SET Displayed = 0 WHERE LocUniqueID = @LocUniqueID"
                     Console.WriteLine(sqlUpdateCommand)
@@ -273,7 +273,7 @@ Partial Public Class Display2B
         Try
             Dim MyConnectString As String
             Dim cnConnection As SqlConnection
-            MyConnectString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            MyConnectString = My.Settings.ixsaVexConnectionString
             cnConnection = New SqlConnection(MyConnectString)
             Dim sqlGetCustomMessage As String
             sqlGetCustomMessage = "SELECT Message FROM CustomMessage WHERE LocationID = '2'"
@@ -316,7 +316,7 @@ Continue_1:
         Try
             Dim MyConnectString As String
             Dim cnConnection As SqlConnection
-            MyConnectString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            MyConnectString = My.Settings.ixsaVexConnectionString
             cnConnection = New SqlConnection(MyConnectString)
             Dim sqlGetNewsItem As String
             ' Headlines are appended after the custom messages, newest first, with NewsItemID

@@ -26,7 +26,7 @@ Partial Public Class Display2B
             Dim cnString As String
             ' This attaches ixsaVex.mdf from the application's DataDirectory to a local SQL
             ' Express user instance, using Windows authentication.
-            cnString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnString = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(cnString)
 
             Dim myAdapter As SqlDataAdapter

@@ -42,7 +42,7 @@ Partial Public Class Display2B
 
             ' The database file ixsaVex.mdf is attached from the application's data directory
             ' into a SQL Express user instance under the current Windows login.
-            Dim connString3 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connString3 As String = My.Settings.ixsaVexConnectionString
             Dim myConnection As SqlClient.SqlConnection
             myConnection = New SqlClient.SqlConnection(connString3)
             Dim strSQL3 As String

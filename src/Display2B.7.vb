@@ -34,7 +34,7 @@ Partial Public Class Display2B
             Dim myConnStrng As String
             ' A user instance of SQL Server Express attaches the .mdf file from the application's
             ' DataDirectory. It uses the Windows account the program runs under.
-            myConnStrng = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            myConnStrng = My.Settings.ixsaVexConnectionString
 
             Dim myConnection As New SqlConnection(myConnStrng)
             Dim mySelectCmd As String

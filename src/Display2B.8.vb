@@ -25,7 +25,7 @@ Partial Public Class Display2B
         End If
 
         ' Access database
-        Dim strSQLConnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & "Integrated Security=True;User Instance=True"
+        Dim strSQLConnection As String = My.Settings.ixsaVexConnectionString
         ' Fill opens the closed connection itself and closes it again. The Close calls also cover
         ' the failure path.
         Dim objConnection As New SqlConnection(strSQLConnection)
@@ -232,7 +232,7 @@ Partial Public Class Display2B
         End If
 
         ' Access database
-        Dim strSQLConnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & "Integrated Security=True;User Instance=True"
+        Dim strSQLConnection As String = My.Settings.ixsaVexConnectionString
         Dim objConnection As New SqlConnection(strSQLConnection)
 
         Try

@@ -24,7 +24,7 @@ Partial Public Class Display2B
         End If
 
         Dim connection3 As SqlConnection
-        Dim connectionString3 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connectionString3 As String = My.Settings.ixsaVexConnectionString
         connection3 = New SqlConnection(connectionString3)
         Try
             ' Only row 0 is read. If no row comes back, every campaign field keeps the value it
@@ -230,7 +230,7 @@ Partial Public Class Display2B
         End If
 
         Dim connection4 As SqlConnection
-        Dim connectionString4 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connectionString4 As String = My.Settings.ixsaVexConnectionString
         connection4 = New SqlConnection(connectionString4)
         Try
             Dim sql4 As String = "SELECT * FROM Campaign WHERE CampaignID = '" & xCampaignID & "'"
@@ -400,7 +400,7 @@ Partial Public Class Display2B
     Private Sub GetNews_A()
 
         Dim connection As SqlConnection
-        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
         connection = New SqlConnection(connectionString)
         xHeadline_A = ""
         xNewsBody_A = ""
@@ -480,7 +480,7 @@ Partial Public Class Display2B
     Private Sub GetNews_B()
 
         Dim connection As SqlConnection
-        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim connectionString As String = My.Settings.ixsaVexConnectionString
         connection = New SqlConnection(connectionString)
         xHeadline_B = ""
         xNewsBody_B = ""

@@ -79,7 +79,7 @@ Public Class DisplayBanner1
             Dim connectionString1, sSQL1 As String
             Dim myAdapter1 As SqlDataAdapter
             Dim myDataSet1 As DataSet
-            connectionString1 = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+            connectionString1 = (My.Settings.ixsaVexConnectionString)
             myConnection1 = New SqlConnection(connectionString1)
             sSQL1 = "SELECT LocationName, LocUniqueID, AccountType, DisplayScreen FROM Location WHERE LocationID = '1'"
             myAdapter1 = New SqlDataAdapter(sSQL1, myConnection1)
@@ -138,7 +138,7 @@ Public Class DisplayBanner1
             Dim connectionString2, sSQL2 As String
             Dim myAdapter2 As SqlDataAdapter
             Dim myDataSet2 As DataSet
-            connectionString2 = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+            connectionString2 = (My.Settings.ixsaVexConnectionString)
             myConnection2 = New SqlConnection(connectionString2)
             sSQL2 = "SELECT Licensed, ShowBanner FROM Location WHERE LocationID = '1'"
             myAdapter2 = New SqlDataAdapter(sSQL2, myConnection2)
@@ -182,7 +182,7 @@ Public Class DisplayBanner1
             Dim connectionStringDB, sSQL4 As String
             Dim myAdapter4 As SqlDataAdapter
             Dim myDataSet4 As DataSet
-            connectionStringDB = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+            connectionStringDB = (My.Settings.ixsaVexConnectionString)
             myConnectionDB = New SqlConnection(connectionStringDB)
             sSQL4 = "SELECT ShowBanner, FeedBGColor, FeedTextColor, FeedFontType, FeedFontStyle, FeedFontSize, FeedSpeed FROM Location WHERE LocationID = '1'"
             myAdapter4 = New SqlDataAdapter(sSQL4, myConnectionDB)
@@ -314,7 +314,7 @@ Public Class DisplayBanner1
                 Dim connectionStringReload, sSQL5 As String
                 Dim myAdapter5 As SqlDataAdapter
                 Dim myDataSet5 As DataSet
-                connectionStringReload = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+                connectionStringReload = (My.Settings.ixsaVexConnectionString)
                 myConnectionReload = New SqlConnection(connectionStringReload)
                 sSQL5 = "SELECT ShowBanner FROM Location WHERE LocationID = '1'"
                 myAdapter5 = New SqlDataAdapter(sSQL5, myConnectionReload)
@@ -362,7 +362,7 @@ Public Class DisplayBanner1
         'Get Custom Message
         Try
             Dim myConnection3CM As SqlConnection
-            Dim connectionString3CM As String = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+            Dim connectionString3CM As String = (My.Settings.ixsaVexConnectionString)
             myConnection3CM = New SqlConnection(connectionString3CM)
             Dim myAdapter3CM As SqlDataAdapter
             Dim myDataSet3CM As DataSet
@@ -413,7 +413,7 @@ Public Class DisplayBanner1
         'Get RSS News Feed Titles
         Try
             Dim myConnection7NW As SqlConnection
-            Dim connectionString7NW As String = ("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+            Dim connectionString7NW As String = (My.Settings.ixsaVexConnectionString)
             myConnection7NW = New SqlConnection(connectionString7NW)
             Dim myAdapter7NW As SqlDataAdapter
             Dim myDataSet7NW As DataSet

@@ -90,10 +90,7 @@ Class DisplayBanner2
         '------------------------------------------------------------
 
         Try
-            Dim conString As String = "Data Source=.\SQLEXPRESS;" & _
-                                      "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                                      "Integrated Security=True;" & _
-                                      "User Instance=True"
+            Dim conString As String = My.Settings.ixsaVexConnectionString
 
             Dim conn As New SqlClient.SqlConnection(conString)
             Dim sqlSELECT As String = "SELECT LocationName, LocUniqueID, AccountType, DisplayScreen " & _
@@ -163,10 +160,7 @@ Class DisplayBanner2
         '-----------------------------------------------
 
         Try
-            Dim conString As String = "Data Source=.\SQLEXPRESS;" & _
-                                      "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                                      "Integrated Security=True;" & _
-                                      "User Instance=True"
+            Dim conString As String = My.Settings.ixsaVexConnectionString
 
             Dim conn As New SqlClient.SqlConnection(conString)
 
@@ -221,10 +215,7 @@ Class DisplayBanner2
         ' Retrieve Settings
         '-----------------------------------------------
         Try
-            Dim conString As String = "Data Source=.\SQLEXPRESS;" & _
-                                      "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                                      "Integrated Security=True;" & _
-                                      "User Instance=True"
+            Dim conString As String = My.Settings.ixsaVexConnectionString
 
             Dim conn As New SqlClient.SqlConnection(conString)
 
@@ -388,10 +379,7 @@ Class DisplayBanner2
                 ' While the banner is off, each tick re-reads ShowBanner. xLicensed, read only at
                 ' load, decides whether polling continues every two minutes or the timer stops for
                 ' good.
-                Dim conString As String = "Data Source=.\SQLEXPRESS;" & _
-                                          "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                                          "Integrated Security=True;" & _
-                                          "User Instance=True"
+                Dim conString As String = My.Settings.ixsaVexConnectionString
 
                 Dim conn As New SqlClient.SqlConnection(conString)
 
@@ -454,10 +442,7 @@ Class DisplayBanner2
         ' Retrieve Custom Message
         '-----------------------------------------------
         Try
-            Dim conString As String = "Data Source=.\SQLEXPRESS;" & _
-                                      "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                                      "Integrated Security=True;" & _
-                                      "User Instance=True"
+            Dim conString As String = My.Settings.ixsaVexConnectionString
 
             Dim conn As New SqlClient.SqlConnection(conString)
 
@@ -513,10 +498,7 @@ Class DisplayBanner2
         ' Retrieve RSS News
         '-----------------------------------------------
         Try
-            Dim conString As String = "Data Source=.\SQLEXPRESS;" & _
-                                      "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                                      "Integrated Security=True;" & _
-                                      "User Instance=True"
+            Dim conString As String = My.Settings.ixsaVexConnectionString
 
             Dim conn As New SqlClient.SqlConnection(conString)
 

@@ -28,7 +28,7 @@ Public Class EditBanner
         'Is Remote Service Management enabled?
         Try
             'Query local database
-            Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
             Dim Connection As New SqlClient.SqlConnection(ConnectionString)
             Dim SQLQuery As String = "SELECT isActive, AccountType FROM Location WHERE LocationID = '1'"
             Dim DXDA As New SqlClient.SqlDataAdapter(SQLQuery, Connection)
@@ -107,7 +107,7 @@ Public Class EditBanner
                     Dim SelDialogue As DialogResult = MessageBox.Show("Are you sure you want to remove '" & xTitle & "'?", "Confirm Document Close", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
                     If SelDialogue = DialogResult.Yes Then
-                        Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                        Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
                         Dim Connection As New SqlClient.SqlConnection(ConnectionString)
                         Dim SQLQuery As String = "Delete FROM BannerFeed WHERE BannerID = @BannerID"
                         Console.WriteLine(SQLQuery)
@@ -158,7 +158,7 @@ Public Class EditBanner
     ''' </summary>
     Private Sub DeleteCustomMessage()
         Try
-            Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
             Dim Connection As New SqlClient.SqlConnection(ConnectionString)
             Dim SQLQuery As String = "Delete FROM CustomMessage WHERE BannerID = @BannerID"
             Console.WriteLine(SQLQuery)
@@ -182,7 +182,7 @@ Public Class EditBanner
     ''' </summary>
     Private Sub DeleteRSSFeed()
         Try
-            Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
             Dim Connection As New SqlClient.SqlConnection(ConnectionString)
             Dim SQLQuery As String = "Delete FROM NewsChannel WHERE BannerID = @BannerID"
             Console.WriteLine(SQLQuery)
@@ -201,7 +201,7 @@ Public Class EditBanner
         End Try
 
         Try
-            Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
             Dim Connection As New SqlClient.SqlConnection(ConnectionString)
             ' This deletes every row in NewsItem, not only rows tied to xBannerID. It runs even
             ' when the NewsChannel delete above fails, because each step has its own Try.

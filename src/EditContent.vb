@@ -35,7 +35,7 @@ Public Class EditContent
         Try
             ' The same connection string is repeated in every method here; a change to the
             ' database location must be made in each one.
-            Dim DSconnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim DSconnection As String = My.Settings.ixsaVexConnectionString
             Dim DSConn As New SqlClient.SqlConnection(DSconnection)
             Dim daLocationIsActive As String = "SELECT isActive, AccountType FROM Location WHERE LocationID = '1'"
             Dim daLocation As SqlClient.SqlDataAdapter
@@ -63,7 +63,7 @@ Public Class EditContent
             ' Now is turned into a string in the current culture's date format, so the stored text
             ' depends on the machine's regional settings.
             Dim xLogDate As String = Now
-            Dim DSconnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim DSconnection As String = My.Settings.ixsaVexConnectionString
             Dim DSConn As New SqlClient.SqlConnection(DSconnection)
             Dim daLogAction As String = "INSERT INTO Logs (LogDateTime, FunctionName, Value) VALUES(@LogDateTime, @FunctionName, @Value)"
             Console.WriteLine(daLogAction)
@@ -159,7 +159,7 @@ Public Class EditContent
                     result = MessageBox.Show("Are you sure you want to delete '" + xCampaignName + "' from Content list?", "Confirm Document Close", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     If result = Windows.Forms.DialogResult.Yes Then
                         ' DELETE FROM CAMPAIGN DATABASE
-                        Dim DSconnection As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                        Dim DSconnection As String = My.Settings.ixsaVexConnectionString
                         Dim DSConn As New SqlClient.SqlConnection(DSconnection)
                         ' The Campaign row is deleted before its AdSpread rows, using separate
                         ' connections and no transaction. If the second delete fails, the Campaign
@@ -174,7 +174,7 @@ Public Class EditContent
                         DSCmd.ExecuteNonQuery()
                         DSCmd.Connection.Close()
                         ' DELETE FROM AD SPREAD DATABASE
-                        Dim DSconnectionAdSpread As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                        Dim DSconnectionAdSpread As String = My.Settings.ixsaVexConnectionString
                         Dim DSConnAdSpread As New SqlClient.SqlConnection(DSconnectionAdSpread)
                         Dim daDeleteCampaignNameAdSpread As String = "Delete FROM AdSpread WHERE CampaignID = @CampaignID"
                         Console.WriteLine(daDeleteCampaignNameAdSpread)

@@ -66,7 +66,7 @@ Partial Public Class EditContentEdit
             ' This attaches ixsaVex.mdf from the DataDirectory as a user instance; the campaign
             ' query below uses the same string. Fill opens a closed connection itself and closes
             ' it again afterwards, so there is no explicit Open here.
-            Dim tmpconnectString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim tmpconnectString As String = My.Settings.ixsaVexConnectionString
             sConnection = New SqlClient.SqlConnection(tmpconnectString)
 
             ' Licence data always comes from the Location row whose ID is '1'. No other location
@@ -97,7 +97,7 @@ Partial Public Class EditContentEdit
 
         Try
             Dim sConnection As SqlConnection
-            Dim tmpconnectString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim tmpconnectString As String = My.Settings.ixsaVexConnectionString
             sConnection = New SqlClient.SqlConnection(tmpconnectString)
 
             ' With SELECT *, every column read by name below must exist in Campaign. A column that
@@ -128,7 +128,7 @@ Partial Public Class EditContentEdit
                 ' back replaces the label's text with the value as the database holds it, and
                 ' later code sees that form.
                 If IsDBNull(daDS.Tables("daCampaign").Rows(0).Item("CampaignID")) Then
-                    xCampaignID = ""
+                    xCampaignID = 0
                 Else
                     xCampaignID = daDS.Tables("daCampaign").Rows(0).Item("CampaignID")
                 End If
@@ -250,7 +250,7 @@ Partial Public Class EditContentEdit
 
 
                 If IsDBNull(daDS.Tables("daCampaign").Rows(0).Item("LayoutBorderThick")) Then
-                    xLayoutBorderThick = ""
+                    xLayoutBorderThick = 0
                 Else
                     xLayoutBorderThick = daDS.Tables("daCampaign").Rows(0).Item("LayoutBorderThick")
                 End If

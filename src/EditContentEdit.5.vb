@@ -52,7 +52,7 @@ Partial Public Class EditContentEdit
         Else
 
             ' Set connection
-            sConnection = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            sConnection = My.Settings.ixsaVexConnectionString
 
 
             ' The connection string attaches ixsaVex.mdf from the application's DataDirectory
@@ -316,7 +316,8 @@ Partial Public Class EditContentEdit
                     "Image4_7 = @Image4_7, " & _
                     "Image4_8 = @Image4_8, " & _
                     "Image4_9 = @Image4_9, " & _
-                    "Image4_10 = @Image4_10 " & _
+                    "Image4_10 = @Image4_10, " & _
+                    "Audio4 = @Audio4 " & _
                     "WHERE CampaignID = @CampaignID"
 
             ' Only the statement text with @names is printed; the parameter values never appear in
@@ -589,6 +590,7 @@ Partial Public Class EditContentEdit
                 .AddWithValue("@Image4_8", xImage4_8)
                 .AddWithValue("@Image4_9", xImage4_9)
                 .AddWithValue("@Image4_10", xImage4_10)
+                .AddWithValue("@Audio4", xAudio4)
                 ' The row key is sent as text and converted by SQL Server for the WHERE
                 ' comparison. If no row has this ID, the update changes nothing.
                 .AddWithValue("@CampaignID", CStr(xCampaignID))

@@ -36,7 +36,7 @@ Partial Public Class EditScreenEdit
                 ' instance that attaches the .mdf file. The same string is built again for
                 ' location 2, and both copies must change together or the two locations would be
                 ' written to different databases.
-                xConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                xConnectionString = My.Settings.ixsaVexConnectionString
                 xConnection = New SqlConnection(xConnectionString)
                 ' Open runs before the inner Try, so an error here reaches only the outer Catch.
                 ' Location 2 is then not written and no status log entry is made. The Finally
@@ -489,7 +489,7 @@ Partial Public Class EditScreenEdit
                 Dim xConnection As SqlConnection
                 Dim xConnectionString As String
                 ' Same connection string as the location 1 block; keep the two identical.
-                xConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                xConnectionString = My.Settings.ixsaVexConnectionString
                 xConnection = New SqlConnection(xConnectionString)
                 ' Opened outside the inner Try, as for location 1, so a failure here skips the
                 ' status log entry through the outer Catch.

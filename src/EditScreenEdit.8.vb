@@ -36,10 +36,7 @@ Partial Public Class EditScreenEdit
 
             ' Attaches ixsaVex.mdf from the application data directory to the local SQLEXPRESS
             ' instance under the current Windows login.
-            Dim sConString As String = _
-                  "Data Source=.\SQLEXPRESS;" & _
-                  "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                  "Integrated Security=True;User Instance=True"
+            Dim sConString As String = My.Settings.ixsaVexConnectionString
 
             Dim sSQLquery As String
             Dim oConnection As New SqlConnection(sConString)

@@ -29,9 +29,7 @@ Public Class FreeMessage
 
         'figure out where user is in program and load that form so they can continue using free app:
         Dim xDisplayName As String = "HomePage.vb"
-        Dim sConString As String = "Data Source=.\SQLEXPRESS;" & _
-        "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-        "Integrated Security=True;User Instance=True"
+        Dim sConString As String = My.Settings.ixsaVexConnectionString
 
         Dim oConnection As SqlConnection = New SqlConnection(sConString)
         ' Expects a Location row with LocationID '1'. If there is no row, Rows(0) throws, and

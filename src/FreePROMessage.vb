@@ -15,7 +15,7 @@ Public Class FreePROMessage
             Dim sqlString As String
             Dim sqlCmd As SqlClient.SqlDataAdapter
             Dim ds As DataSet
-            Dim cnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim cnString As String = My.Settings.ixsaVexConnectionString
             cnLocation = New SqlClient.SqlConnection(cnString)
             '*********************************************************
             'Get the unique location key
@@ -68,7 +68,7 @@ Public Class FreePROMessage
         Dim sqlString As String
         Dim sqlCmd As SqlClient.SqlDataAdapter
         Dim ds As DataSet
-        Dim cnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        Dim cnString As String = My.Settings.ixsaVexConnectionString
 
         ' Create connects to the Location table.
         cnLocation = New SqlClient.SqlConnection(cnString)

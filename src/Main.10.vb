@@ -57,7 +57,7 @@ Partial Public Class Main
 			' AttachDbFilename with |DataDirectory| attaches ixsaVex.mdf from the
 			' application's data directory to the local SQL Express instance, running as a user
 			' instance.
-			Dim mySQLConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+			Dim mySQLConnectionString As String = My.Settings.ixsaVexConnectionString
 			Dim myConnection As SqlConnection = New SqlConnection(mySQLConnectionString)
 			Dim mySQLCommand As String = "SELECT * FROM Campaign WHERE Image8Available = 'No'"
 			Dim myCommand As SqlDataAdapter = New SqlDataAdapter(mySQLCommand, myConnection)
@@ -117,7 +117,7 @@ Partial Public Class Main
 						xImage8Available = "Yes"
 					End If
 
-					mySQLConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+					mySQLConnectionString = My.Settings.ixsaVexConnectionString
 					' Every selected row is written back, including rows that stay No. Each UPDATE
 					' runs with no transaction and commits on its own. If a later row throws,
 					' earlier rows keep their new flags and the rest stay No until the next run.
@@ -164,7 +164,7 @@ Partial Public Class Main
 	''' </summary>
 	Private Sub Check_Image9Available()
 		Try
-			Dim mySQLConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+			Dim mySQLConnectionString As String = My.Settings.ixsaVexConnectionString
 			Dim myConnection As SqlConnection = New SqlConnection(mySQLConnectionString)
 			Dim mySQLCommand As String = "SELECT * FROM Campaign WHERE Image9Available = 'No'"
 			Dim myCommand As SqlDataAdapter = New SqlDataAdapter(mySQLCommand, myConnection)
@@ -202,7 +202,7 @@ Partial Public Class Main
 						xImage9Available = "Yes"
 					End If
 
-					mySQLConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+					mySQLConnectionString = My.Settings.ixsaVexConnectionString
 					Dim mySQLString As String = "UPDATE Campaign SET Image9Available = @Available WHERE CampaignID = @CampaignID"
 					Console.WriteLine(mySQLString)
 					Dim myCommand2 As New SqlCommand(mySQLString)
@@ -239,7 +239,7 @@ Partial Public Class Main
 	''' </summary>
 	Private Sub Check_Image10Available()
 		Try
-			Dim mySQLConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+			Dim mySQLConnectionString As String = My.Settings.ixsaVexConnectionString
 			Dim myConnection As SqlConnection = New SqlConnection(mySQLConnectionString)
 			Dim mySQLCommand As String = "SELECT * FROM Campaign WHERE Image10Available = 'No'"
 			Dim myCommand As SqlDataAdapter = New SqlDataAdapter(mySQLCommand, myConnection)
@@ -277,7 +277,7 @@ Partial Public Class Main
 						xImage10Available = "Yes"
 					End If
 
-					mySQLConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+					mySQLConnectionString = My.Settings.ixsaVexConnectionString
 					Dim mySQLString As String = "UPDATE Campaign SET Image10Available = @Available WHERE CampaignID = @CampaignID"
 					Console.WriteLine(mySQLString)
 					Dim myCommand2 As New SqlCommand(mySQLString)
@@ -315,7 +315,7 @@ Partial Public Class Main
 	''' </summary>
 	Private Sub Check_Image2_1Available()
 		Try
-			Dim mySQLConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+			Dim mySQLConnectionString As String = My.Settings.ixsaVexConnectionString
 			Dim myConnection As SqlConnection = New SqlConnection(mySQLConnectionString)
 			Dim mySQLCommand As String = "SELECT * FROM Campaign WHERE Image2_1Available = 'No'"
 			Dim myCommand As SqlDataAdapter = New SqlDataAdapter(mySQLCommand, myConnection)
@@ -353,7 +353,7 @@ Partial Public Class Main
 						xImage2_1Available = "Yes"
 					End If
 
-					mySQLConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+					mySQLConnectionString = My.Settings.ixsaVexConnectionString
 					Dim mySQLString As String = "UPDATE Campaign SET Image2_1Available = @Available WHERE CampaignID = @CampaignID"
 					Console.WriteLine(mySQLString)
 					Dim myCommand2 As New SqlCommand(mySQLString)
@@ -390,7 +390,7 @@ Partial Public Class Main
 	''' </summary>
 	Private Sub Check_Image2_2Available()
 		Try
-			Dim mySQLConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+			Dim mySQLConnectionString As String = My.Settings.ixsaVexConnectionString
 			Dim myConnection As SqlConnection = New SqlConnection(mySQLConnectionString)
 			Dim mySQLCommand As String = "SELECT * FROM Campaign WHERE Image2_2Available = 'No'"
 			Dim myCommand As SqlDataAdapter = New SqlDataAdapter(mySQLCommand, myConnection)
@@ -428,7 +428,7 @@ Partial Public Class Main
 						xImage2_2Available = "Yes"
 					End If
 
-					mySQLConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+					mySQLConnectionString = My.Settings.ixsaVexConnectionString
 					Dim mySQLString As String = "UPDATE Campaign SET Image2_2Available = @Available WHERE CampaignID = @CampaignID"
 					Console.WriteLine(mySQLString)
 					Dim myCommand2 As New SqlCommand(mySQLString)
@@ -465,7 +465,7 @@ Partial Public Class Main
 	''' </summary>
 	Private Sub Check_Image2_3Available()
 		Try
-			Dim mySQLConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+			Dim mySQLConnectionString As String = My.Settings.ixsaVexConnectionString
 			Dim myConnection As SqlConnection = New SqlConnection(mySQLConnectionString)
 			Dim mySQLCommand As String = "SELECT * FROM Campaign WHERE Image2_3Available = 'No'"
 			Dim myCommand As SqlDataAdapter = New SqlDataAdapter(mySQLCommand, myConnection)
@@ -503,7 +503,7 @@ Partial Public Class Main
 						xImage2_3Available = "Yes"
 					End If
 
-					mySQLConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+					mySQLConnectionString = My.Settings.ixsaVexConnectionString
 					Dim mySQLString As String = "UPDATE Campaign SET Image2_3Available = @Available WHERE CampaignID = @CampaignID"
 					Console.WriteLine(mySQLString)
 					Dim myCommand2 As New SqlCommand(mySQLString)
@@ -540,7 +540,7 @@ Partial Public Class Main
 	''' </summary>
 	Private Sub Check_Image2_4Available()
 		Try
-			Dim mySQLConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+			Dim mySQLConnectionString As String = My.Settings.ixsaVexConnectionString
 			Dim myConnection As SqlConnection = New SqlConnection(mySQLConnectionString)
 			Dim mySQLCommand As String = "SELECT * FROM Campaign WHERE Image2_4Available = 'No'"
 			Dim myCommand As SqlDataAdapter = New SqlDataAdapter(mySQLCommand, myConnection)
@@ -578,7 +578,7 @@ Partial Public Class Main
 						xImage2_4Available = "Yes"
 					End If
 
-					mySQLConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+					mySQLConnectionString = My.Settings.ixsaVexConnectionString
 					Dim mySQLString As String = "UPDATE Campaign SET Image2_4Available = @Available WHERE CampaignID = @CampaignID"
 					Console.WriteLine(mySQLString)
 					Dim myCommand2 As New SqlCommand(mySQLString)

@@ -48,7 +48,7 @@ Partial Public Class Main
             ' |DataDirectory| is replaced at run time by the application's data directory, so the
             ' .mdf is found there rather than at a fixed path. User Instance=True attaches it to a
             ' per-user SQL Express instance.
-            connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connetionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(connetionString)
             ' Only rows still flagged 'No' are loaded, so a flag of 'Yes' is never checked again,
             ' even if the file later disappears.
@@ -113,7 +113,7 @@ Partial Public Class Main
                     xImage2_5Available = "Yes"
                 End If
 
-                connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                connetionString = My.Settings.ixsaVexConnectionString
                 strSQL = "UPDATE Campaign SET Image2_5Available = @Available WHERE CampaignID = @CampaignID"
                 Console.WriteLine(strSQL)
                 ' The update runs for every loaded row, including rows still 'No' after the file
@@ -174,7 +174,7 @@ Partial Public Class Main
             Dim strSQL As String
 
             Dim connetionString As String
-            connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connetionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(connetionString)
             SQL = "SELECT * FROM Campaign WHERE Image2_6Available = 'No'"
 
@@ -218,7 +218,7 @@ Partial Public Class Main
                     xImage2_6Available = "Yes"
                 End If
 
-                connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                connetionString = My.Settings.ixsaVexConnectionString
                 strSQL = "UPDATE Campaign SET Image2_6Available = @Available WHERE CampaignID = @CampaignID"
                 Console.WriteLine(strSQL)
                 Dim xcmd As New SqlCommand(strSQL)
@@ -264,7 +264,7 @@ Partial Public Class Main
             Dim strSQL As String
 
             Dim connetionString As String
-            connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connetionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(connetionString)
             SQL = "SELECT * FROM Campaign WHERE Image2_7Available = 'No'"
 
@@ -308,7 +308,7 @@ Partial Public Class Main
                     xImage2_7Available = "Yes"
                 End If
 
-                connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                connetionString = My.Settings.ixsaVexConnectionString
                 strSQL = "UPDATE Campaign SET Image2_7Available = @Available WHERE CampaignID = @CampaignID"
                 Console.WriteLine(strSQL)
                 Dim xcmd As New SqlCommand(strSQL)
@@ -354,7 +354,7 @@ Partial Public Class Main
             Dim strSQL As String
 
             Dim connetionString As String
-            connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connetionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(connetionString)
             SQL = "SELECT * FROM Campaign WHERE Image2_8Available = 'No'"
 
@@ -398,7 +398,7 @@ Partial Public Class Main
                     xImage2_8Available = "Yes"
                 End If
 
-                connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                connetionString = My.Settings.ixsaVexConnectionString
                 strSQL = "UPDATE Campaign SET Image2_8Available = @Available WHERE CampaignID = @CampaignID"
                 Console.WriteLine(strSQL)
                 Dim xcmd As New SqlCommand(strSQL)
@@ -444,7 +444,7 @@ Partial Public Class Main
             Dim strSQL As String
 
             Dim connetionString As String
-            connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connetionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(connetionString)
             SQL = "SELECT * FROM Campaign WHERE Image2_9Available = 'No'"
 
@@ -488,7 +488,7 @@ Partial Public Class Main
                     xImage2_9Available = "Yes"
                 End If
 
-                connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                connetionString = My.Settings.ixsaVexConnectionString
                 strSQL = "UPDATE Campaign SET Image2_9Available = @Available WHERE CampaignID = @CampaignID"
                 Console.WriteLine(strSQL)
                 Dim xcmd As New SqlCommand(strSQL)
@@ -534,7 +534,7 @@ Partial Public Class Main
             Dim strSQL As String
 
             Dim connetionString As String
-            connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connetionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(connetionString)
             SQL = "SELECT * FROM Campaign WHERE Image2_10Available = 'No'"
 
@@ -578,7 +578,7 @@ Partial Public Class Main
                     xImage2_10Available = "Yes"
                 End If
 
-                connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                connetionString = My.Settings.ixsaVexConnectionString
                 strSQL = "UPDATE Campaign SET Image2_10Available = @Available WHERE CampaignID = @CampaignID"
                 Console.WriteLine(strSQL)
                 Dim xcmd As New SqlCommand(strSQL)
@@ -624,7 +624,7 @@ Partial Public Class Main
             Dim strSQL As String
 
             Dim connetionString As String
-            connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            connetionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(connetionString)
             SQL = "SELECT * FROM Campaign WHERE Image3_1Available = 'No'"
 
@@ -668,7 +668,7 @@ Partial Public Class Main
                     xImage3_1Available = "Yes"
                 End If
 
-                connetionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                connetionString = My.Settings.ixsaVexConnectionString
                 strSQL = "UPDATE Campaign SET Image3_1Available = @Available WHERE CampaignID = @CampaignID"
                 Console.WriteLine(strSQL)
                 Dim xcmd As New SqlCommand(strSQL)

@@ -45,7 +45,7 @@ Partial Public Class Main
 
             ' User Instance attaches ixsaVex.mdf from the |DataDirectory| folder to a private
             ' SQL Server Express instance for the current Windows user.
-            cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnnAString = My.Settings.ixsaVexConnectionString
             cnnA = New SqlConnection(cnnAString)
 
             ' Get data
@@ -109,7 +109,7 @@ Partial Public Class Main
                         xImage3_2Available = "Yes"
                     End If
 
-                    cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    cnnAString = My.Settings.ixsaVexConnectionString
                     strSQLA = "UPDATE Campaign SET Image3_2Available = @Available WHERE CampaignID = @CampaignID"
                     Console.WriteLine(strSQLA)
                     cmdA = New SqlCommand(strSQLA)
@@ -173,7 +173,7 @@ Partial Public Class Main
             Dim RecAvail As Boolean
             Dim incRows As Integer
 
-            cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnnAString = My.Settings.ixsaVexConnectionString
             cnnA = New SqlConnection(cnnAString)
 
             ' Get data
@@ -219,7 +219,7 @@ Partial Public Class Main
                         xImage3_3Available = "Yes"
                     End If
 
-                    cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    cnnAString = My.Settings.ixsaVexConnectionString
                     strSQLA = "UPDATE Campaign SET Image3_3Available = @Available WHERE CampaignID = @CampaignID"
                     Console.WriteLine(strSQLA)
                     cmdA = New SqlCommand(strSQLA)
@@ -272,7 +272,7 @@ Partial Public Class Main
             Dim RecAvail As Boolean
             Dim incRows As Integer
 
-            cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnnAString = My.Settings.ixsaVexConnectionString
             cnnA = New SqlConnection(cnnAString)
 
             ' Get data
@@ -314,7 +314,7 @@ Partial Public Class Main
                         xImage3_4Available = "Yes"
                     End If
 
-                    cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    cnnAString = My.Settings.ixsaVexConnectionString
                     strSQLA = "UPDATE Campaign SET Image3_4Available = @Available WHERE CampaignID = @CampaignID"
                     Console.WriteLine(strSQLA)
                     cmdA = New SqlCommand(strSQLA)
@@ -365,7 +365,7 @@ Partial Public Class Main
             Dim RecAvail As Boolean
             Dim incRows As Integer
 
-            cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnnAString = My.Settings.ixsaVexConnectionString
             cnnA = New SqlConnection(cnnAString)
 
             ' Get data
@@ -407,7 +407,7 @@ Partial Public Class Main
                         xImage3_5Available = "Yes"
                     End If
 
-                    cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    cnnAString = My.Settings.ixsaVexConnectionString
                     strSQLA = "UPDATE Campaign SET Image3_5Available = @Available WHERE CampaignID = @CampaignID"
                     Console.WriteLine(strSQLA)
                     cmdA = New SqlCommand(strSQLA)
@@ -458,7 +458,7 @@ Partial Public Class Main
             Dim RecAvail As Boolean
             Dim incRows As Integer
 
-            cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnnAString = My.Settings.ixsaVexConnectionString
             cnnA = New SqlConnection(cnnAString)
 
             ' Get data
@@ -500,7 +500,7 @@ Partial Public Class Main
                         xImage3_6Available = "Yes"
                     End If
 
-                    cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    cnnAString = My.Settings.ixsaVexConnectionString
                     strSQLA = "UPDATE Campaign SET Image3_6Available = @Available WHERE CampaignID = @CampaignID"
                     Console.WriteLine(strSQLA)
                     cmdA = New SqlCommand(strSQLA)
@@ -551,7 +551,7 @@ Partial Public Class Main
             Dim RecAvail As Boolean
             Dim incRows As Integer
 
-            cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnnAString = My.Settings.ixsaVexConnectionString
             cnnA = New SqlConnection(cnnAString)
 
             ' Get data
@@ -593,7 +593,7 @@ Partial Public Class Main
                         xImage3_7Available = "Yes"
                     End If
 
-                    cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    cnnAString = My.Settings.ixsaVexConnectionString
                     strSQLA = "UPDATE Campaign SET Image3_7Available = @Available WHERE CampaignID = @CampaignID"
                     Console.WriteLine(strSQLA)
                     cmdA = New SqlCommand(strSQLA)
@@ -644,7 +644,7 @@ Partial Public Class Main
             Dim RecAvail As Boolean
             Dim incRows As Integer
 
-            cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            cnnAString = My.Settings.ixsaVexConnectionString
             cnnA = New SqlConnection(cnnAString)
 
             ' Get data
@@ -686,7 +686,7 @@ Partial Public Class Main
                         xImage3_8Available = "Yes"
                     End If
 
-                    cnnAString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    cnnAString = My.Settings.ixsaVexConnectionString
                     strSQLA = "UPDATE Campaign SET Image3_8Available = @Available WHERE CampaignID = @CampaignID"
                     Console.WriteLine(strSQLA)
                     cmdA = New SqlCommand(strSQLA)

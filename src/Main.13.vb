@@ -26,7 +26,7 @@ Partial Public Class Main
         Try
             Dim myCon As SqlConnection
             Dim myConnectionString As String
-            myConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            myConnectionString = My.Settings.ixsaVexConnectionString
             myCon = New SqlConnection(myConnectionString)
 
             Dim myCmd As SqlCommand
@@ -102,9 +102,9 @@ Partial Public Class Main
                             If xAdType3 = "Template" And xAdOnLocalDrive3 = "No" Or xAdType3 = "News" And xAdOnLocalDrive3 = "No" Or xAdType3 = "Weather" And xAdOnLocalDrive3 = "No" Or xAdType3 = "Horoscope" And xAdOnLocalDrive3 = "No" Then
                                 FileToGet = "Flash/" + xAdFileName3
                             End If
-                            Ftp1.Server = "ftp://ftp.adserver.example"
-                            Ftp1.Username = "YOUR_FTP_USER"
-                            Ftp1.Password = "YOUR_FTP_PASSWORD"
+                            Ftp1.Server = My.Settings.FtpServer
+                            Ftp1.Username = My.Settings.FtpUser
+                            Ftp1.Password = My.Settings.FtpPassword
 
                             Console.WriteLine("Attempting to get file " + FileToGet)
 
@@ -125,7 +125,7 @@ Partial Public Class Main
                                 xValue = "Done: " + xAdFileName3
                                 UpdateStatusLog(xFunctionName, xValue)
 
-                                myConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                                myConnectionString = My.Settings.ixsaVexConnectionString
 
                                 sqlTemp = "UPDATE Campaign SET AdOnLocalDrive3 = @AdOnLocalDrive3 WHERE CampaignID = @CampaignID"
                                 Console.WriteLine(sqlTemp)
@@ -167,9 +167,9 @@ Partial Public Class Main
                                 ' fetched again under its own name.
                                 NewString = Replace(NewString, "P.swf", "H.swf")
                                 FileToGet = "Flash/" + NewString
-                                Ftp1.Server = "ftp://ftp.adserver.example"
-                                Ftp1.Username = "YOUR_FTP_USER"
-                                Ftp1.Password = "YOUR_FTP_PASSWORD"
+                                Ftp1.Server = My.Settings.FtpServer
+                                Ftp1.Username = My.Settings.FtpUser
+                                Ftp1.Password = My.Settings.FtpPassword
 
                                 Console.WriteLine("Attempting to get file " + FileToGet)
 
@@ -189,9 +189,9 @@ Partial Public Class Main
                                 NewString1 = xAdFileName3
                                 NewString1 = Replace(NewString1, "P.swf", "V.swf")
                                 FileToGet = "Flash/" + NewString1
-                                Ftp1.Server = "ftp://ftp.adserver.example"
-                                Ftp1.Username = "YOUR_FTP_USER"
-                                Ftp1.Password = "YOUR_FTP_PASSWORD"
+                                Ftp1.Server = My.Settings.FtpServer
+                                Ftp1.Username = My.Settings.FtpUser
+                                Ftp1.Password = My.Settings.FtpPassword
 
                                 Console.WriteLine("Attempting to get file " + FileToGet)
 
@@ -210,9 +210,9 @@ Partial Public Class Main
                                 ' This fixed file is shared by all Horoscope campaigns and is
                                 ' fetched once for every Horoscope row, with no flag of its own.
                                 FileToGet = "Flash/12_Product_1001_Astrology_Purple_FU.swf"
-                                Ftp1.Server = "ftp://ftp.adserver.example"
-                                Ftp1.Username = "YOUR_FTP_USER"
-                                Ftp1.Password = "YOUR_FTP_PASSWORD"
+                                Ftp1.Server = My.Settings.FtpServer
+                                Ftp1.Username = My.Settings.FtpUser
+                                Ftp1.Password = My.Settings.FtpPassword
 
                                 Console.WriteLine("Attempting to get file " + FileToGet)
 
@@ -267,7 +267,7 @@ Partial Public Class Main
         Try
             Dim myCon As SqlConnection
             Dim myConnectionString As String
-            myConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            myConnectionString = My.Settings.ixsaVexConnectionString
             myCon = New SqlConnection(myConnectionString)
 
             Dim myCmd As SqlCommand
@@ -322,9 +322,9 @@ Partial Public Class Main
                             If xAdType4 = "Template" And xAdOnLocalDrive4 = "No" Or xAdType4 = "News" And xAdOnLocalDrive4 = "No" Or xAdType4 = "Weather" And xAdOnLocalDrive4 = "No" Or xAdType4 = "Horoscope" And xAdOnLocalDrive4 = "No" Then
                                 FileToGet = "Flash/" + xAdFileName4
                             End If
-                            Ftp1.Server = "ftp://ftp.adserver.example"
-                            Ftp1.Username = "YOUR_FTP_USER"
-                            Ftp1.Password = "YOUR_FTP_PASSWORD"
+                            Ftp1.Server = My.Settings.FtpServer
+                            Ftp1.Username = My.Settings.FtpUser
+                            Ftp1.Password = My.Settings.FtpPassword
 
                             Console.WriteLine("Attempting to get file " + FileToGet)
 
@@ -337,7 +337,7 @@ Partial Public Class Main
                                 xValue = "Done: " + xAdFileName4
                                 UpdateStatusLog(xFunctionName, xValue)
 
-                                myConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                                myConnectionString = My.Settings.ixsaVexConnectionString
 
                                 sqlTemp = "UPDATE Campaign SET AdOnLocalDrive4 = @AdOnLocalDrive4 WHERE CampaignID = @CampaignID"
                                 Console.WriteLine(sqlTemp)
@@ -369,9 +369,9 @@ Partial Public Class Main
                                 NewString = xAdFileName4
                                 NewString = Replace(NewString, "P.swf", "H.swf")
                                 FileToGet = "Flash/" + NewString
-                                Ftp1.Server = "ftp://ftp.adserver.example"
-                                Ftp1.Username = "YOUR_FTP_USER"
-                                Ftp1.Password = "YOUR_FTP_PASSWORD"
+                                Ftp1.Server = My.Settings.FtpServer
+                                Ftp1.Username = My.Settings.FtpUser
+                                Ftp1.Password = My.Settings.FtpPassword
 
                                 Console.WriteLine("Attempting to get file " + FileToGet)
 
@@ -391,9 +391,9 @@ Partial Public Class Main
                                 NewString1 = xAdFileName4
                                 NewString1 = Replace(NewString1, "P.swf", "V.swf")
                                 FileToGet = "Flash/" + NewString1
-                                Ftp1.Server = "ftp://ftp.adserver.example"
-                                Ftp1.Username = "YOUR_FTP_USER"
-                                Ftp1.Password = "YOUR_FTP_PASSWORD"
+                                Ftp1.Server = My.Settings.FtpServer
+                                Ftp1.Username = My.Settings.FtpUser
+                                Ftp1.Password = My.Settings.FtpPassword
 
                                 Console.WriteLine("Attempting to get file " + FileToGet)
 
@@ -410,9 +410,9 @@ Partial Public Class Main
                             End If
                             If xAdType4 = "Horoscope" Then
                                 FileToGet = "Flash/12_Product_1001_Astrology_Purple_FU.swf"
-                                Ftp1.Server = "ftp://ftp.adserver.example"
-                                Ftp1.Username = "YOUR_FTP_USER"
-                                Ftp1.Password = "YOUR_FTP_PASSWORD"
+                                Ftp1.Server = My.Settings.FtpServer
+                                Ftp1.Username = My.Settings.FtpUser
+                                Ftp1.Password = My.Settings.FtpPassword
 
                                 Console.WriteLine("Attempting to get file " + FileToGet)
 
@@ -463,7 +463,7 @@ Partial Public Class Main
         Try
             Dim myCon As SqlConnection
             Dim myConnectionString As String
-            myConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            myConnectionString = My.Settings.ixsaVexConnectionString
             myCon = New SqlConnection(myConnectionString)
 
             Dim myCmd As SqlCommand
@@ -520,9 +520,9 @@ Partial Public Class Main
                         ' stays 'No'.
                         If Len(xLogo) > 4 Then
                             FileToGet = "Logos/" + xLogo
-                            Ftp1.Server = "ftp://ftp.adserver.example"
-                            Ftp1.Username = "YOUR_FTP_USER"
-                            Ftp1.Password = "YOUR_FTP_PASSWORD"
+                            Ftp1.Server = My.Settings.FtpServer
+                            Ftp1.Username = My.Settings.FtpUser
+                            Ftp1.Password = My.Settings.FtpPassword
 
                             Console.WriteLine("Attempting to get file " + FileToGet)
 
@@ -538,7 +538,7 @@ Partial Public Class Main
                                 xValue = "Done: " + xLogo
                                 UpdateStatusLog(xFunctionName, xValue)
 
-                                myConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                                myConnectionString = My.Settings.ixsaVexConnectionString
 
                                 sqlTemp = "UPDATE Campaign SET LogoAvailable = @LogoAvailable WHERE CampaignID = @CampaignID"
                                 Console.WriteLine(sqlTemp)

@@ -45,8 +45,7 @@ Partial Public Class Main
             Dim DataSet As DataSet
             Dim SQL As String
 
-            ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;User Instance=True"
+            ConnectionString = My.Settings.ixsaVexConnectionString
             Connection = New SqlConnection(ConnectionString)
             ' The SELECT excludes rows where Audio4Available is NULL, so every row read below
             ' starts as 'No'.
@@ -92,9 +91,9 @@ IncRowsLabel:
                     ' a NULL Audio4. Such rows keep 'No' and are read again on every call.
                     If Len(xAudio4) > 4 Then
                         FileToGet = "Audio/" & xAudio4
-                        Ftp1.Server = "ftp://ftp.example"
-                        Ftp1.Username = "ftpuser"
-                        Ftp1.Password = "<ftp-password>"
+                        Ftp1.Server = My.Settings.AudioFtpServer
+                        Ftp1.Username = My.Settings.AudioFtpUser
+                        Ftp1.Password = My.Settings.AudioFtpPassword
                         System.Console.WriteLine("Attempting to get file " & FileToGet)
                         Try
                             ' The remote path is "Audio/<name>", and the file is saved under
@@ -106,8 +105,7 @@ IncRowsLabel:
                             xValue = "Done: " & xAudio4
                             UpdateStatusLog(xFunctionName, xValue)
 
-                            ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                           "Integrated Security=True;User Instance=True"
+                            ConnectionString = My.Settings.ixsaVexConnectionString
                             Dim SQLUpdate1 As String = "UPDATE Campaign SET Audio4Available = @Audio4Available WHERE CampaignID = @CampaignID"
                             Dim cmd1 As System.Data.SqlClient.SqlCommand
                             Console.WriteLine(SQLUpdate1)
@@ -173,8 +171,7 @@ IncRowsLabel:
             Dim DataSet As DataSet
             Dim SQL As String
 
-            ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-            "Integrated Security=True;User Instance=True"
+            ConnectionString = My.Settings.ixsaVexConnectionString
             Connection = New SqlConnection(ConnectionString)
             ' Every asset flag must be 'Yes', and ReadyForDisplay must still be 0. Once a campaign
             ' is set to 1, it drops out of this query.
@@ -211,8 +208,7 @@ IncRowsLabel:
                 MainRun = True
 
                 'Update Campaign table to ReadyForDisplay
-                ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-               "Integrated Security=True;User Instance=True"
+                ConnectionString = My.Settings.ixsaVexConnectionString
                 ' Campaign is updated before AdSpread, and the two updates are separate commands.
                 ' If the AdSpread update throws, the campaign already holds 1 and is not selected
                 ' again.
@@ -273,8 +269,7 @@ IncRowsLabel:
     ''' </summary>
     Private Sub SetStandaloneReadyForDisplay()
         'TO BE CALLED ON A TIMER
-        Dim ConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-          "Integrated Security=True;User Instance=True"
+        Dim ConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim Connection As New SqlConnection(ConnectionString)
         Try
 
@@ -340,8 +335,7 @@ IncRowsLabel:
             Dim DataSet As DataSet
             Dim SQL As String
 
-            ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-              "Integrated Security=True;User Instance=True"
+            ConnectionString = My.Settings.ixsaVexConnectionString
             Connection = New SqlConnection(ConnectionString)
             ' The new batch number is the UpdateRef of the row with the highest MessageID plus
             ' one. For example, 7 gives 8, and an empty table gives 1.
@@ -383,8 +377,7 @@ IncRowsLabel:
             Dim MaxRows As Integer
 
             'Get information to check for custom message
-            ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-              "Integrated Security=True;User Instance=True"
+            ConnectionString = My.Settings.ixsaVexConnectionString
             Connection = New SqlConnection(ConnectionString)
             ' Only locations whose LocUniqueID has at least 10 characters are read. SQL Server's
             ' LEN returns NULL for a NULL value, so those rows are excluded as well.
@@ -441,8 +434,7 @@ IncRowsLabel:
         Try
             'Remove old custom messages
             Dim ConnectionString As String
-            ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                 "Integrated Security=True;User Instance=True"
+            ConnectionString = My.Settings.ixsaVexConnectionString
             Dim Connection As New SqlConnection(ConnectionString)
 
             ' With a previous batch of 7 and a new batch of 8, every row still marked 7 is deleted
@@ -481,22 +473,19 @@ IncRowsLabel:
 
             ' Set on every call before Open, since the end of the fetch below closes and disposes
             ' this shared connection.
-            condbixsaVex.ConnectionString = "Provider=sqloledb;" & _
-                "Data Source=db.example,1500\AdService;Network Library=DBMSSOCN;" & _
-                "Initial Catalog=ixsaVexService;User ID=serviceclient;Password=<password>;"
+            condbixsaVex.ConnectionString = My.Settings.CustomMessageServiceConnectionString
 
             'Open Connection and Retrieve Data.
             condbixsaVex.Open()
 
-            ' OLE DB binds ? placeholders by position, not by name. Host must stay the first
-            ' parameter added and LocUniqueID the second.
-            SQL = "SELECT * FROM CustomMessage WHERE Host = ? AND LocUniqueID = ? AND Active = 1"
+            ' SqlClient binds by name: each AddWithValue name must match its marker in the query.
+            SQL = "SELECT * FROM CustomMessage WHERE Host = @Host AND LocUniqueID = @LocUniqueID AND Active = 1"
 
             Console.WriteLine(SQL)
-            dadbixsaVex = New OleDbDataAdapter(SQL, condbixsaVex)
+            dadbixsaVex = New SqlDataAdapter(SQL, condbixsaVex)
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@Host", xHost)
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@LocUniqueID", xLocUniqueID)
-            cbdbixsaVex = New OleDbCommandBuilder(dadbixsaVex)
+            cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
 
             dadbixsaVex.Fill(dtCustomMessageDetails)
             condbixsaVex.Close()
@@ -509,8 +498,7 @@ IncRowsLabel:
             If MaxRows = 0 Then
                 Try
                     Dim ConnectionString As String
-                    ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                    "Integrated Security=True;User Instance=True"
+                    ConnectionString = My.Settings.ixsaVexConnectionString
                     Dim Connection As New SqlConnection(ConnectionString)
 
                     Dim SQLUpdate1 As String = "Delete FROM CustomMessage WHERE LocationID = @LocationID AND LocUniqueID = @LocUniqueID"
@@ -564,8 +552,7 @@ IncRowsLabel:
                 End If
 
                 Dim ConnectionString As String
-                ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-                "Integrated Security=True;User Instance=True"
+                ConnectionString = My.Settings.ixsaVexConnectionString
                 Dim Connection As New SqlConnection(ConnectionString)
 
                 ' Each row is stored with the current batch number, so the final delete in
@@ -636,8 +623,7 @@ IncRowsLabel:
             Dim DataSet As DataSet
             Dim SQL As String
 
-            ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-              "Integrated Security=True;User Instance=True"
+            ConnectionString = My.Settings.ixsaVexConnectionString
             Connection = New SqlConnection(ConnectionString)
             ' The next batch number is the UpdateRef of the newest NewsChannel row plus one. For
             ' example, 4 gives 5.
@@ -684,8 +670,7 @@ IncRowsLabel:
             Dim MaxRows As Integer
 
             'Get location information to check for news feeds
-            ConnectionString = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" & _
-              "Integrated Security=True;User Instance=True"
+            ConnectionString = My.Settings.ixsaVexConnectionString
             Connection = New SqlConnection(ConnectionString)
             SQL = "SELECT LocationID, LocUniqueID, Host FROM Location WHERE Len(LocUniqueID) > 9"
             DataAdapter = New SqlDataAdapter(SQL, Connection)

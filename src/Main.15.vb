@@ -32,17 +32,17 @@ Partial Public Class Main
             Dim xURL As String
             Dim xLastUpdated As Date
             Dim xNewsFolderID As Integer
-            condbixsaVex.ConnectionString = "Provider=sqloledb;Data Source=dbserver.example,1500\DPService;Network Library=DBMSSOCN;Initial Catalog=ixsaVexService;User ID=YOUR_USER_ID;Password=YOUR_PASSWORD;"
+            condbixsaVex.ConnectionString = My.Settings.RSSFeedServiceConnectionString
             condbixsaVex.Open()
 
             Dim xSQLStmt As String
-            xSQLStmt = "SELECT * FROM RSSFeed WHERE Host = ? AND LocUniqueID = ? AND Active = 1"
+            xSQLStmt = "SELECT * FROM RSSFeed WHERE Host = @Host AND LocUniqueID = @LocUniqueID AND Active = 1"
             Console.WriteLine(xSQLStmt)
 
-            dadbixsaVex = New OleDbDataAdapter(xSQLStmt, condbixsaVex)
+            dadbixsaVex = New SqlDataAdapter(xSQLStmt, condbixsaVex)
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@Host", If(xHost, ""))
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@LocUniqueID", If(xLocUniqueID, ""))
-            cbdbixsaVex = New OleDbCommandBuilder(dadbixsaVex)
+            cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
 
             dadbixsaVex.Fill(dtRSSFeedDetails)
             condbixsaVex.Close()
@@ -54,7 +54,7 @@ Partial Public Class Main
             If MaxRows = 0 Then
                 'exit the procedure.
                 Try
-                    Dim connectionString1 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    Dim connectionString1 As String = My.Settings.ixsaVexConnectionString
 
                     Dim connection1 As SqlConnection = New SqlConnection(connectionString1)
 
@@ -70,7 +70,7 @@ Partial Public Class Main
                     command.Connection.Close()
                     connection1.Close()
 
-                    Dim connectionString2 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    Dim connectionString2 As String = My.Settings.ixsaVexConnectionString
                     Dim connection2 As SqlConnection = New SqlConnection(connectionString2)
 
                     'Delete all news items
@@ -85,7 +85,7 @@ Partial Public Class Main
                     command2.Connection.Close()
                     connection2.Close()
 
-                    Dim connectionString3 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    Dim connectionString3 As String = My.Settings.ixsaVexConnectionString
                     Dim connection3 As SqlConnection = New SqlConnection(connectionString3)
                     'Delete All RSS Feeds from BannerFeed
                     Dim xSQLStmt5 As String
@@ -162,7 +162,7 @@ Partial Public Class Main
                     End If
 
                     Try
-                        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                        Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
                         Dim connection As SqlConnection = New SqlConnection(connectionString)
 
@@ -193,7 +193,7 @@ Partial Public Class Main
 
                     'Delete previous details from BannerFeed
                     Try
-                        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                        Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
                         Dim connection As SqlConnection = New SqlConnection(connectionString)
 
@@ -217,7 +217,7 @@ Partial Public Class Main
 
                     'Insert BannerFeed Information
                     Try
-                        Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                        Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
                         Dim connection As SqlConnection = New SqlConnection(connectionString)
 
@@ -261,7 +261,7 @@ Partial Public Class Main
 
             'Clean up NewsChannel and only keep the latest XRef.
             Try
-                Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
                 Dim connection As SqlConnection = New SqlConnection(connectionString)
 
@@ -323,7 +323,7 @@ Partial Public Class Main
         End If
 
         Try
-            Dim connectionString1 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connectionString1 As String = My.Settings.ixsaVexConnectionString
 
             Dim connection1 As SqlConnection = New SqlConnection(connectionString1)
 
@@ -440,7 +440,7 @@ Partial Public Class Main
         xIsActive = False
 
         Try
-            Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
             Dim connection As SqlConnection = New SqlConnection(connectionString)
             Dim SQLStmt As String

@@ -252,14 +252,22 @@ Partial Public Class Main
         Check_Get_Weather_Data()
         Check_Get_Horoscope_Data()
     End Sub
+    Private Sub Get_News_Weather_Horoscope_Deferred()
+        System.Threading.Thread.Sleep(300000)
+        xUpdateInProgress = False
+        Get_News_Weather_Horoscope()
+    End Sub
     Private Sub WeatherNewsHoroTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeatherNewsHoroTimer.Tick
         If xUpdateInProgress = True Then
             xFunctionName = "Update In Progress"
             xValue = "News, Weather, Horoscope update deferred"
             UpdateStatusLog(xFunctionName, xValue)
-            ' 300000 ms is five minutes. The wait happens once; afterwards the flag is cleared and
-            ' the fetch starts whether or not the update has finished.
-            System.Threading.Thread.Sleep(300000)
+            ' 300000 ms is five minutes. The wait happens once, on its own thread so the window
+            ' stays responsive; afterwards the flag is cleared and the fetch starts whether or not
+            ' the update has finished.
+            Dim WaitThread As New System.Threading.Thread(AddressOf Get_News_Weather_Horoscope_Deferred)
+            WaitThread.Start()
+            Exit Sub
         End If
         xUpdateInProgress = False
         ' News, weather and horoscope are fetched one after another on a new background thread,

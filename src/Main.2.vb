@@ -274,7 +274,7 @@ Partial Public Class Main
             Dim MyConnectionString7 As String
             ' AttachDbFilename with |DataDirectory| attaches ixsaVex.mdf from the application's
             ' data directory to a per-user SQL Server Express instance.
-            MyConnectionString7 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            MyConnectionString7 = My.Settings.ixsaVexConnectionString
             myConnection7 = New System.Data.SqlClient.SqlConnection(MyConnectionString7)
 
             mySQL7 = "INSERT INTO Logs (LogDate, LogTime, FunctionName, Value) VALUES(@LogDate, @LogTime, @FunctionName, @Value)"
@@ -322,7 +322,7 @@ Partial Public Class Main
             Dim myCommand7 As System.Data.SqlClient.SqlCommand
             Dim mySQL7 As String
             Dim MyConnectionString7 As String
-            MyConnectionString7 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            MyConnectionString7 = My.Settings.ixsaVexConnectionString
             myConnection7 = New System.Data.SqlClient.SqlConnection(MyConnectionString7)
 
             mySQL7 = "INSERT INTO Logs (LogDate, LogTime, FunctionName, Value) VALUES(@LogDate, @LogTime, @FunctionName, @Value)"

@@ -526,7 +526,7 @@ Partial Public Class Main
 
 
         If xDayOfWeek = "Thursday" Then
-            xTimeSlot = "Th0030_0100"
+            xTimeSlot = "Th0000_0030"
         End If
         If xCurrHour = 0 And xCurrMin > 30 And xDayOfWeek = "Thursday" Then
             xTimeSlot = "Th0030_0100"
@@ -1129,7 +1129,7 @@ Partial Public Class Main
             ' At run time |DataDirectory| is replaced with the application's data directory. User
             ' Instance=True attaches the .mdf to a per-user SQL Express instance, and Integrated
             ' Security signs in with the current Windows account.
-            Dim strConn As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim strConn As String = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(strConn)
 
             Dim da As SqlDataAdapter

@@ -16,14 +16,6 @@ Partial Public Class Main
 
 
         Dim xShowTime As Boolean = False
-        Dim xRebootTime As Integer = 0
-        Dim xRebootSu As Boolean = False
-        Dim xRebootMo As Boolean = False
-        Dim xRebootFr As Boolean = False
-        Dim xRebootTu As Boolean = False
-        Dim xRebootTh As Boolean = False
-        Dim xRebootWe As Boolean = False
-        Dim xRebootSa As Boolean = False
 
         ' Only IDs of 11 to 14 characters inclusive go on. A 10-character ID returns at once, and
         ' so does Nothing, because Len(Nothing) is 0. This exit happens before the status label
@@ -36,9 +28,8 @@ Partial Public Class Main
         ' The label is set before any server work and is not reset anywhere in this method.
         StatusLabel.Text = "Updating Screen Information"
         Try
-            ' Network Library=DBMSSOCN selects TCP/IP. The number after the comma in Data Source
-            ' is the TCP port, and the part after the backslash names the SQL Server instance.
-            condbixsaVex.ConnectionString = "Provider=sqloledb;Data Source=db.example,1500\DPService;Network Library=DBMSSOCN;Initial Catalog=ixsaVexService;User ID=ixsaVexClient;Password=YOUR_PASSWORD;"
+            ' The central server's connection string is the RemoteServiceConnectionString setting.
+            condbixsaVex.ConnectionString = My.Settings.RemoteServiceConnectionString
             ' This Open runs inside the outer Try, so an unreachable server ends in the outer
             ' catch. That catch writes an "Error: ...-All" entry and skips the local save.
             condbixsaVex.Open()
@@ -48,18 +39,17 @@ Partial Public Class Main
             ' nothing matches, the method returns quietly further down.
             Dim Qstr As String = "SELECT * " & _
                                 "FROM Location " & _
-                                "WHERE LocUniqueID = ? AND isActive = 1 AND AccountType <> 'N'"
+                                "WHERE LocUniqueID = @LocUniqueID AND isActive = 1 AND AccountType <> 'N'"
 
-            ' This prints the SQL text with its '?' placeholder, not the ID being searched for.
+            ' This prints the SQL text with its @LocUniqueID marker, not the ID being searched for.
             Console.WriteLine(Qstr)
 
             ' The connection, adapter and command builder are class fields and are replaced on
             ' every call.
-            dadbixsaVex = New OleDbDataAdapter(Qstr, condbixsaVex)
-            ' OLE DB binds '?' placeholders by position, so the name "@LocUniqueID" is ignored. If
-            ' you add another '?' to the query, its parameter must be added in the same order.
+            dadbixsaVex = New SqlDataAdapter(Qstr, condbixsaVex)
+            ' SqlClient binds by name: "@LocUniqueID" must match the marker in the query text.
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@LocUniqueID", xLocUniqueID)
-            cbdbixsaVex = New OleDbCommandBuilder(dadbixsaVex)
+            cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
             ' Fill adds to whatever dtLocationDetails already holds. Only the Finally block in the
             ' local-save section empties it. Every read below uses Rows(0), so that row must be
             ' the one fetched by this call.
@@ -2525,7 +2515,7 @@ Partial Public Class Main
                 ' runs under the current Windows account. |DataDirectory| resolves to the
                 ' application's data directory, which for a Windows Forms program is its base
                 ' folder unless the AppDomain sets it otherwise.
-                ConnStr1 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                ConnStr1 = My.Settings.ixsaVexConnectionString
                 Conn1 = New SqlConnection(ConnStr1)
                 ' Open is outside the inner Try. If it fails, the catch below logs
                 ' "Get_LocationDetails_Data-1", and Conn1 is not closed by the inner Finally.

@@ -34,7 +34,7 @@ Partial Public Class Main
             ' User Instance=True runs the database under a per-user SQL Server Express instance.
             ' The same string appears four times in this method, and all four must name the same
             ' file.
-            tempConn = New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+            tempConn = New SqlConnection(My.Settings.ixsaVexConnectionString)
             ' Ordering is by CampaignID, not by UpdateRef. The base is therefore the UpdateRef of
             ' the row with the highest CampaignID, which need not be the highest UpdateRef in the
             ' table. The CampaignID values here are the server's, passed in as @CampaignID further
@@ -77,7 +77,7 @@ Partial Public Class Main
         Try
             Dim tempConnLocation As SqlConnection
 
-            tempConnLocation = New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+            tempConnLocation = New SqlConnection(My.Settings.ixsaVexConnectionString)
             ' The terminal's identity comes only from the Location row with LocationID 1. No other
             ' Location row is read.
             Dim daLocationHost As New SqlDataAdapter("SELECT LocUniqueID, Host FROM Location WHERE LocationID = '1'", tempConnLocation)
@@ -138,11 +138,7 @@ Partial Public Class Main
             ' This connection field is closed and disposed after the fill below, so its connection
             ' string is set again on every call before Open. The number after the comma in Data
             ' Source is the TCP port.
-            condbixsaVex.ConnectionString = "Provider=sqloledb;" & _
-            "Data Source=db.example,1500\DPService;" & _
-            "Network Library=DBMSSOCN;" & _
-            "Initial Catalog=ixsaVexService;" & _
-            "User ID=<user-id>;Password=<password>;"
+            condbixsaVex.ConnectionString = My.Settings.RemoteServiceConnectionString
 
             condbixsaVex.Open()
 
@@ -152,18 +148,16 @@ Partial Public Class Main
             ' fetched: "a.gif" (5) passes, "x.js" (4) does not. SELECT * means every column name
             ' read in the loop must exist on the server's Campaign table. A missing one throws on
             ' the first row, before any row is inserted.
-            SQL = "SELECT * FROM Campaign WHERE Advertiser = ? AND Status = 'Active' AND Len(AdFileName) > 4"
-            ' Prints the query with its ? placeholder. The bound Host value does not appear in
+            SQL = "SELECT * FROM Campaign WHERE Advertiser = @Advertiser AND Status = 'Active' AND Len(AdFileName) > 4"
+            ' Prints the query with its @Advertiser marker. The bound Host value does not appear in
             ' this output.
             Console.WriteLine(SQL)
-            dadbixsaVex = New OleDb.OleDbDataAdapter(SQL, condbixsaVex)
-            ' OLE DB binds parameters by position, not by name. This value fills the single ? in
-            ' the query, and the name given here is not matched against anything. A second ? added
-            ' to the query needs a second parameter, added in the same order. When xHost is
+            dadbixsaVex = New SqlClient.SqlDataAdapter(SQL, condbixsaVex)
+            ' SqlClient binds by name: "@Advertiser" must match the marker in the query. When xHost is
             ' Nothing, an empty string is bound, which matches only campaigns whose Advertiser is
             ' itself an empty string.
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@Advertiser", If(xHost, String.Empty))
-            cbdbixsaVex = New OleDb.OleDbCommandBuilder(dadbixsaVex)
+            cbdbixsaVex = New SqlClient.SqlCommandBuilder(dadbixsaVex)
 
             ' Fill adds to whatever rows dtCampaignDetails already holds, and MaxRows below counts
             ' them all. The Clear near the end of the method is what keeps the next call's count
@@ -188,7 +182,7 @@ Partial Public Class Main
                 ' characters.
                 Try
                     Dim tempConn As SqlConnection
-                    tempConn = New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+                    tempConn = New SqlConnection(My.Settings.ixsaVexConnectionString)
                     ' Removes every local campaign, not only this venue's. The first block of the
                     ' next call then finds no rows and starts numbering again at UpdateRef 1.
                     Dim strQuery As String = "Delete FROM Campaign"
@@ -2341,7 +2335,7 @@ Partial Public Class Main
                         ' failure inside the Try loses only this row. This string must match the
                         ' other three local connection strings in this method, which all attach
                         ' the same ixsaVex.mdf.
-                        tempConn = New SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+                        tempConn = New SqlConnection(My.Settings.ixsaVexConnectionString)
                         tempConn.Open()
 
                         Try

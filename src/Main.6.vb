@@ -38,7 +38,7 @@ Partial Public Class Main
 
         'SQL Commands - Get Latest UpdateRef
         Try
-            Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connectionString As String = My.Settings.ixsaVexConnectionString
             Dim myConnection As New SqlConnection(connectionString)
 
             'Get All Data
@@ -71,7 +71,7 @@ Partial Public Class Main
         End Try
 
         Try
-            Dim connectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim connectionString As String = My.Settings.ixsaVexConnectionString
             Dim myConnection As New SqlConnection(connectionString)
 
             'Get All Locations

@@ -89,20 +89,19 @@ Partial Public Class Main
             Dim sqlconnectionstring2 As String
             Dim sqlconnection2 As SqlConnection
 
-            ' sqloledb with Network Library=DBMSSOCN connects to the central server over TCP/IP.
-            condbixsaVex.ConnectionString = "Provider=sqloledb;Data Source=db.example,1500\DPService;Network Library=DBMSSOCN;Initial Catalog=ixsaVexService;User ID=<db-user>;Password=<db-password>;"
+            ' The central server's connection string is the RemoteServiceConnectionString setting.
+            condbixsaVex.ConnectionString = My.Settings.RemoteServiceConnectionString
             condbixsaVex.Open()
 
-            ' OleDb uses positional "?" markers. The name given in AddWithValue is ignored, so
-            ' parameters bind purely by the order they are added.
-            xSQL = "SELECT * FROM AdSpread WHERE LocUniqueID = ? AND Status = 'Running'"
+            ' SqlClient binds by name: the AddWithValue name must match the marker in the query.
+            xSQL = "SELECT * FROM AdSpread WHERE LocUniqueID = @LocUniqueID AND Status = 'Running'"
             Console.WriteLine(xSQL)
 
-            dadbixsaVex = New OleDbDataAdapter(xSQL, condbixsaVex)
+            dadbixsaVex = New SqlDataAdapter(xSQL, condbixsaVex)
             ' A Nothing location ID is sent as an empty string, so the parameter always carries a
             ' value when the query runs.
-            dadbixsaVex.SelectCommand.Parameters.AddWithValue("?", If(xLocUniqueID, ""))
-            cbdbixsaVex = New OleDbCommandBuilder(dadbixsaVex)
+            dadbixsaVex.SelectCommand.Parameters.AddWithValue("@LocUniqueID", If(xLocUniqueID, ""))
+            cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
             ' Fill adds rows to whatever the table already holds. It is cleared only after a full
             ' copy completes, so MaxRows counts every row present at this point.
             dadbixsaVex.Fill(dtAdSpreadDetails)
@@ -121,7 +120,7 @@ Partial Public Class Main
 
                 Try
                     'Delete AdSpread Table for DBNULL
-                    Dim sqlconnectionstring3 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    Dim sqlconnectionstring3 As String = My.Settings.ixsaVexConnectionString
                     Dim sqlconnection3 As New SqlConnection(sqlconnectionstring3)
                     Dim sqlcommand3 As SqlCommand
 
@@ -485,7 +484,7 @@ Partial Public Class Main
                     End If
 
                     'SQL
-                    sqlconnectionstring2 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    sqlconnectionstring2 = My.Settings.ixsaVexConnectionString
                     sqlconnection2 = New SqlConnection(sqlconnectionstring2)
                     ' The open is outside the inner Try. A failure to open the local database is
                     ' caught by the outer handler, logged as Get_ASDetails_Data-2, and stops all

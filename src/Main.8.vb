@@ -42,10 +42,8 @@ Partial Public Class Main
             ' round trip. Nothing in this method changes it back, on success or on failure.
             StatusLabel.Text = "Updating LIVE Weather"
 
-            ' The connection uses the sqloledb OLE DB provider, which is why the query below uses
-            ' a positional "?" marker instead of a named parameter. Network Library=DBMSSOCN
-            ' selects the TCP/IP network library.
-            Dim DSN As String = "Provider=sqloledb;Data Source=sql.example,1500\WeatherService;Network Library=DBMSSOCN;Initial Catalog=ixsaVexService;User ID=YOUR_USER_ID;Password=YOUR_PASSWORD;" 'Connection Information
+            ' The weather server's connection string is the WeatherServiceConnectionString setting.
+            Dim DSN As String = My.Settings.WeatherServiceConnectionString 'Connection Information
             condbixsaVex.ConnectionString = DSN
             ' The connection is opened explicitly so it stays open across the adapter setup and
             ' the Fill. It is closed again before the loop, so it is never held during the per-row
@@ -53,19 +51,17 @@ Partial Public Class Main
             condbixsaVex.Open()
 
             'Pull Table Info
-            Dim sql As String = "SELECT * FROM WeatherData WHERE Zip = ?"
+            Dim sql As String = "SELECT * FROM WeatherData WHERE Zip = @Zip"
             ' Only the query text reaches the console. The zip value travels as a parameter and
             ' does not appear in this output.
             Console.WriteLine(sql)
-            dadbixsaVex = New OleDbDataAdapter(sql, condbixsaVex) 'Pull SQL
-            ' OLE DB binds parameters by position, not by name. "@Zip" is only a label, and this
-            ' one value fills the single "?" in the query text. Adding a second "?" means adding
-            ' parameters in the same order as the markers. If(xWeatherZipCode, "") turns Nothing
+            dadbixsaVex = New SqlDataAdapter(sql, condbixsaVex) 'Pull SQL
+            ' SqlClient binds by name: "@Zip" must match the marker in the query. If(xWeatherZipCode, "") turns Nothing
             ' into an empty string, so the parameter always carries a value. A missing zip then
             ' matches only remote rows whose Zip is the empty string, and never rows whose Zip is
             ' NULL.
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@Zip", If(xWeatherZipCode, ""))
-            cbdbixsaVex = New OleDbCommandBuilder(dadbixsaVex) 'Commandbuilder
+            cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex) 'Commandbuilder
             ' Fill appends to whatever dtWeatherDataDetails already holds, which is why the table
             ' is cleared after the loop. Every column name read in the loop must exist in this
             ' result. A missing column makes the row indexer throw. The outer handler catches
@@ -2024,7 +2020,7 @@ Partial Public Class Main
                     ' attaches ixsaVex.mdf from |DataDirectory|, a path ADO.NET resolves from the
                     ' application's DataDirectory setting. The same string appears again in both
                     ' write branches, and all three copies must change together.
-                    Dim mySqlConnectionString1 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    Dim mySqlConnectionString1 As String = My.Settings.ixsaVexConnectionString
                     Dim cncheckZip As New SqlConnection(mySqlConnectionString1)
                     Try
                         ' TOP 1 limits the result to a single row. recsCheckZip is therefore only
@@ -2032,7 +2028,7 @@ Partial Public Class Main
                         Dim sqlCheckZip As String = "SELECT TOP 1 WeatherID" _
                         & " FROM WeatherData WHERE Zip = @Zip"
                         Dim daCheckZip As SqlDataAdapter = New SqlDataAdapter(sqlCheckZip, cncheckZip)
-                        ' Unlike the OLE DB query, SqlClient binds by name, so "@Zip" must match
+                        ' As in the remote query, SqlClient binds by name, so "@Zip" must match
                         ' the marker in the query text. Nothing becomes "" here too, which keeps
                         ' the lookup consistent with the remote one.
                         daCheckZip.SelectCommand.Parameters.AddWithValue("@Zip", If(xWeatherZipCode, ""))
@@ -2065,7 +2061,7 @@ Partial Public Class Main
                     ' to InsertWeatherData and each later row goes to UpdateWeatherData.
                     If recsCheckZip > 0 Then
 
-                        Dim mySqlConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                        Dim mySqlConnectionString As String = My.Settings.ixsaVexConnectionString
                         Dim cn As New SqlConnection(mySqlConnectionString)
                         ' Open is outside the inner Try, so a failure to open the local database
                         ' is not logged as Get_WeatherData-2. It goes to the outer handler, which
@@ -2382,7 +2378,7 @@ Partial Public Class Main
 
                         ' The insert branch. It is reached when no local row has this zip, or when
                         ' the existence check failed and left recsCheckZip at 0.
-                        Dim mySqlConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                        Dim mySqlConnectionString As String = My.Settings.ixsaVexConnectionString
                         Dim cn As New SqlConnection(mySqlConnectionString)
                         cn.Open()
                         Try

@@ -22,9 +22,9 @@ Partial Public Class Main
     ''' These objects are fields and live across calls. The data table and connection are disposed
     ''' inside Check_Get_Horoscope_Data after use.
     ''' </summary>
-    Dim condbixsaVex As OleDbConnection
-    Dim dadbixsaVex As OleDbDataAdapter
-    Dim cbdbixsaVex As OleDbCommandBuilder
+    Dim condbixsaVex As New SqlConnection
+    Dim dadbixsaVex As SqlDataAdapter
+    Dim cbdbixsaVex As SqlCommandBuilder
     Dim dtHoroscopeDataDetails As DataTable
 
     Private Sub Check_Get_Horoscope_Data()
@@ -47,7 +47,7 @@ Partial Public Class Main
         Dim adHoroscoperef As Integer
         Dim nxHoroscoperef As Integer
 
-        ConStrHoroscopedata = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+        ConStrHoroscopedata = My.Settings.ixsaVexConnectionString
         dbHoroscopedata = New SqlConnection(ConStrHoroscopedata)
 
         Try
@@ -78,7 +78,7 @@ Partial Public Class Main
         Try
             StatusLabel.Text = "Updating LIVE Horoscope"
             'Get Connected to ixsaVex LIVE
-            condbixsaVex.ConnectionString = "Provider=sqloledb;Data Source=live-server.example,1500\LiveService;Network Library=DBMSSOCN;Initial Catalog=ixsaVexService;User ID=<db-user>;Password=<db-password>;"
+            condbixsaVex.ConnectionString = My.Settings.HoroscopeServiceConnectionString
             condbixsaVex.Open()
             Dim xSqlString As String
             ' The strDMS numbers do not follow the sign order. Each one is tied to a single sign
@@ -88,8 +88,8 @@ Partial Public Class Main
 
             xSqlString = "SELECT TOP 1 * FROM HoroscopeData ORDER BY HID DESC"
             Console.WriteLine(xSqlString)
-            dadbixsaVex = New OleDbDataAdapter(xSqlString, condbixsaVex)
-            cbdbixsaVex = New OleDbCommandBuilder(dadbixsaVex)
+            dadbixsaVex = New SqlDataAdapter(xSqlString, condbixsaVex)
+            cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
             ' Fill adds to the rows already in this shared table, so the table is cleared after
             ' use to keep Rows(0) as this call's row.
             dadbixsaVex.Fill(dtHoroscopeDataDetails)
@@ -175,7 +175,7 @@ Partial Public Class Main
                     Dim MyConstrixsaVex As String
                     Dim myCommandixsaVex As SqlCommand
 
-                    ConStrixsaVex = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    ConStrixsaVex = My.Settings.ixsaVexConnectionString
                     dbixsaVex = New SqlConnection(ConStrixsaVex)
 
                     MyConstrixsaVex = "INSERT INTO HoroscopeData (UpdateRef, AddedOn, Language, Aries, Taurus, Gemini, Cancer, Leo, Virgo, Libra, Scorpio, Sagittarius, Capricorn, Aquarius, Pisces) " &
@@ -248,7 +248,7 @@ EndThisFunction:
             Dim MyConstrDMS0002 As String
             Dim StrSQLaa As String
 
-            ConStrDMS0002 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            ConStrDMS0002 = My.Settings.ixsaVexConnectionString
             Dim dbDMS0002 As SqlConnection = New SqlConnection(ConStrDMS0002)
             StrSQLaa = "SELECT DISTINCT UpdateRef FROM HoroscopeData"
 
@@ -281,7 +281,7 @@ EndThisFunction:
             Dim MyConstrDMS0002 As String
             Dim StrSQLaa As String
             Try
-                ConStrDMS0002 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                ConStrDMS0002 = My.Settings.ixsaVexConnectionString
                 Dim dbDMS0002 As SqlConnection = New SqlConnection(ConStrDMS0002)
                 StrSQLaa = "SELECT TOP 1 UpdateRef FROM HoroscopeData ORDER BY HID DESC"
                 Dim myAdapter As SqlDataAdapter = New SqlDataAdapter(StrSQLaa, dbDMS0002)
@@ -306,7 +306,7 @@ EndThisFunction:
                 Dim dbDMS0002 As SqlConnection
                 Dim myCommandDMS0002 As SqlCommand
 
-                ConStrDMS0002 = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                ConStrDMS0002 = My.Settings.ixsaVexConnectionString
                 dbDMS0002 = New SqlConnection(ConStrDMS0002)
                 ' Every row whose UpdateRef differs from the newest row's UpdateRef is removed, so
                 ' only one batch survives. For example, with rows tagged 41 and 42 and the highest
@@ -347,7 +347,7 @@ EndThisFunction:
             Dim StrCommand As String
             Dim myCommandixsaVex As SqlCommand
 
-            ConStrixsaVex = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            ConStrixsaVex = My.Settings.ixsaVexConnectionString
             dbixsaVex = New SqlConnection(ConStrixsaVex)
             StrSQL20 = "SELECT * FROM Campaign WHERE LogoAvailable = 'No'"
             myAdapter = New SqlDataAdapter(StrSQL20, dbixsaVex)
@@ -400,7 +400,7 @@ EndThisFunction:
                     ' available.
                     If xLogo = "" And xLogoAvailable = "No" Then xLogoAvailable = "Yes"
 
-                    ConStrixsaVex = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    ConStrixsaVex = My.Settings.ixsaVexConnectionString
                     StrCommand = "UPDATE Campaign SET LogoAvailable = '" & xLogoAvailable &
                          "' WHERE CampaignID = '" & xCampaignID & "'"
                     Console.WriteLine(StrCommand)
@@ -449,7 +449,7 @@ EndThisFunction:
             Dim StrCommand As String
             Dim myCommandixsaVex As SqlCommand
 
-            ConStrixsaVex = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            ConStrixsaVex = My.Settings.ixsaVexConnectionString
             dbixsaVex = New SqlConnection(ConStrixsaVex)
             StrSQL20 = "SELECT * FROM Campaign WHERE Logo2Available = 'No'"
             myAdapter = New SqlDataAdapter(StrSQL20, dbixsaVex)
@@ -497,7 +497,7 @@ EndThisFunction:
 
                     If xLogo2 = "" And xLogo2Available = "No" Then xLogo2Available = "Yes"
 
-                    ConStrixsaVex = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    ConStrixsaVex = My.Settings.ixsaVexConnectionString
                     StrCommand = "UPDATE Campaign SET Logo2Available = '" & xLogo2Available &
                          "' WHERE CampaignID = '" & xCampaignID & "'"
                     Console.WriteLine(StrCommand)

@@ -44,12 +44,12 @@ Partial Public Class Main
     ''' Runs only once a close has gone through, so a close cancelled below never reaches this
     ''' Dispose.
     ''' </summary>
-    Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ContextMenu1.Dispose()
     End Sub
 
 
-    Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' If CloseAll or the dialog throws, the question is skipped and e.Cancel stays False, so
         ' the form closes anyway.
         Try

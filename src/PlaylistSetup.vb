@@ -39,7 +39,7 @@ Public Class PlaylistSetup
 
         Try
 
-            strSqlConnect = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            strSqlConnect = My.Settings.ixsaVexConnectionString
             'setup connection object
             cnConnection = New SqlConnection(strSqlConnect)
             'setup SQL to be executed
@@ -166,7 +166,7 @@ Public Class PlaylistSetup
                         Dim record As Integer
 
                         'Begin conversion to SQL connection
-                        strSqlConnect = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                        strSqlConnect = My.Settings.ixsaVexConnectionString
 
                         'Instantiate the connection object.
                         cnConnection = New SqlConnection(strSqlConnect)
@@ -256,7 +256,7 @@ Public Class PlaylistSetup
             ' current culture's date format.
             xDateNow = Now()
             'Begin conversion to SQL connection
-            strSqlConnect = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            strSqlConnect = My.Settings.ixsaVexConnectionString
             'Instantiate the connection object.
             connection = New SqlConnection(strSqlConnect)
 

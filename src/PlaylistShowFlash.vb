@@ -115,7 +115,7 @@ Public Class PlaylistShowFlash
             ' The connection is never opened here. Fill opens a closed connection itself and
             ' closes it again when it finishes. |DataDirectory| is resolved by ADO.NET to the
             ' application's data directory.
-            Dim myConString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim myConString As String = My.Settings.ixsaVexConnectionString
             myCon = New SqlClient.SqlConnection(myConString)
 
             'Select records

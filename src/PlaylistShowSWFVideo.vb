@@ -35,7 +35,7 @@ Public Class PlaylistShowSWFVideo
         Try
             'Open the database file for reading
             Dim myConnection As SqlConnection
-            Dim dbConnectionString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim dbConnectionString As String = My.Settings.ixsaVexConnectionString
             myConnection = New SqlConnection(dbConnectionString)
 
             'Read file info into a dataset

@@ -23,7 +23,7 @@ Public Class RemoteServiceMsg
         ' A failed update is only logged. The registration page still opens, because Process.Start
         ' sits outside this Try.
         Try
-            Dim cnnSQLComp = New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+            Dim cnnSQLComp = New SqlClient.SqlConnection(My.Settings.ixsaVexConnectionString)
             Dim RS_Msg_Update As SqlClient.SqlCommand
             Dim RS_Msg_Update_Str As String
             RS_Msg_Update_Str = "UPDATE Location SET ShowRemoteServiceMsg = 0 WHERE LocationID = '1'"
@@ -51,7 +51,7 @@ Public Class RemoteServiceMsg
         ' once, so Yes and No are never reached afterwards.
         If cbRSMsg.Checked = True Then
             Try
-                Dim cnnSQLComp = New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+                Dim cnnSQLComp = New SqlClient.SqlConnection(My.Settings.ixsaVexConnectionString)
                 Dim RS_Msg_Update As SqlClient.SqlCommand
                 Dim RS_Msg_Update_Str As String
                 RS_Msg_Update_Str = "UPDATE Location SET ShowRemoteServiceMsg = 0 WHERE LocationID = '1'"
@@ -79,7 +79,7 @@ Public Class RemoteServiceMsg
     Private Sub RemoteServiceMsg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Populate xLocUniqueID and xEmail from the Location table
         Try
-            Dim cnnSQLComp = New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True")
+            Dim cnnSQLComp = New SqlClient.SqlConnection(My.Settings.ixsaVexConnectionString)
             Dim adoLocInfo As SqlClient.SqlDataAdapter
             Dim LocInfoString As String
             LocInfoString = "SELECT LocUniqueID, Email FROM Location WHERE LocationID = '1'"

@@ -14,7 +14,7 @@ Public Class RunAtStart
     Private Sub RunAtStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'To Get Startup Type
         Try
-            Dim strConn As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim strConn As String = My.Settings.ixsaVexConnectionString
             Dim cnDigiSignage As New SqlConnection(strConn)
             Dim strSQL As String = "SELECT Licensed, AccountType FROM Location WHERE LocationID = '1'"
             Dim daLocation As New SqlDataAdapter(strSQL, cnDigiSignage)

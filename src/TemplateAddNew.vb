@@ -231,7 +231,7 @@ Public Class TemplateAddNew
             Console.WriteLine("xTemplateCategory: " & xTemplateCategory)
 
             'GET Location Info
-            Dim strConn As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim strConn As String = My.Settings.ixsaVexConnectionString
             Dim myConn As New SqlConnection(strConn)
             ' Only the Location row with LocationID '1' is used for the licence comparison. Null
             ' columns are read as "".
@@ -288,7 +288,7 @@ Public Class TemplateAddNew
 
             Try
 
-                Dim strConn1 As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                Dim strConn1 As String = My.Settings.ixsaVexConnectionString
                 Dim myConn1 As New SqlConnection(strConn1)
                 ' If several categories share the name, the first row returned supplies the ID.
                 xLicenseQuery = "SELECT TemplateCategoryID FROM TemplateCategory WHERE CategoryName = @CategoryName"
@@ -320,7 +320,7 @@ Public Class TemplateAddNew
                 Try
                     xNewTemplateCategory = xTemplateCategory
                     Dim xBelongsTo As String = "Local"
-                    Dim strConnAddTempCat As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    Dim strConnAddTempCat As String = My.Settings.ixsaVexConnectionString
                     Dim sqlConnAddTempCat As New SqlConnection(strConnAddTempCat)
                     Dim sqlCmdAddTempCat As SqlCommand
                     Dim strSQLCmdAddTempCat As String = "INSERT INTO TemplateCategory (CategoryName, BelongsToLogin) VALUES(@CategoryName, @BelongsToLogin)"
@@ -347,7 +347,7 @@ Public Class TemplateAddNew
             If xAddTemplateCategory = True Then
                 Try
 
-                    Dim strConnTempCatID As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                    Dim strConnTempCatID As String = My.Settings.ixsaVexConnectionString
                     Dim myConnTempCatID As New SqlConnection(strConnTempCatID)
                     Dim xLicenseQueryTempCatID As String = "SELECT TemplateCategoryID FROM TemplateCategory WHERE CategoryName = @CategoryName"
                     Dim daTempCatID As New SqlDataAdapter(xLicenseQueryTempCatID, myConnTempCatID)
@@ -462,7 +462,7 @@ Public Class TemplateAddNew
                                Not IsInsideFolder(xPackageFolder, xPackageFolder & "\" & xTemplateImage) Then
                                 Throw New System.IO.IOException("Invalid template file name: " & xTemplateName)
                             End If
-                            Dim strConnAddTemplate As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+                            Dim strConnAddTemplate As String = My.Settings.ixsaVexConnectionString
                             Dim sqlConnAddTemplate As New SqlConnection(strConnAddTemplate)
                             Dim sqlCmdAddTemplate As SqlCommand
                             ' Type, BelongsToLogin, ServiceType, Active and Licensed are fixed for
@@ -566,7 +566,7 @@ Public Class TemplateAddNew
         Try
             ' Now is converted to text with the current culture before being stored.
             Dim xLogDate As String = Now()
-            Dim strConnAddLog As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim strConnAddLog As String = My.Settings.ixsaVexConnectionString
             Dim sqlConnAddLog As New SqlConnection(strConnAddLog)
             Dim sqlCmdAddLog As SqlCommand
             Dim strSQLCmdAddLog As String = "INSERT INTO Logs (LogDateTime, FunctionName, Value) VALUES(@LogDateTime, @FunctionName, @Value)"

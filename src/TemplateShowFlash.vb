@@ -39,10 +39,7 @@ Public Class TemplateShowFlash
             Dim myConnectionString As String
             ' |DataDirectory| resolves to the application's data directory, and User Instance
             ' attaches the .mdf under the current Windows user.
-            myConnectionString = "Data Source=.\SQLEXPRESS;" _
-                                   & "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-                                   & "Integrated Security=True;" _
-                                   & "User Instance=True"
+            myConnectionString = My.Settings.ixsaVexConnectionString
             sqlConnection1 = New SqlConnection(myConnectionString)
 
             Dim sqlDataAdapter1_iDC As SqlDataAdapter
@@ -79,10 +76,7 @@ Public Class TemplateShowFlash
 
         Try
 
-            myConnectionString = "Data Source=.\SQLEXPRESS;" _
-                                   & "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-                                   & "Integrated Security=True;" _
-                                   & "User Instance=True"
+            myConnectionString = My.Settings.ixsaVexConnectionString
             sqlConnection1 = New SqlConnection(myConnectionString)
 
             Dim mySQL As String = "SELECT ServiceType, TemplateName, FileSize FROM Templates WHERE RowID = '" & xRowID & "'"
@@ -392,10 +386,7 @@ Public Class TemplateShowFlash
             ' Now is turned into text in the current culture's date format, and that text is what
             ' the LogDateTime parameter receives.
             xDate = Now
-            myConnectionString = "Data Source=.\SQLEXPRESS;" _
-                                   & "AttachDbFilename=|DataDirectory|\ixsaVex.mdf;" _
-                                   & "Integrated Security=True;" _
-                                   & "User Instance=True"
+            myConnectionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(myConnectionString)
 
             xQueryUpdateData = "INSERT INTO Logs (LogDateTime, FunctionName, Value) " _

@@ -65,7 +65,7 @@ Public Class Time1
 
         Try
 
-            Dim DatabaseLocation As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim DatabaseLocation As String = My.Settings.ixsaVexConnectionString
             Dim Connection As New SqlConnection(DatabaseLocation)
 
             Dim MySqlStatement As String = "SELECT DisplayScreen, ShowTime, TimeStyle, TimeSize, TimePosition, TimeFont, TimeBackColor, TimeTextColor FROM Location WHERE LocationID = '1'"

@@ -49,7 +49,7 @@ Public Class Time2
     Private Sub Time2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim dbConn As SqlClient.SqlConnection
-            Dim dbConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim dbConnString As String = My.Settings.ixsaVexConnectionString
             dbConn = New SqlClient.SqlConnection(dbConnString)
             'See if Time Content should be displayed and get settings
             Dim cmdInfo As String = "SELECT DisplayScreen, ShowTime, TimeStyle, TimeSize, TimePosition, TimeFont, TimeBackColor, TimeTextColor " & _

@@ -7,7 +7,7 @@ Public Class UpgradeToProPlus
         Me.TopMost = True
         'Get the License Key for this Store Location
         Try
-            Dim dbConnString As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\ixsaVex.mdf;Integrated Security=True;User Instance=True"
+            Dim dbConnString As String = My.Settings.ixsaVexConnectionString
             Dim dbConn As New SqlClient.SqlConnection(dbConnString)
 
             'Read the unique ID of this location

@@ -54,6 +54,140 @@ Namespace My
                 Return CType(Me("ixsaVexConnectionString"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\ixsaVex.mdb")>  _
+        Public ReadOnly Property ixsaVexMDBConnectionString() As String
+            Get
+                Return CType(Me("ixsaVexMDBConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=db.example,1500\DPService;Initial Catalog=ixsaVexService;User ID=ixsaVexClient;Password=YOUR_PASSWORD;")>  _
+        Public ReadOnly Property RemoteServiceConnectionString() As String
+            Get
+                Return CType(Me("RemoteServiceConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=sql.example,1500\WeatherService;Initial Catalog=ixsaVexService;User ID=YOUR_USER_ID;Password=YOUR_PASSWORD;")>  _
+        Public ReadOnly Property WeatherServiceConnectionString() As String
+            Get
+                Return CType(Me("WeatherServiceConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=live-server.example,1500\LiveService;Initial Catalog=ixsaVexService;User ID=<db-user>;Password=<db-password>;")>  _
+        Public ReadOnly Property HoroscopeServiceConnectionString() As String
+            Get
+                Return CType(Me("HoroscopeServiceConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=db.example,1500\AdService;Initial Catalog=ixsaVexService;User ID=serviceclient;Password=<password>;")>  _
+        Public ReadOnly Property CustomMessageServiceConnectionString() As String
+            Get
+                Return CType(Me("CustomMessageServiceConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example,1500\DPService;Initial Catalog=ixsaVexService;User ID=YOUR_USER_ID;Password=YOUR_PASSWORD;")>  _
+        Public ReadOnly Property RSSFeedServiceConnectionString() As String
+            Get
+                Return CType(Me("RSSFeedServiceConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=ixsaVex-net.example,1500\DPService;Initial Catalog=ixsaVexService;User ID=ixsaVexClient;Password=<password>;")>  _
+        Public ReadOnly Property LicenseServiceConnectionString() As String
+            Get
+                Return CType(Me("LicenseServiceConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=ixsaVex-net.example,1500\DPService;Initial Catalog=dPTellMe_Now;User ID=ixsaVexDirect;Password=<password>;")>  _
+        Public ReadOnly Property LicenseTrackingConnectionString() As String
+            Get
+                Return CType(Me("LicenseTrackingConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://ftp.adserver.example")>  _
+        Public ReadOnly Property FtpServer() As String
+            Get
+                Return CType(Me("FtpServer"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR_FTP_USER")>  _
+        Public ReadOnly Property FtpUser() As String
+            Get
+                Return CType(Me("FtpUser"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR_FTP_PASSWORD")>  _
+        Public ReadOnly Property FtpPassword() As String
+            Get
+                Return CType(Me("FtpPassword"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://ftp.example")>  _
+        Public ReadOnly Property AudioFtpServer() As String
+            Get
+                Return CType(Me("AudioFtpServer"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftpuser")>  _
+        Public ReadOnly Property AudioFtpUser() As String
+            Get
+                Return CType(Me("AudioFtpUser"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<ftp-password>")>  _
+        Public ReadOnly Property AudioFtpPassword() As String
+            Get
+                Return CType(Me("AudioFtpPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
