@@ -266,6 +266,7 @@ Partial Public Class Main
             ' stays responsive; afterwards the flag is cleared and the fetch starts whether or not
             ' the update has finished.
             Dim WaitThread As New System.Threading.Thread(AddressOf Get_News_Weather_Horoscope_Deferred)
+            WaitThread.IsBackground = True
             WaitThread.Start()
             Exit Sub
         End If

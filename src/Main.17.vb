@@ -299,12 +299,12 @@ Partial Public Class Main
     ' The players set these timers: the cursor goes after a display opens and comes back after it
     ' closes.
     Private Sub TurnOFFCursorTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TurnOFFCursorTimer.Tick, TurnOffDisplayMouseTimer.Tick
-        sender.Enabled = False
+        CType(sender, System.Windows.Forms.Timer).Enabled = False
         Cursor.Hide()
     End Sub
 
     Private Sub TurnONCursorTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TurnONCursorTimer.Tick, TurnONDisplayMouseTimer.Tick
-        sender.Enabled = False
+        CType(sender, System.Windows.Forms.Timer).Enabled = False
         Cursor.Show()
     End Sub
 #End Region

@@ -90,7 +90,7 @@ Partial Public Class Main
                 LocationName = dtLocationDetails.Rows(0).Item("LocationName")
             End If
             If IsDBNull(dtLocationDetails.Rows(0).Item("Licensed")) Then
-                xLicensed = ""
+                xLicensed = False
             Else
                 xLicensed = dtLocationDetails.Rows(0).Item("Licensed")
             End If
@@ -103,24 +103,24 @@ Partial Public Class Main
             End If
             Dim ExpiryDate As Date
             If IsDBNull(dtLocationDetails.Rows(0).Item("ExpiryDate")) Then
-                ExpiryDate = ""
+                ExpiryDate = #1/1/1900#
             Else
                 ExpiryDate = dtLocationDetails.Rows(0).Item("ExpiryDate")
             End If
             ' The query requires isActive = 1, so this column is never NULL here. xIsActive always
             ' takes the row's value.
             If IsDBNull(dtLocationDetails.Rows(0).Item("isActive")) Then
-                xIsActive = ""
+                xIsActive = False
             Else
                 xIsActive = dtLocationDetails.Rows(0).Item("isActive")
             End If
             If IsDBNull(dtLocationDetails.Rows(0).Item("UpdateAvailable")) Then
-                xUpdateAvailable = ""
+                xUpdateAvailable = False
             Else
                 xUpdateAvailable = dtLocationDetails.Rows(0).Item("UpdateAvailable")
             End If
             If IsDBNull(dtLocationDetails.Rows(0).Item("SyncFrequency")) Then
-                xSyncFrequency = ""
+                xSyncFrequency = 0
             Else
                 xSyncFrequency = dtLocationDetails.Rows(0).Item("SyncFrequency")
             End If
@@ -328,12 +328,12 @@ Partial Public Class Main
             End If
             Dim MonitorState As Boolean
             If IsDBNull(dtLocationDetails.Rows(0).Item("MonitorState")) Then
-                MonitorState = ""
+                MonitorState = False
             Else
                 MonitorState = dtLocationDetails.Rows(0).Item("MonitorState")
             End If
             If IsDBNull(dtLocationDetails.Rows(0).Item("LogTextData")) Then
-                xLogTextData = ""
+                xLogTextData = False
             Else
                 xLogTextData = dtLocationDetails.Rows(0).Item("LogTextData")
             End If

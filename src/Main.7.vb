@@ -161,13 +161,13 @@ Partial Public Class Main
                     Console.WriteLine("========================== incRows: " & incRows)
                     Console.WriteLine("MaxRows: " & MaxRows)
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("DateAdded")) = True Then
-                        xDateAdded = ""
+                        xDateAdded = #1/1/1900#
                     Else
                         xDateAdded = dtAdSpreadDetails.Rows(incRows).Item("DateAdded")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeAdded")) = True Then
-                        xTimeAdded = ""
+                        xTimeAdded = #1/1/1900#
                     Else
                         xTimeAdded = dtAdSpreadDetails.Rows(incRows).Item("TimeAdded")
                     End If
@@ -187,7 +187,7 @@ Partial Public Class Main
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("CampaignID")) = True Then
-                        xCampaignID = ""
+                        xCampaignID = 0
                     Else
                         xCampaignID = dtAdSpreadDetails.Rows(incRows).Item("CampaignID")
                     End If
@@ -201,7 +201,7 @@ Partial Public Class Main
                     ' The row's LocationID replaces the argument, which is no longer needed once
                     ' the query has run.
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("LocationID")) = True Then
-                        xLocationID = ""
+                        xLocationID = 0
                     Else
                         xLocationID = dtAdSpreadDetails.Rows(incRows).Item("LocationID")
                     End If
@@ -232,7 +232,7 @@ Partial Public Class Main
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("Duration")) = True Then
-                        xDuration = ""
+                        xDuration = 0
                     Else
                         xDuration = dtAdSpreadDetails.Rows(incRows).Item("Duration")
                     End If
@@ -263,14 +263,14 @@ Partial Public Class Main
 
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("StartDate")) = True Then
-                        xStartDate = ""
+                        xStartDate = #1/1/1900#
                     Else
                         xStartDate = dtAdSpreadDetails.Rows(incRows).Item("StartDate")
                     End If
 
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("EndDate")) = True Then
-                        xEndDate = ""
+                        xEndDate = #1/1/1900#
                     Else
                         xEndDate = dtAdSpreadDetails.Rows(incRows).Item("EndDate")
                     End If
@@ -278,197 +278,197 @@ Partial Public Class Main
 
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("PlayListNumber")) = True Then
-                        xPlayListNumber = ""
+                        xPlayListNumber = 0
                     Else
                         xPlayListNumber = dtAdSpreadDetails.Rows(incRows).Item("PlayListNumber")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot1")) = True Then
-                        xTimeSlot1 = ""
+                        xTimeSlot1 = False
                     Else
                         xTimeSlot1 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot1")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot2")) = True Then
-                        xTimeSlot2 = ""
+                        xTimeSlot2 = False
                     Else
                         xTimeSlot2 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot2")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot3")) = True Then
-                        xTimeSlot3 = ""
+                        xTimeSlot3 = False
                     Else
                         xTimeSlot3 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot3")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot4")) = True Then
-                        xTimeSlot4 = ""
+                        xTimeSlot4 = False
                     Else
                         xTimeSlot4 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot4")
                     End If
 
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot5")) = True Then
-                        xTimeSlot5 = ""
+                        xTimeSlot5 = False
                     Else
                         xTimeSlot5 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot5")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot6")) = True Then
-                        xTimeSlot6 = ""
+                        xTimeSlot6 = False
                     Else
                         xTimeSlot6 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot6")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot7")) = True Then
-                        xTimeSlot7 = ""
+                        xTimeSlot7 = False
                     Else
                         xTimeSlot7 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot7")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot8")) = True Then
-                        xTimeSlot8 = ""
+                        xTimeSlot8 = False
                     Else
                         xTimeSlot8 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot8")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot9")) = True Then
-                        xTimeSlot9 = ""
+                        xTimeSlot9 = False
                     Else
                         xTimeSlot9 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot9")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot10")) = True Then
-                        xTimeSlot10 = ""
+                        xTimeSlot10 = False
                     Else
                         xTimeSlot10 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot10")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot11")) = True Then
-                        xTimeSlot11 = ""
+                        xTimeSlot11 = False
                     Else
                         xTimeSlot11 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot11")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot12")) = True Then
-                        xTimeSlot12 = ""
+                        xTimeSlot12 = False
                     Else
                         xTimeSlot12 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot12")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot13")) = True Then
-                        xTimeSlot13 = ""
+                        xTimeSlot13 = False
                     Else
                         xTimeSlot13 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot13")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot14")) = True Then
-                        xTimeSlot14 = ""
+                        xTimeSlot14 = False
                     Else
                         xTimeSlot14 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot14")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot15")) = True Then
-                        xTimeSlot15 = ""
+                        xTimeSlot15 = False
                     Else
                         xTimeSlot15 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot15")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot16")) = True Then
-                        xTimeSlot16 = ""
+                        xTimeSlot16 = False
                     Else
                         xTimeSlot16 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot16")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot17")) = True Then
-                        xTimeSlot17 = ""
+                        xTimeSlot17 = False
                     Else
                         xTimeSlot17 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot17")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot18")) = True Then
-                        xTimeSlot18 = ""
+                        xTimeSlot18 = False
                     Else
                         xTimeSlot18 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot18")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot19")) = True Then
-                        xTimeSlot19 = ""
+                        xTimeSlot19 = False
                     Else
                         xTimeSlot19 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot19")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot20")) = True Then
-                        xTimeSlot20 = ""
+                        xTimeSlot20 = False
                     Else
                         xTimeSlot20 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot20")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot21")) = True Then
-                        xTimeSlot21 = ""
+                        xTimeSlot21 = False
                     Else
                         xTimeSlot21 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot21")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot22")) = True Then
-                        xTimeSlot22 = ""
+                        xTimeSlot22 = False
                     Else
                         xTimeSlot22 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot22")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot23")) = True Then
-                        xTimeSlot23 = ""
+                        xTimeSlot23 = False
                     Else
                         xTimeSlot23 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot23")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("TimeSlot24")) = True Then
-                        xTimeSlot24 = ""
+                        xTimeSlot24 = False
                     Else
                         xTimeSlot24 = dtAdSpreadDetails.Rows(incRows).Item("TimeSlot24")
                     End If
 
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("Monday")) = True Then
-                        xMonday = ""
+                        xMonday = False
                     Else
                         xMonday = dtAdSpreadDetails.Rows(incRows).Item("Monday")
                     End If
 
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("Tuesday")) = True Then
-                        xTuesday = ""
+                        xTuesday = False
                     Else
                         xTuesday = dtAdSpreadDetails.Rows(incRows).Item("Tuesday")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("Wednesday")) = True Then
-                        xWednesday = ""
+                        xWednesday = False
                     Else
                         xWednesday = dtAdSpreadDetails.Rows(incRows).Item("Wednesday")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("Thursday")) = True Then
-                        xThursday = ""
+                        xThursday = False
                     Else
                         xThursday = dtAdSpreadDetails.Rows(incRows).Item("Thursday")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("Friday")) = True Then
-                        xFriday = ""
+                        xFriday = False
                     Else
                         xFriday = dtAdSpreadDetails.Rows(incRows).Item("Friday")
                     End If
 
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("Saturday")) = True Then
-                        xSaturday = ""
+                        xSaturday = False
                     Else
                         xSaturday = dtAdSpreadDetails.Rows(incRows).Item("Saturday")
                     End If
 
                     If IsDBNull(dtAdSpreadDetails.Rows(incRows).Item("Sunday")) = True Then
-                        xSunday = ""
+                        xSunday = False
                     Else
                         xSunday = dtAdSpreadDetails.Rows(incRows).Item("Sunday")
                     End If

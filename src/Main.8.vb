@@ -133,7 +133,7 @@ Partial Public Class Main
                     ' is rounded half to even: 5.5 becomes 6 and 4.5 becomes 4.
                     Dim weatherTZ As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("TZ")) = True Then
-                        weatherTZ = ""
+                        weatherTZ = 0
                     Else
                         weatherTZ = dtWeatherDataDetails.Rows(incRows)("TZ")
                     End If
@@ -160,7 +160,7 @@ Partial Public Class Main
                     ' are read month first.
                     Dim AstroDate1 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("AstroDate1")) = True Then
-                        AstroDate1 = ""
+                        AstroDate1 = #1/1/1900#
                     Else
                         AstroDate1 = dtWeatherDataDetails.Rows(incRows)("AstroDate1")
                     End If
@@ -204,7 +204,7 @@ Partial Public Class Main
                     ' half to even on conversion, and @MoonAge1 is sent as int.
                     Dim MoonAge1 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("MoonAge1")) = True Then
-                        MoonAge1 = ""
+                        MoonAge1 = 0
                     Else
                         MoonAge1 = dtWeatherDataDetails.Rows(incRows)("MoonAge1")
                     End If
@@ -234,7 +234,7 @@ Partial Public Class Main
 
                     Dim AstroDate2 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("AstroDate2")) = True Then
-                        AstroDate2 = ""
+                        AstroDate2 = #1/1/1900#
                     Else
                         AstroDate2 = dtWeatherDataDetails.Rows(incRows)("AstroDate2")
                     End If
@@ -276,7 +276,7 @@ Partial Public Class Main
 
                     Dim MoonAge2 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("MoonAge2")) = True Then
-                        MoonAge2 = ""
+                        MoonAge2 = 0
                     Else
                         MoonAge2 = dtWeatherDataDetails.Rows(incRows)("MoonAge2")
                     End If
@@ -293,7 +293,7 @@ Partial Public Class Main
                     ' non-numeric MoonIcon2 value throws during conversion.
                     Dim MoonIcon2 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("MoonIcon2")) = True Then
-                        MoonIcon2 = ""
+                        MoonIcon2 = 0
                     Else
                         MoonIcon2 = dtWeatherDataDetails.Rows(incRows)("MoonIcon2")
                     End If
@@ -454,7 +454,7 @@ Partial Public Class Main
                     ' OverflowException on conversion, and the outer handler ends the run.
                     Dim ReportEpoch As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("ReportEpoch")) = True Then
-                        ReportEpoch = ""
+                        ReportEpoch = 0
                     Else
                         ReportEpoch = dtWeatherDataDetails.Rows(incRows)("ReportEpoch")
                     End If
@@ -482,14 +482,14 @@ Partial Public Class Main
                     ' means adding it to all eight periods and to both parameter lists.
                     Dim STPeriodinterval1 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("STPeriodinterval1")) = True Then
-                        STPeriodinterval1 = ""
+                        STPeriodinterval1 = 0
                     Else
                         STPeriodinterval1 = dtWeatherDataDetails.Rows(incRows)("STPeriodinterval1")
                     End If
 
                     Dim Epoch1 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Epoch1")) = True Then
-                        Epoch1 = ""
+                        Epoch1 = 0
                     Else
                         Epoch1 = dtWeatherDataDetails.Rows(incRows)("Epoch1")
                     End If
@@ -503,7 +503,7 @@ Partial Public Class Main
 
                     Dim Date1 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Date1")) = True Then
-                        Date1 = ""
+                        Date1 = #1/1/1900#
                     Else
                         Date1 = dtWeatherDataDetails.Rows(incRows)("Date1")
                     End If
@@ -512,7 +512,7 @@ Partial Public Class Main
                     ' well as the time of day.
                     Dim Time1 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Time1")) = True Then
-                        Time1 = ""
+                        Time1 = #1/1/1900#
                     Else
                         Time1 = dtWeatherDataDetails.Rows(incRows)("Time1")
                     End If
@@ -611,14 +611,14 @@ Partial Public Class Main
                     ' Period 2 has the same 18 columns and types as period 1, with the suffix 2.
                     Dim STPeriodinterval2 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("STPeriodinterval2")) = True Then
-                        STPeriodinterval2 = ""
+                        STPeriodinterval2 = 0
                     Else
                         STPeriodinterval2 = dtWeatherDataDetails.Rows(incRows)("STPeriodinterval2")
                     End If
 
                     Dim Epoch2 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Epoch2")) = True Then
-                        Epoch2 = ""
+                        Epoch2 = 0
                     Else
                         Epoch2 = dtWeatherDataDetails.Rows(incRows)("Epoch2")
                     End If
@@ -632,14 +632,14 @@ Partial Public Class Main
 
                     Dim Date2 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Date2")) = True Then
-                        Date2 = ""
+                        Date2 = #1/1/1900#
                     Else
                         Date2 = dtWeatherDataDetails.Rows(incRows)("Date2")
                     End If
 
                     Dim Time2 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Time2")) = True Then
-                        Time2 = ""
+                        Time2 = #1/1/1900#
                     Else
                         Time2 = dtWeatherDataDetails.Rows(incRows)("Time2")
                     End If
@@ -738,14 +738,14 @@ Partial Public Class Main
                     ' Period 3 has the same 18 columns as period 1, with the suffix 3.
                     Dim STPeriodinterval3 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("STPeriodinterval3")) = True Then
-                        STPeriodinterval3 = ""
+                        STPeriodinterval3 = 0
                     Else
                         STPeriodinterval3 = dtWeatherDataDetails.Rows(incRows)("STPeriodinterval3")
                     End If
 
                     Dim Epoch3 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Epoch3")) = True Then
-                        Epoch3 = ""
+                        Epoch3 = 0
                     Else
                         Epoch3 = dtWeatherDataDetails.Rows(incRows)("Epoch3")
                     End If
@@ -759,14 +759,14 @@ Partial Public Class Main
 
                     Dim Date3 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Date3")) = True Then
-                        Date3 = ""
+                        Date3 = #1/1/1900#
                     Else
                         Date3 = dtWeatherDataDetails.Rows(incRows)("Date3")
                     End If
 
                     Dim Time3 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Time3")) = True Then
-                        Time3 = ""
+                        Time3 = #1/1/1900#
                     Else
                         Time3 = dtWeatherDataDetails.Rows(incRows)("Time3")
                     End If
@@ -865,14 +865,14 @@ Partial Public Class Main
                     ' Period 4 has the same 18 columns as period 1, with the suffix 4.
                     Dim STPeriodinterval4 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("STPeriodinterval4")) = True Then
-                        STPeriodinterval4 = ""
+                        STPeriodinterval4 = 0
                     Else
                         STPeriodinterval4 = dtWeatherDataDetails.Rows(incRows)("STPeriodinterval4")
                     End If
 
                     Dim Epoch4 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Epoch4")) = True Then
-                        Epoch4 = ""
+                        Epoch4 = 0
                     Else
                         Epoch4 = dtWeatherDataDetails.Rows(incRows)("Epoch4")
                     End If
@@ -886,14 +886,14 @@ Partial Public Class Main
 
                     Dim Date4 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Date4")) = True Then
-                        Date4 = ""
+                        Date4 = #1/1/1900#
                     Else
                         Date4 = dtWeatherDataDetails.Rows(incRows)("Date4")
                     End If
 
                     Dim Time4 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Time4")) = True Then
-                        Time4 = ""
+                        Time4 = #1/1/1900#
                     Else
                         Time4 = dtWeatherDataDetails.Rows(incRows)("Time4")
                     End If
@@ -992,14 +992,14 @@ Partial Public Class Main
                     ' Period 5 has the same 18 columns as period 1, with the suffix 5.
                     Dim STPeriodinterval5 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("STPeriodinterval5")) = True Then
-                        STPeriodinterval5 = ""
+                        STPeriodinterval5 = 0
                     Else
                         STPeriodinterval5 = dtWeatherDataDetails.Rows(incRows)("STPeriodinterval5")
                     End If
 
                     Dim Epoch5 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Epoch5")) = True Then
-                        Epoch5 = ""
+                        Epoch5 = 0
                     Else
                         Epoch5 = dtWeatherDataDetails.Rows(incRows)("Epoch5")
                     End If
@@ -1013,14 +1013,14 @@ Partial Public Class Main
 
                     Dim Date5 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Date5")) = True Then
-                        Date5 = ""
+                        Date5 = #1/1/1900#
                     Else
                         Date5 = dtWeatherDataDetails.Rows(incRows)("Date5")
                     End If
 
                     Dim Time5 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Time5")) = True Then
-                        Time5 = ""
+                        Time5 = #1/1/1900#
                     Else
                         Time5 = dtWeatherDataDetails.Rows(incRows)("Time5")
                     End If
@@ -1119,14 +1119,14 @@ Partial Public Class Main
                     ' Period 6 has the same 18 columns as period 1, with the suffix 6.
                     Dim STPeriodinterval6 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("STPeriodinterval6")) = True Then
-                        STPeriodinterval6 = ""
+                        STPeriodinterval6 = 0
                     Else
                         STPeriodinterval6 = dtWeatherDataDetails.Rows(incRows)("STPeriodinterval6")
                     End If
 
                     Dim Epoch6 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Epoch6")) = True Then
-                        Epoch6 = ""
+                        Epoch6 = 0
                     Else
                         Epoch6 = dtWeatherDataDetails.Rows(incRows)("Epoch6")
                     End If
@@ -1140,14 +1140,14 @@ Partial Public Class Main
 
                     Dim Date6 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Date6")) = True Then
-                        Date6 = ""
+                        Date6 = #1/1/1900#
                     Else
                         Date6 = dtWeatherDataDetails.Rows(incRows)("Date6")
                     End If
 
                     Dim Time6 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Time6")) = True Then
-                        Time6 = ""
+                        Time6 = #1/1/1900#
                     Else
                         Time6 = dtWeatherDataDetails.Rows(incRows)("Time6")
                     End If
@@ -1246,14 +1246,14 @@ Partial Public Class Main
                     ' Period 7 has the same 18 columns as period 1, with the suffix 7.
                     Dim STPeriodinterval7 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("STPeriodinterval7")) = True Then
-                        STPeriodinterval7 = ""
+                        STPeriodinterval7 = 0
                     Else
                         STPeriodinterval7 = dtWeatherDataDetails.Rows(incRows)("STPeriodinterval7")
                     End If
 
                     Dim Epoch7 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Epoch7")) = True Then
-                        Epoch7 = ""
+                        Epoch7 = 0
                     Else
                         Epoch7 = dtWeatherDataDetails.Rows(incRows)("Epoch7")
                     End If
@@ -1267,14 +1267,14 @@ Partial Public Class Main
 
                     Dim Date7 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Date7")) = True Then
-                        Date7 = ""
+                        Date7 = #1/1/1900#
                     Else
                         Date7 = dtWeatherDataDetails.Rows(incRows)("Date7")
                     End If
 
                     Dim Time7 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Time7")) = True Then
-                        Time7 = ""
+                        Time7 = #1/1/1900#
                     Else
                         Time7 = dtWeatherDataDetails.Rows(incRows)("Time7")
                     End If
@@ -1374,14 +1374,14 @@ Partial Public Class Main
                     ' table's period columns must stop at 8 or be ignored.
                     Dim STPeriodinterval8 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("STPeriodinterval8")) = True Then
-                        STPeriodinterval8 = ""
+                        STPeriodinterval8 = 0
                     Else
                         STPeriodinterval8 = dtWeatherDataDetails.Rows(incRows)("STPeriodinterval8")
                     End If
 
                     Dim Epoch8 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Epoch8")) = True Then
-                        Epoch8 = ""
+                        Epoch8 = 0
                     Else
                         Epoch8 = dtWeatherDataDetails.Rows(incRows)("Epoch8")
                     End If
@@ -1395,14 +1395,14 @@ Partial Public Class Main
 
                     Dim Date8 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Date8")) = True Then
-                        Date8 = ""
+                        Date8 = #1/1/1900#
                     Else
                         Date8 = dtWeatherDataDetails.Rows(incRows)("Date8")
                     End If
 
                     Dim Time8 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("Time8")) = True Then
-                        Time8 = ""
+                        Time8 = #1/1/1900#
                     Else
                         Time8 = dtWeatherDataDetails.Rows(incRows)("Time8")
                     End If
@@ -1512,7 +1512,7 @@ Partial Public Class Main
                     ' is sent as int.
                     Dim FPeriodinterval1 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("FPeriodinterval1")) = True Then
-                        FPeriodinterval1 = ""
+                        FPeriodinterval1 = 0
                     Else
                         FPeriodinterval1 = dtWeatherDataDetails.Rows(incRows)("FPeriodinterval1")
                     End If
@@ -1528,7 +1528,7 @@ Partial Public Class Main
                     ' month first under en-US.
                     Dim ForecastDate1 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("ForecastDate1")) = True Then
-                        ForecastDate1 = ""
+                        ForecastDate1 = #1/1/1900#
                     Else
                         ForecastDate1 = dtWeatherDataDetails.Rows(incRows)("ForecastDate1")
                     End If
@@ -1585,7 +1585,7 @@ Partial Public Class Main
                     ' Forecast period 2 has the same ten columns as period 1, with the suffix 2.
                     Dim FPeriodinterval2 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("FPeriodinterval2")) = True Then
-                        FPeriodinterval2 = ""
+                        FPeriodinterval2 = 0
                     Else
                         FPeriodinterval2 = dtWeatherDataDetails.Rows(incRows)("FPeriodinterval2")
                     End If
@@ -1599,7 +1599,7 @@ Partial Public Class Main
 
                     Dim ForecastDate2 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("ForecastDate2")) = True Then
-                        ForecastDate2 = ""
+                        ForecastDate2 = #1/1/1900#
                     Else
                         ForecastDate2 = dtWeatherDataDetails.Rows(incRows)("ForecastDate2")
                     End If
@@ -1656,7 +1656,7 @@ Partial Public Class Main
                     ' Forecast period 3 has the same ten columns, with the suffix 3.
                     Dim FPeriodinterval3 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("FPeriodinterval3")) = True Then
-                        FPeriodinterval3 = ""
+                        FPeriodinterval3 = 0
                     Else
                         FPeriodinterval3 = dtWeatherDataDetails.Rows(incRows)("FPeriodinterval3")
                     End If
@@ -1670,7 +1670,7 @@ Partial Public Class Main
 
                     Dim ForecastDate3 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("ForecastDate3")) = True Then
-                        ForecastDate3 = ""
+                        ForecastDate3 = #1/1/1900#
                     Else
                         ForecastDate3 = dtWeatherDataDetails.Rows(incRows)("ForecastDate3")
                     End If
@@ -1727,7 +1727,7 @@ Partial Public Class Main
                     ' Forecast period 4 has the same ten columns, with the suffix 4.
                     Dim FPeriodinterval4 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("FPeriodinterval4")) = True Then
-                        FPeriodinterval4 = ""
+                        FPeriodinterval4 = 0
                     Else
                         FPeriodinterval4 = dtWeatherDataDetails.Rows(incRows)("FPeriodinterval4")
                     End If
@@ -1741,7 +1741,7 @@ Partial Public Class Main
 
                     Dim ForecastDate4 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("ForecastDate4")) = True Then
-                        ForecastDate4 = ""
+                        ForecastDate4 = #1/1/1900#
                     Else
                         ForecastDate4 = dtWeatherDataDetails.Rows(incRows)("ForecastDate4")
                     End If
@@ -1798,7 +1798,7 @@ Partial Public Class Main
                     ' Forecast period 5 has the same ten columns, with the suffix 5.
                     Dim FPeriodinterval5 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("FPeriodinterval5")) = True Then
-                        FPeriodinterval5 = ""
+                        FPeriodinterval5 = 0
                     Else
                         FPeriodinterval5 = dtWeatherDataDetails.Rows(incRows)("FPeriodinterval5")
                     End If
@@ -1812,7 +1812,7 @@ Partial Public Class Main
 
                     Dim ForecastDate5 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("ForecastDate5")) = True Then
-                        ForecastDate5 = ""
+                        ForecastDate5 = #1/1/1900#
                     Else
                         ForecastDate5 = dtWeatherDataDetails.Rows(incRows)("ForecastDate5")
                     End If
@@ -1869,7 +1869,7 @@ Partial Public Class Main
                     ' Forecast period 6 has the same ten columns, with the suffix 6.
                     Dim FPeriodinterval6 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("FPeriodinterval6")) = True Then
-                        FPeriodinterval6 = ""
+                        FPeriodinterval6 = 0
                     Else
                         FPeriodinterval6 = dtWeatherDataDetails.Rows(incRows)("FPeriodinterval6")
                     End If
@@ -1883,7 +1883,7 @@ Partial Public Class Main
 
                     Dim ForecastDate6 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("ForecastDate6")) = True Then
-                        ForecastDate6 = ""
+                        ForecastDate6 = #1/1/1900#
                     Else
                         ForecastDate6 = dtWeatherDataDetails.Rows(incRows)("ForecastDate6")
                     End If
@@ -1941,7 +1941,7 @@ Partial Public Class Main
                     ' unlike the short-term block.
                     Dim FPeriodinterval7 As Integer
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("FPeriodinterval7")) = True Then
-                        FPeriodinterval7 = ""
+                        FPeriodinterval7 = 0
                     Else
                         FPeriodinterval7 = dtWeatherDataDetails.Rows(incRows)("FPeriodinterval7")
                     End If
@@ -1955,7 +1955,7 @@ Partial Public Class Main
 
                     Dim ForecastDate7 As Date
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("ForecastDate7")) = True Then
-                        ForecastDate7 = ""
+                        ForecastDate7 = #1/1/1900#
                     Else
                         ForecastDate7 = dtWeatherDataDetails.Rows(incRows)("ForecastDate7")
                     End If
