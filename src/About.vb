@@ -460,8 +460,7 @@ gotoBottom:
                     Exit Sub
                 Else
                     Main.CloseAll()
-                    ScreenOptions.MdiParent = Main
-                    ScreenOptions.Show()
+                    Main.ShowScreenDetails()
                     Me.Close()
                 End If
             End If

@@ -75,7 +75,8 @@ Partial Public Class AddContent
       graphicImage.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
       graphicImage.DrawImage(objImage, 0, 0, bmp.Width, bmp.Height)
       ' No format is given, so the file is written as PNG whatever extension destinationFile has.
-      bmp.Save(destinationFile)
+      ' The native image writer takes the path as given; GetFullPath puts it in the system's own form.
+      bmp.Save(IO.Path.GetFullPath(destinationFile))
       RenameImage(destinationFile, xNewName)
     Catch ex As Exception
       xFunctionName = "AC_CopyImage"
@@ -135,7 +136,7 @@ Partial Public Class AddContent
       graphicImage = Graphics.FromImage(bmp)
       graphicImage.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
       graphicImage.DrawImage(objImage, 0, 0, bmp.Width, bmp.Height)
-      bmp.Save(destinationFile)
+      bmp.Save(IO.Path.GetFullPath(destinationFile))
       RenameImage(destinationFile, xNewName)
     Catch ex As Exception
       xFunctionName = "AC_CopyLogo"

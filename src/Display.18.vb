@@ -541,7 +541,7 @@ Partial Public Class Display
     End Sub
 
     ' ixsaVex Pro logo
-    Private Sub DPLogoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DPLogoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPLogoTimer.Tick
         ' Flash the ixsaVex Pro Text
         If xDPTextisA = True Then
             pbDPText.Image = My.Resources.ixsaVex_PRO_Text_B
@@ -558,7 +558,7 @@ Partial Public Class Display
     End Sub
 
     ' ixsaVex Pro logo
-    Private Sub DPLogoPositionTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DPLogoPositionTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPLogoPositionTimer.Tick
         ' Switch to the other top corner and move the ixsaVex Pro logo
         If xDPLogoPosition = "TL" Then
             xDPLogoPosition = "TR"

@@ -553,7 +553,7 @@ Partial Public Class Display1A
     ''' This sub has no Handles clause, so it runs only when attached with AddHandler. Two ticks
     ''' make one full flash cycle.
     ''' </summary>
-    Private Sub DPLogoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DPLogoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPLogoTimer.Tick
         ' this timer handles the flashing dplogo
 
         If xDPTextisA = True Then
@@ -573,7 +573,7 @@ Partial Public Class Display1A
     ''' The position starts as Nothing, which is not equal to "TL", so the first tick moves the logo
     ''' to the top-left. After that, each tick swaps between "TL" and "TR".
     ''' </summary>
-    Private Sub DPLogoPositionTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DPLogoPositionTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPLogoPositionTimer.Tick
         ' this timer handles the moving of dplogo
 
         ' first update the current logo position string

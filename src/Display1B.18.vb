@@ -474,7 +474,7 @@ Partial Public Class Display1B
     ''' This sub has no Handles clause, so it runs only when attached with AddHandler. Each tick
     ''' swaps the text artwork between image A and image B.
     ''' </summary>
-    Private Sub DPLogoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DPLogoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPLogoTimer.Tick
         ' The image is chosen from the flag before the flag flips, so the flag records which text
         ' image was showing before this tick. With the default False, the first tick shows image A
         ' and sets the flag to True.
@@ -493,7 +493,7 @@ Partial Public Class Display1B
     ''' <summary>
     ''' This sub has no Handles clause, so it runs only when attached with AddHandler.
     ''' </summary>
-    Private Sub DPLogoPositionTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DPLogoPositionTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPLogoPositionTimer.Tick
 
         ' The position flips before it is applied, so each tick moves the art to the other corner.
         ' Any value other than "TL", including the initial Nothing, counts as right and switches

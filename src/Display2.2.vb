@@ -53,7 +53,7 @@ Partial Public Class Display2
     ''' This is captured at construction from the folder holding the executable, not from the
     ''' current working directory.
     ''' </summary>
-    Dim xMapPath As String = Application.StartupPath
+    Dim xMapPath As String = System.Windows.Forms.Application.StartupPath
 
     Dim xAdvertiserTitle As String = ""
     Dim xAdFileName As String = ""

@@ -128,7 +128,7 @@ Partial Public Class EditContentEdit
 
             ' The scaled copy is written under destinationFile first and then renamed to the
             ' timestamp name. That name comes back to the caller through xNewName.
-            imgDest.Save(destinationFile)
+            imgDest.Save(IO.Path.GetFullPath(destinationFile))
 
             RenameImage(destinationFile, xNewName)
 
@@ -225,8 +225,8 @@ Partial Public Class EditContentEdit
             graphicSource.InterpolationMode = InterpolationMode.HighQualityBicubic
             graphicSource.DrawImage(imgSource, 0, 0, imgDest.Width, imgDest.Height)
 
-            ' save the new image to the destination file
-            imgDest.Save(destinationFile)
+            ' save the new image to the destination file (GetFullPath gives the native image writer the system's own path form)
+            imgDest.Save(IO.Path.GetFullPath(destinationFile))
 
             RenameImage(destinationFile, xNewName)
 

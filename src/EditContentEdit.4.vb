@@ -1795,6 +1795,7 @@ Partial Public Class EditContentEdit
             ' The title is set only if SetLayoutParameters did not throw, and it is empty when
             ' AdName is NULL. Errors in this block go only to the console, not to the status log.
             tbTitle.Text = xAdName
+            ShowStoredLayout()
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try

@@ -1,16 +1,16 @@
 Partial Public Class EditScreenEdit
     Inherits System.Windows.Forms.Form
 
-    Private Sub WizardEditScreen_BackButtonClick(ByVal sender As KellermanSoftware.ThemedWizard.Wizard, ByVal args As KellermanSoftware.ThemedWizard.WizardClickEventArgs)
+    Private Sub WizardEditScreen_BackButtonClick(ByVal sender As KellermanSoftware.ThemedWizard.Wizard, ByVal args As KellermanSoftware.ThemedWizard.WizardClickEventArgs) Handles WizardEditScreen.BackButtonClick
 
     End Sub
 
-    Private Sub WizardEditScreen_CancelButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WizardEditScreen_CancelButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WizardEditScreen.CancelButtonClick
         ' Returns without saving.
         Main.ShowScreenDetails()
     End Sub
 
-    Private Sub WizardEditScreen_FinishButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WizardEditScreen_FinishButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WizardEditScreen.FinishButtonClick
 
         EditScreenNow()
 

@@ -11,7 +11,7 @@ Partial Public Class EditScreenEdit
     ''' wizard's own page order: LocationDetails, SetTimeDisplay, WorkingDays, Monday through
     ''' Sunday, then WizFinish.
     ''' </summary>
-    Private Sub WizardEditScreen_NextButtonClick(ByVal sender As KellermanSoftware.ThemedWizard.Wizard, ByVal args As KellermanSoftware.ThemedWizard.WizardNextButtonClickEventArgs)
+    Private Sub WizardEditScreen_NextButtonClick(ByVal sender As KellermanSoftware.ThemedWizard.Wizard, ByVal args As KellermanSoftware.ThemedWizard.WizardNextButtonClickEventArgs) Handles WizardEditScreen.NextButtonClick
 
 
         ' An ElseIf chain stops testing conditions once one branch has run. Setting
@@ -19,9 +19,8 @@ Partial Public Class EditScreenEdit
         ' click, so one click moves exactly one page and saves exactly one page's controls.
         If WizardEditScreen.CurrentPageIndex = ScreenName.PageIndex Then
             ' Both bounds are inclusive: 4 and 45 characters pass, 3 and 46 fail. Length counts
-            ' every character as typed, spaces included, so four spaces pass. The limit applies to
-            ' the raw text, before the quote doubling done when LocationDetails is left. A
-            ' 45-character title with two apostrophes is stored in xLocationName as 47 characters.
+            ' every character as typed, spaces included, so four spaces pass. The text is stored
+            ' as typed; apostrophes need no escaping, since the save sends it as a parameter.
             If tbScreenName.Text.Length < 4 Or tbScreenName.Text.Length > 45 Then
                 System.Windows.Forms.MessageBox.Show("Title must contain between 4 and 45 characters")
                 ' Cancel keeps the wizard on the title page. This branch never sets
@@ -44,11 +43,6 @@ Partial Public Class EditScreenEdit
             ' read only here. A title edited later reaches xLocationName only when Next is pressed
             ' on LocationDetails again. Unlike the fields below, it gets no single-space fallback.
             xLocationName = tbScreenName.Text.ToString()
-            ' Each single quote is doubled, which is the form a single-quoted SQL string literal
-            ' needs: Joe's Cafe becomes Joe''s Cafe. The field then holds the escaped text, not
-            ' what was typed. Code that reads it must not escape it again, and shows two quotes
-            ' wherever it displays the value unchanged.
-            xLocationName = Replace(xLocationName, "'", "''")
 
             ' An empty box is stored as one space, never as an empty string, and the same rule
             ' holds for every location field down to xEmail. Only a length of zero triggers it, so
@@ -106,20 +100,6 @@ Partial Public Class EditScreenEdit
             Else
                 xEmail = " "
             End If
-
-            ' Quotes are doubled after the empty check, so the one-space fallback passes through
-            ' unchanged. Every field is rebuilt from its text box on each Next from this page.
-            ' Going back and pressing Next again therefore escapes the typed text once, not the
-            ' value that was already escaped.
-            xBusinessName = Replace(xBusinessName, "'", "''")
-            xContactPerson = Replace(xContactPerson, "'", "''")
-            xAddress1 = Replace(xAddress1, "'", "''")
-            xAddress2 = Replace(xAddress2, "'", "''")
-            xCity = Replace(xCity, "'", "''")
-            xState = Replace(xState, "'", "''")
-            xZip = Replace(xZip, "'", "''")
-            xTel = Replace(xTel, "'", "''")
-            xEmail = Replace(xEmail, "'", "''")
 
             ' For an R2 account the clock is forced off before the radio buttons below are set
             ' from xShowTime, so No is always the checked radio for R2. The order matters. If this

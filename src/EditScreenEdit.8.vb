@@ -10,7 +10,7 @@ Partial Public Class EditScreenEdit
     ''' Runs on focus loss. An empty title gets "Enter Title", 1 to 3 or more than 45 characters
     ''' gets the range message, and 4 to 45 clears the error.
     ''' </summary>
-    Private Sub ScreenName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub ScreenName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbScreenName.Validating
         If tbScreenName.Text.Length = 0 Then
             epValidation.SetError(tbScreenName, "Enter Title")
         ElseIf tbScreenName.Text.Length < 4 Or tbScreenName.Text.Length > 45 Then

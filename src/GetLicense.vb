@@ -9,4 +9,12 @@ Public Class GetLicense
         ' Ends the whole application, not just this borderless notice.
         Application.Exit()
     End Sub
+
+    Private Sub llFeatureList_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llFeatureList.LinkClicked
+        Try
+            Help.ShowHelp(Me, "ixsaVexHelp.chm", "features.htm")
+        Catch ex As Exception
+            Console.WriteLine(ex.Message)
+        End Try
+    End Sub
 End Class

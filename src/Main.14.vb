@@ -24,10 +24,10 @@ Partial Public Class Main
     Private xAudio4Available As String
     Private xAudio4 As String
     ''' <summary>
-    ''' Filled once per location by Get_CustomMessage_Data. It must already be a DataTable instance
-    ''' before the first call, because Fill does not create it.
+    ''' Filled once per location by Get_CustomMessage_Data, which creates it before Fill (one per
+    ''' thread, like condbixsaVex).
     ''' </summary>
-    Dim dtCustomMessageDetails As DataTable
+    <ThreadStatic()> Shared dtCustomMessageDetails As DataTable
 
     '***********************************************
     'MAIN ROUTINES TO BE CALLED ON LOGIN OR TIMER
@@ -394,7 +394,7 @@ IncRowsLabel:
             Dim incRows As Integer = 0
 IncRowsLabel:
             While (incRows < MaxRows)
-                xHost = DataSet.Tables("daLocation").Rows(0)("Host")
+                xHost = DataSet.Tables("daLocation").Rows(incRows)("Host")
                 xLocationID = DataSet.Tables("daLocation").Rows(incRows)("LocationID")
                 If IsDBNull(DataSet.Tables("daLocation").Rows(incRows)("LocUniqueID")) Then
                     xLocUniqueID = ""
@@ -473,7 +473,7 @@ IncRowsLabel:
 
             ' Set on every call before Open, since the end of the fetch below closes and disposes
             ' this shared connection.
-            condbixsaVex.ConnectionString = My.Settings.CustomMessageServiceConnectionString
+            condbixsaVex = New SqlConnection(My.Settings.CustomMessageServiceConnectionString)
 
             'Open Connection and Retrieve Data.
             condbixsaVex.Open()
@@ -487,6 +487,7 @@ IncRowsLabel:
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@LocUniqueID", xLocUniqueID)
             cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
 
+            dtCustomMessageDetails = New DataTable
             dadbixsaVex.Fill(dtCustomMessageDetails)
             condbixsaVex.Close()
             condbixsaVex.Dispose()
@@ -685,7 +686,7 @@ IncRowsLabel:
             Dim incRows As Integer = 0
 IncRowsLabel:
             While (incRows < MaxRows)
-                xHost = DataSet.Tables("daLocation").Rows(0)("Host")
+                xHost = DataSet.Tables("daLocation").Rows(incRows)("Host")
                 xLocationID = DataSet.Tables("daLocation").Rows(incRows)("LocationID")
                 If IsDBNull(DataSet.Tables("daLocation").Rows(incRows)("LocUniqueID")) Then
                     xLocUniqueID = ""

@@ -32,7 +32,7 @@ Partial Public Class Main
             Dim xURL As String
             Dim xLastUpdated As Date
             Dim xNewsFolderID As Integer
-            condbixsaVex.ConnectionString = My.Settings.RSSFeedServiceConnectionString
+            condbixsaVex = New SqlConnection(My.Settings.RSSFeedServiceConnectionString)
             condbixsaVex.Open()
 
             Dim xSQLStmt As String
@@ -44,6 +44,7 @@ Partial Public Class Main
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@LocUniqueID", If(xLocUniqueID, ""))
             cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
 
+            dtRSSFeedDetails = New DataTable
             dadbixsaVex.Fill(dtRSSFeedDetails)
             condbixsaVex.Close()
             condbixsaVex.Dispose()
@@ -303,7 +304,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private dtRSSFeedDetails As DataTable
+    <ThreadStatic()> Private Shared dtRSSFeedDetails As DataTable
 
     Private Sub refreshChannels()
         If RssNewsDataSet.NewsChannel.Count = 0 Then
@@ -498,7 +499,7 @@ Partial Public Class Main
             isAvailable = My.Computer.Network.IsAvailable
             'Start the retreival
             Dim returnThread As System.Threading.Thread
-            returnThread = New System.Threading.Thread(AddressOf Me.Get_RSS_News_Items)
+            returnThread = New System.Threading.Thread(AddressOf Me.Get_CustomMessage_And_RSS)
             returnThread.Start()
         Catch ex As Exception
             Console.WriteLine(xValue)

@@ -10,13 +10,13 @@ Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fill targets of the central pulls (Main.4, 5, 7 and 8). Each pull clears its table before it
-    ''' fills it, so a failed pass leaves no rows behind for the next one.
+    ''' Fill targets of the central pulls (Main.4, 5, 7 and 8), one per thread like condbixsaVex.
+    ''' Each pull fills a new table, so a failed pass leaves no rows behind for the next one.
     ''' </summary>
-    Dim dtLocationDetails As New DataTable
-    Dim dtCampaignDetails As New DataTable
-    Dim dtAdSpreadDetails As New DataTable
-    Dim dtWeatherDataDetails As New DataTable
+    <ThreadStatic()> Shared dtLocationDetails As DataTable
+    <ThreadStatic()> Shared dtCampaignDetails As DataTable
+    <ThreadStatic()> Shared dtAdSpreadDetails As DataTable
+    <ThreadStatic()> Shared dtWeatherDataDetails As DataTable
 
     ''' <summary>
     ''' Location settings that Get_LocationDetails_Data reads and hands on to UpdateLocationDetails.
@@ -709,6 +709,15 @@ Partial Public Class Main
 #End Region
 
 #Region "News and weather"
+
+    ''' <summary>
+    ''' The work of CustomAndRSSTimer: the custom messages of an active remote location, then the
+    ''' news items of the RSS channels.
+    ''' </summary>
+    Private Sub Get_CustomMessage_And_RSS()
+        If xRemoteService = True And xIsActive = True Then Get_CustomMessage()
+        Get_RSS_News_Items()
+    End Sub
 
     ''' <summary>
     ''' Pulls the weather of every zip code the campaigns show (Campaign.WeatherZipCode1-4) through

@@ -29,7 +29,7 @@ Partial Public Class Main
         StatusLabel.Text = "Updating Screen Information"
         Try
             ' The central server's connection string is the RemoteServiceConnectionString setting.
-            condbixsaVex.ConnectionString = My.Settings.RemoteServiceConnectionString
+            condbixsaVex = New SqlConnection(My.Settings.RemoteServiceConnectionString)
             ' This Open runs inside the outer Try, so an unreachable server ends in the outer
             ' catch. That catch writes an "Error: ...-All" entry and skips the local save.
             condbixsaVex.Open()
@@ -50,9 +50,9 @@ Partial Public Class Main
             ' SqlClient binds by name: "@LocUniqueID" must match the marker in the query text.
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@LocUniqueID", xLocUniqueID)
             cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
-            ' Fill adds to whatever dtLocationDetails already holds. Only the Finally block in the
-            ' local-save section empties it. Every read below uses Rows(0), so that row must be
-            ' the one fetched by this call.
+            ' Fill adds to whatever dtLocationDetails already holds, so each call fills a new one. Every
+            ' read below uses Rows(0), so that row must be the one fetched by this call.
+            dtLocationDetails = New DataTable
             dadbixsaVex.Fill(dtLocationDetails)
             ' The connection is closed right after Fill. Every read below works on the
             ' disconnected DataTable, so a server failure can only surface during Open or Fill.

@@ -138,7 +138,7 @@ Partial Public Class Main
             ' This connection field is closed and disposed after the fill below, so its connection
             ' string is set again on every call before Open. The number after the comma in Data
             ' Source is the TCP port.
-            condbixsaVex.ConnectionString = My.Settings.RemoteServiceConnectionString
+            condbixsaVex = New SqlConnection(My.Settings.RemoteServiceConnectionString)
 
             condbixsaVex.Open()
 
@@ -160,8 +160,8 @@ Partial Public Class Main
             cbdbixsaVex = New SqlClient.SqlCommandBuilder(dadbixsaVex)
 
             ' Fill adds to whatever rows dtCampaignDetails already holds, and MaxRows below counts
-            ' them all. The Clear near the end of the method is what keeps the next call's count
-            ' equal to that call's own fetch.
+            ' them all, so each call fills a new table: a pass that failed leaves no rows behind.
+            dtCampaignDetails = New DataTable
             dadbixsaVex.Fill(dtCampaignDetails)
             ' The server connection is closed before any local write, so it is not held open while
             ' the per-row inserts run.

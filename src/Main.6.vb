@@ -21,7 +21,8 @@ Partial Public Class Main
     Dim xLocUniqueID As String
     Dim xLocationID As Integer
 
-    Dim MaxRows As Integer
+    ' One copy per thread: the sync, feed and UI threads each loop on their own row count.
+    <ThreadStatic()> Shared MaxRows As Integer
 
 
 #Region "SYNC"

@@ -90,7 +90,7 @@ Partial Public Class Main
             Dim sqlconnection2 As SqlConnection
 
             ' The central server's connection string is the RemoteServiceConnectionString setting.
-            condbixsaVex.ConnectionString = My.Settings.RemoteServiceConnectionString
+            condbixsaVex = New SqlConnection(My.Settings.RemoteServiceConnectionString)
             condbixsaVex.Open()
 
             ' SqlClient binds by name: the AddWithValue name must match the marker in the query.
@@ -102,8 +102,9 @@ Partial Public Class Main
             ' value when the query runs.
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@LocUniqueID", If(xLocUniqueID, ""))
             cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
-            ' Fill adds rows to whatever the table already holds. It is cleared only after a full
-            ' copy completes, so MaxRows counts every row present at this point.
+            ' Fill adds rows to whatever the table already holds, so each call fills a new one and
+            ' MaxRows counts only this location's rows.
+            dtAdSpreadDetails = New DataTable
             dadbixsaVex.Fill(dtAdSpreadDetails)
             ' The server connection is closed before any local work starts, so it is not held open
             ' during the per-row inserts.

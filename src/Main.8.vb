@@ -44,7 +44,7 @@ Partial Public Class Main
 
             ' The weather server's connection string is the WeatherServiceConnectionString setting.
             Dim DSN As String = My.Settings.WeatherServiceConnectionString 'Connection Information
-            condbixsaVex.ConnectionString = DSN
+            condbixsaVex = New SqlConnection(DSN)
             ' The connection is opened explicitly so it stays open across the adapter setup and
             ' the Fill. It is closed again before the loop, so it is never held during the per-row
             ' local writes.
@@ -63,9 +63,10 @@ Partial Public Class Main
             dadbixsaVex.SelectCommand.Parameters.AddWithValue("@Zip", If(xWeatherZipCode, ""))
             cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex) 'Commandbuilder
             ' Fill appends to whatever dtWeatherDataDetails already holds, which is why the table
-            ' is cleared after the loop. Every column name read in the loop must exist in this
+            ' is created anew first. Every column name read in the loop must exist in this
             ' result. A missing column makes the row indexer throw. The outer handler catches
             ' that, and the remaining rows of this call are not written.
+            dtWeatherDataDetails = New DataTable
             dadbixsaVex.Fill(dtWeatherDataDetails)
 
             ' The remote connection is released here. Everything after this point reads from the

@@ -19,13 +19,14 @@ Partial Public Class Main
     Dim xLogo2Available As String
 
     ''' <summary>
-    ''' These objects are fields and live across calls. The data table and connection are disposed
-    ''' inside Check_Get_Horoscope_Data after use.
+    ''' The central pulls' connection, adapter and tables: one set per thread, since the sync, the
+    ''' feed and the UI threads pull at the same time. Each pull creates its own connection and
+    ''' table and disposes of them after use.
     ''' </summary>
-    Dim condbixsaVex As New SqlConnection
-    Dim dadbixsaVex As SqlDataAdapter
-    Dim cbdbixsaVex As SqlCommandBuilder
-    Dim dtHoroscopeDataDetails As DataTable
+    <ThreadStatic()> Shared condbixsaVex As SqlConnection
+    <ThreadStatic()> Shared dadbixsaVex As SqlDataAdapter
+    <ThreadStatic()> Shared cbdbixsaVex As SqlCommandBuilder
+    <ThreadStatic()> Shared dtHoroscopeDataDetails As DataTable
 
     Private Sub Check_Get_Horoscope_Data()
         ' Precondition: curCulture must be set before this runs. The thread uses en-US while this
@@ -78,7 +79,7 @@ Partial Public Class Main
         Try
             StatusLabel.Text = "Updating LIVE Horoscope"
             'Get Connected to ixsaVex LIVE
-            condbixsaVex.ConnectionString = My.Settings.HoroscopeServiceConnectionString
+            condbixsaVex = New SqlConnection(My.Settings.HoroscopeServiceConnectionString)
             condbixsaVex.Open()
             Dim xSqlString As String
             ' The strDMS numbers do not follow the sign order. Each one is tied to a single sign
@@ -90,8 +91,9 @@ Partial Public Class Main
             Console.WriteLine(xSqlString)
             dadbixsaVex = New SqlDataAdapter(xSqlString, condbixsaVex)
             cbdbixsaVex = New SqlCommandBuilder(dadbixsaVex)
-            ' Fill adds to the rows already in this shared table, so the table is cleared after
-            ' use to keep Rows(0) as this call's row.
+            ' Fill adds to the rows already in a table, so each call fills a new one to keep
+            ' Rows(0) as this call's row.
+            dtHoroscopeDataDetails = New DataTable
             dadbixsaVex.Fill(dtHoroscopeDataDetails)
             ' The live connection is closed straight after the fetch, before any local write.
             condbixsaVex.Close()

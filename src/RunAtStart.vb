@@ -80,7 +80,7 @@ Public Class RunAtStart
 
             If xRunAtStart = False Then
                 Try
-                    Dim regKeyRun As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    Dim regKeyRun As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
                     ' The value is checked again here, so one added since the form loaded is left
                     ' as it is.
                     If regKeyRun.GetValue("ixsaVex") Is Nothing Then

@@ -198,7 +198,7 @@ Public Class TemplateAddNew
             Dim reader As System.IO.StreamReader
             Dim xTemplateLicenseInfo As String
             ' For example "SpringSet.zip" gives the folder "SpringSet" under the temp folder.
-            xZippedFolder = Replace(xZippedFileName, ".zip", "")
+            xZippedFolder = Replace(xZippedFileName, ".zip", "", 1, -1, CompareMethod.Text)
             Dim xLicenseFile As String = xTempFolder & "\" & xZippedFolder & "\LicenseFile.txt"
 
             reader = New System.IO.StreamReader(xLicenseFile)
@@ -380,7 +380,7 @@ Public Class TemplateAddNew
             Try
                 Dim reader As System.IO.StreamReader
                 Dim xTemplateInfo As String
-                xZippedFolder = Replace(xZippedFileName, ".zip", "")
+                xZippedFolder = Replace(xZippedFileName, ".zip", "", 1, -1, CompareMethod.Text)
                 Dim xDataFile As String = xTempFolder & "\" & xZippedFolder & "\DataFile.txt"
 
                 reader = New System.IO.StreamReader(xDataFile)

@@ -302,7 +302,7 @@ Public Class TemplateShowFlash
                 AxShockwaveFlash1.SetVariable("Email", xEmail)
                 AxShockwaveFlash1.SetVariable("Logo", xLogo)
                 AxShockwaveFlash1.SetVariable("Address", xAddress1)
-                AxShockwaveFlash1.SetVariable("Image", xAddress2)
+                AxShockwaveFlash1.SetVariable("Image", xImage1)
                 AxShockwaveFlash1.SetVariable("City", xCity)
                 AxShockwaveFlash1.SetVariable("State", xState)
                 AxShockwaveFlash1.SetVariable("Zip", xZip)

@@ -1,0 +1,114 @@
+''' <summary>
+''' The screen-2 player with transitions (Location row 2, TransitionType 1 or 2), the second of the pair it
+''' plays with Display2A: each form shows an item, fades in over the other and, a second before the item
+''' ends (MoveNext), has the other show the next one; then it fades out. The banner and the clock are the
+''' DisplayBanner2 and Time2 forms. The screen-1 twin is Display1B.
+''' </summary>
+Partial Public Class Display2B
+    Inherits System.Windows.Forms.Form
+
+    Private Sub EnterDisplayLog(ByVal campaignName As String, ByVal duration As Integer)
+        DisplayShared.WriteDisplayLog(xLocationName, xLocUniqueID, campaignName, duration)
+    End Sub
+
+    ''' <summary>Display2A hands the next item over; the first time it shows this form.</summary>
+    Friend Sub PlayNext()
+        If Not Visible Then Show()
+        ShowDisplay()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the next scheduled item in this form: lays its Campaign's panels out and calls each panel's
+    ''' renderer, panel A last, whose end (ResetAdSpread, MoveNext, FadeIn) marks the item displayed and
+    ''' arms the timers. With nothing scheduled, lblNoContent shows and the pair looks again after xDuration.
+    ''' </summary>
+    Private Sub ShowDisplay()
+        Dim outer() As Panel = {DisplayPanelA_BG, DisplayPanelB_BG, DisplayPanelC_BG, DisplayPanelD_BG}
+        Dim inner() As Panel = {DisplayPanelA, DisplayPanelB, DisplayPanelC, DisplayPanelD}
+        CurrDateTime = Now
+        Try
+            DisplayShared.HideContent(inner)
+            lblNoContent.Visible = False
+            Me.BringToFront()
+            Dim row As DataRow = Nothing
+            If DisplayShared.NextAdSpread(xLocUniqueID, xAdSpreadID, xCampaignID, xDuration) Then row = DisplayShared.CampaignRow(xCampaignID)
+            If xDuration < 1 Then xDuration = 30
+            If row Is Nothing Then
+                For Each p As Panel In outer
+                    p.Visible = False
+                Next
+                DisplayShared.ShowNoContent(lblNoContent)
+                MoveNext()
+                FadeIn()
+            Else
+                DisplayShared.ReadItem(row, xCampaignName, xLayout, xLayoutBGColor, xLayoutBorderThick, xAdType, xAdType2, xAdType3, xAdType4,
+                    xMediaType, xMediaType2, xMediaType3, xMediaType4, xAdFileName, xAdFileName2, xAdFileName3, xAdFileName4,
+                    xPanelA_BGColor, xPanelB_BGColor, xPanelC_BGColor, xPanelD_BGColor)
+                xShowPanels = DisplayShared.LayoutPanels(xLayout, ClientRectangle, xLayoutBorderThick, xLayoutBGColor, outer, inner,
+                    {xPanelA_BGColor, xPanelB_BGColor, xPanelC_BGColor, xPanelD_BGColor})
+                xDisplayFill = (xShowPanels = 1)
+                xDisplayPanelA_W = DisplayPanelA.Width : xDisplayPanelA_H = DisplayPanelA.Height
+                xDisplayPanelB_W = DisplayPanelB.Width : xDisplayPanelB_H = DisplayPanelB.Height
+                xDisplayPanelC_W = DisplayPanelC.Width : xDisplayPanelC_H = DisplayPanelC.Height
+                xDisplayPanelD_W = DisplayPanelD.Width : xDisplayPanelD_H = DisplayPanelD.Height
+                For n As Integer = xShowPanels To 1 Step -1
+                    ShowPanel(n, row)
+                Next
+            End If
+            pbDPLogo.BringToFront()
+            pbDPText.BringToFront()
+            DisplayShared.RaiseOverlays("Time2", "DisplayBanner2")
+        Catch ex As Exception
+            Main.UpdateStatusLog("DSP2B_ShowDisplay", "Error: " & ex.Message)
+            MoveNext()
+        End Try
+    End Sub
+
+    ''' <summary>Panel n's renderer by its AdType; the types this form has none for go to DisplayShared.</summary>
+    Private Sub ShowPanel(ByVal n As Integer, ByVal row As DataRow)
+        Dim adType As String = Choose(n, xAdType, xAdType2, xAdType3, xAdType4)
+        Select Case adType & n
+            Case "Template1" : ShowFlash()
+            Case "Template3" : ShowFlash3()
+            Case "Template4" : ShowFlash4()
+            Case "News1" : ShowNews1()
+            Case "News2" : ShowNews2()
+            Case "News3" : ShowNews3()
+            Case "News4" : ShowNews4()
+            Case "Horoscope1" : ShowHoroscope1()
+            Case "Horoscope2" : ShowHoroscope2()
+            Case "Horoscope3" : ShowHoroscope3()
+            Case "Horoscope4" : ShowHoroscope4()
+            Case Else
+                DisplayShared.ShowItem(adType, n, row, Choose(n, AxShockwaveFlash1, AxShockwaveFlash2, AxShockwaveFlash3, AxShockwaveFlash4),
+                    Choose(n, pbShowPlaylistPicture, pbShowPlaylistPicture2, pbShowPlaylistPicture3, pbShowPlaylistPicture4),
+                    Choose(n, AxWindowsMediaPlayer1, AxWindowsMediaPlayer2, AxWindowsMediaPlayer3, AxWindowsMediaPlayer4),
+                    Choose(n, DisplayBrowser1, DisplayBrowser2, DisplayBrowser3, DisplayBrowser4), xMapPath)
+                If n = 1 Then
+                    EnterDisplayLog(xCampaignName, xDuration)
+                    ResetAdSpread()
+                    MoveNext()
+                    FadeIn()
+                End If
+        End Select
+    End Sub
+
+    ''' <summary>A second before this item ends, Display2A shows the next one.</summary>
+    Private Sub DisplayTimer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayTimer2.Tick
+        DisplayTimer2.Enabled = False
+        Display2A.PlayNext()
+    End Sub
+
+    ''' <summary>The item has ended and Display2A covers the screen.</summary>
+    Private Sub DisplayTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayTimer.Tick
+        DisplayTimer.Enabled = False
+        FadeOut()
+    End Sub
+
+    ''' <summary>A free-demo run ends after its 30 minutes.</summary>
+    Private Sub FreeDemoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FreeDemoTimer.Tick
+        FreeDemoTimer.Enabled = False
+        Me.Close()
+    End Sub
+
+End Class
