@@ -18,7 +18,7 @@ Public Class AddToPlaylist
     Private Sub AddToPlaylist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Each box is named after its AdSpread column.
         For Each xDay As String In New String() {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
-            flpDays.Controls.Add(New CheckBox With {.Name = xDay, .Text = xDay, .Checked = True, .Width = 75})
+            flpDays.Controls.Add(New CheckBox With {.Name = xDay, .Text = xDay, .Checked = True, .AutoSize = True})
         Next
         For i As Integer = 1 To 24
             flpTimeSlots.Controls.Add(New CheckBox With {.Name = "TimeSlot" & i, .Text = Format(i - 1, "00") & ":00", .Checked = True, .Width = 70})

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Partial Public Class DemoDisplay
     Inherits System.Windows.Forms.Form
 
-    Private Sub DemoDisplay_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DemoDisplay_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             AxShockwaveFlash1.Hide()
             pbShowPlaylistPicture.Hide()

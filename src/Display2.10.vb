@@ -525,7 +525,12 @@ Partial Public Class Display2
                 End If
 
                 ' Deleting the cache and history of Internet Explorer to prevent "save page" warning prompt
-                DeleteUrlCacheEntry(xURL)
+                ' wininet is Windows only; without it the page is still shown.
+                Try
+                    DeleteUrlCacheEntry(xURL)
+                Catch ex As Exception
+                    Console.WriteLine(ex.Message)
+                End Try
 
                 DisplayBrowser1.Navigate(New Uri(xURL))
             Catch ex As UriFormatException

@@ -225,6 +225,7 @@ Partial Public Class Display2
                 ' 1800000 ms = 30 minutes.
                 FreeDemoTimer.Interval = 1800000
                 FreeDemoTimer.Enabled = True
+                DemoDisplayMessage.Show()
             End If
             ''''''''if licensed is false then close the program
             If Not (xLicensed) And Not (xFreeDemo) Then

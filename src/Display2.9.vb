@@ -88,8 +88,8 @@ Partial Public Class Display2
                 ' StretchImage scales the picture to the panel's exact size and ignores the
                 ' image's aspect ratio.
                 pbShowPlaylistPicture.SizeMode = PictureBoxSizeMode.StretchImage
-                ' Image.FromFile keeps the file open while the image is in use.
-                pbShowPlaylistPicture.Image = Image.FromFile(xAdPath)
+                ' LoadImage reads the file the way File calls do, so the \ path resolves here too.
+                pbShowPlaylistPicture.Image = DisplayShared.LoadImage(xAdPath)
 
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
@@ -186,7 +186,7 @@ Partial Public Class Display2
                 xAdPath = xMapPath & "\Manager\CustomAds\" & xAdFileName2
 
                 pbShowPlaylistPicture2.SizeMode = PictureBoxSizeMode.StretchImage
-                pbShowPlaylistPicture2.Image = Image.FromFile(xAdPath)
+                pbShowPlaylistPicture2.Image = DisplayShared.LoadImage(xAdPath)
 
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
@@ -271,7 +271,7 @@ Partial Public Class Display2
                 xAdPath = xMapPath & "\Manager\CustomAds\" & xAdFileName3
 
                 pbShowPlaylistPicture3.SizeMode = PictureBoxSizeMode.StretchImage
-                pbShowPlaylistPicture3.Image = Image.FromFile(xAdPath)
+                pbShowPlaylistPicture3.Image = DisplayShared.LoadImage(xAdPath)
 
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
@@ -355,7 +355,7 @@ Partial Public Class Display2
                 xAdPath = xMapPath & "\Manager\CustomAds\" & xAdFileName4
 
                 pbShowPlaylistPicture4.SizeMode = PictureBoxSizeMode.StretchImage
-                pbShowPlaylistPicture4.Image = Image.FromFile(xAdPath)
+                pbShowPlaylistPicture4.Image = DisplayShared.LoadImage(xAdPath)
 
             Catch ex As Exception
                 Console.WriteLine(ex.Message)

@@ -250,6 +250,7 @@ Partial Public Class Display2A
                 ' 1,800,000 ms is 30 minutes.
                 FreeDemoTimer.Interval = 1800000
                 FreeDemoTimer.Enabled = True
+                DemoDisplayMessage.Show()
             End If
 
             'If account not active and not free demo, then shutdown

@@ -621,7 +621,7 @@ Partial Public Class Main
                 StatusLabel.Text = "Downloading " & If(xCustom, "Custom Ad ", "Template ") & xSlot & ": " & xFile
                 If Len(xFile) > 4 Then
                     If FTPGetFile("Flash/" & xFile, xMapPath & xFolder & xFile, xName & "-1", False) Then
-                        xFunctionName = If(xCustom, "Get Custom Ad ", "Get Template ") & xSlot
+                        xFunctionName = Trim(If(xCustom, "Get Custom Ad ", "Get Template ") & xSlot)
                         xValue = "Done: " & xFile
                         UpdateStatusLog(xFunctionName, xValue)
                         SetCampaignFlag("AdOnLocalDrive" & xSlot, xRow("CampaignID"), myConnection)
