@@ -94,7 +94,7 @@ Public Class AddBanner
                     "SELECT 0, @BannerID, LocationID, LocUniqueID, @Title, @CustomMessage, 1 FROM Location"
             Else
                 cmd.CommandText = "INSERT INTO NewsChannel (UpdateRef, LocationID, LocUniqueID, BannerID, Title, URL, LastUpdated, NewsFolderID) " & _
-                    "VALUES (0, 1, @LocUniqueID, @BannerID, @Title, @URL, @LastUpdated, 0)"
+                    "VALUES (0, 1, @LocUniqueID, @BannerID, @Title, @URL, @LastUpdated, 1)"
             End If
             cmd.ExecuteNonQuery()
             Connection.Close()

@@ -5,6 +5,12 @@
 Partial Public Class DemoDisplay
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>Disposes the designer's components with the form, so its timers stop once it has closed.</summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private Sub ShowDisplay()
         Dim outer() As Panel = {DisplayPanelA_BG, DisplayPanelB_BG, DisplayPanelC_BG, DisplayPanelD_BG}
         Dim inner() As Panel = {DisplayPanelA, DisplayPanelB, DisplayPanelC, DisplayPanelD}

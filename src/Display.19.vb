@@ -41,7 +41,7 @@ Partial Public Class Display
             FreeDemoTimer.Enabled = True
             DemoDisplayMessage.Show()
         End If
-        If Not xLicensed And Not xFreeDemo Then Main.ShowApplicationClosing()
+        If Not xLicensed And Not xFreeDemo Then Main.ShowApplicationClosing() : Exit Sub
         DisplayShared.MonitorOn("1")
 
         'banner, clock and logo by account type, as Display2
@@ -68,8 +68,14 @@ Partial Public Class Display
         Cursor.Show()
     End Sub
 
+    ''' <summary>Disposes the designer's components with the form, so its timers stop once it has closed.</summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private Sub EnterDisplayLog(ByVal campaignName As String, ByVal duration As Integer)
-        DisplayShared.WriteDisplayLog(xLocationName, xLocUniqueID, campaignName, duration)
+        DisplayShared.WriteDisplayLog(Me, xLocationName, "1", campaignName, duration)
     End Sub
 
     ''' <summary>
@@ -94,6 +100,7 @@ Partial Public Class Display
                 Exit Sub
             End If
             DisplayShared.MarkAdSpread(xAdSpreadID, xLocUniqueID, "DSP")
+            DisplayShared.ItemStarts(Me)
             DisplayShared.ReadItem(row, xCampaignName, xLayout, xLayoutBGColor, xLayoutBorderThick, xAdType, xAdType2, xAdType3, xAdType4,
                 xMediaType, xMediaType2, xMediaType3, xMediaType4, xAdFileName, xAdFileName2, xAdFileName3, xAdFileName4,
                 xPanelA_BGColor, xPanelB_BGColor, xPanelC_BGColor, xPanelD_BGColor)

@@ -42,7 +42,7 @@ Partial Public Class Display1A
             FreeDemoTimer.Enabled = True
             DemoDisplayMessage.Show()
         End If
-        If Not xLicensed And Not xFreeDemo Then Main.ShowApplicationClosing()
+        If Not xLicensed And Not xFreeDemo Then Main.ShowApplicationClosing() : Exit Sub
         DisplayShared.MonitorOn("1")
 
         xShowBanner = (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP")
@@ -80,8 +80,14 @@ Partial Public Class Display1A
         Cursor.Show()
     End Sub
 
+    ''' <summary>Disposes the designer's components with the form, so its timers stop once it has closed.</summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private Sub EnterDisplayLog(ByVal campaignName As String, ByVal duration As Integer)
-        DisplayShared.WriteDisplayLog(xLocationName, xLocUniqueID, campaignName, duration)
+        DisplayShared.WriteDisplayLog(Me, xLocationName, "1", campaignName, duration)
     End Sub
 
     Private Sub ResetAdSpread()
@@ -133,6 +139,7 @@ Partial Public Class Display1A
                 MoveNext()
                 FadeIn()
             Else
+                DisplayShared.ItemStarts(Me)
                 DisplayShared.ReadItem(row, xCampaignName, xLayout, xLayoutBGColor, xLayoutBorderThick, xAdType, xAdType2, xAdType3, xAdType4,
                     xMediaType, xMediaType2, xMediaType3, xMediaType4, xAdFileName, xAdFileName2, xAdFileName3, xAdFileName4,
                     xPanelA_BGColor, xPanelB_BGColor, xPanelC_BGColor, xPanelD_BGColor)

@@ -49,8 +49,14 @@ Partial Public Class Display1B
         Cursor.Show()
     End Sub
 
+    ''' <summary>Disposes the designer's components with the form, so its timers stop once it has closed.</summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private Sub EnterDisplayLog(ByVal campaignName As String, ByVal duration As Integer)
-        DisplayShared.WriteDisplayLog(xLocationName, xLocUniqueID, campaignName, duration)
+        DisplayShared.WriteDisplayLog(Me, xLocationName, "1", campaignName, duration)
     End Sub
 
     Private Sub ResetAdSpread()
@@ -103,6 +109,7 @@ Partial Public Class Display1B
                 MoveNext()
                 FadeIn()
             Else
+                DisplayShared.ItemStarts(Me)
                 DisplayShared.ReadItem(row, xCampaignName, xLayout, xLayoutBGColor, xLayoutBorderThick, xAdType, xAdType2, xAdType3, xAdType4,
                     xMediaType, xMediaType2, xMediaType3, xMediaType4, xAdFileName, xAdFileName2, xAdFileName3, xAdFileName4,
                     xPanelA_BGColor, xPanelB_BGColor, xPanelC_BGColor, xPanelD_BGColor)

@@ -6,7 +6,7 @@ Partial Public Class Display2
     Inherits System.Windows.Forms.Form
 
     Private Sub EnterDisplayLog(ByVal campaignName As String, ByVal duration As Integer)
-        DisplayShared.WriteDisplayLog(xLocationName, xLocUniqueID, campaignName, duration)
+        DisplayShared.WriteDisplayLog(Me, xLocationName, "2", campaignName, duration)
     End Sub
 
     ''' <summary>
@@ -30,6 +30,7 @@ Partial Public Class Display2
                 Exit Sub
             End If
             DisplayShared.MarkAdSpread(xAdSpreadID, xLocUniqueID, "DSP")
+            DisplayShared.ItemStarts(Me)
             DisplayShared.ReadItem(row, xCampaignName, xLayout, xLayoutBGColor, xLayoutBorderThick, xAdType, xAdType2, xAdType3, xAdType4,
                 xMediaType, xMediaType2, xMediaType3, xMediaType4, xAdFileName, xAdFileName2, xAdFileName3, xAdFileName4,
                 xPanelA_BGColor, xPanelB_BGColor, xPanelC_BGColor, xPanelD_BGColor)

@@ -230,6 +230,7 @@ Partial Public Class Display2
             ''''''''if licensed is false then close the program
             If Not (xLicensed) And Not (xFreeDemo) Then
                 Main.ShowApplicationClosing()
+                Exit Sub
             End If
 
             'set screen state to on on startup or after shutdown

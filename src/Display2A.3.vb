@@ -256,6 +256,7 @@ Partial Public Class Display2A
             'If account not active and not free demo, then shutdown
             If xLicensed = False And xFreeDemo = False Then
                 Main.ShowApplicationClosing()
+                Exit Sub
             End If
 
             'Update Location so that MonitorState = True/On

@@ -8,7 +8,7 @@ Partial Public Class Display2B
     Inherits System.Windows.Forms.Form
 
     Private Sub EnterDisplayLog(ByVal campaignName As String, ByVal duration As Integer)
-        DisplayShared.WriteDisplayLog(xLocationName, xLocUniqueID, campaignName, duration)
+        DisplayShared.WriteDisplayLog(Me, xLocationName, "2", campaignName, duration)
     End Sub
 
     ''' <summary>Display2A hands the next item over; the first time it shows this form.</summary>
@@ -41,6 +41,7 @@ Partial Public Class Display2B
                 MoveNext()
                 FadeIn()
             Else
+                DisplayShared.ItemStarts(Me)
                 DisplayShared.ReadItem(row, xCampaignName, xLayout, xLayoutBGColor, xLayoutBorderThick, xAdType, xAdType2, xAdType3, xAdType4,
                     xMediaType, xMediaType2, xMediaType3, xMediaType4, xAdFileName, xAdFileName2, xAdFileName3, xAdFileName4,
                     xPanelA_BGColor, xPanelB_BGColor, xPanelC_BGColor, xPanelD_BGColor)

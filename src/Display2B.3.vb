@@ -227,6 +227,7 @@ Partial Public Class Display2B
             ' The closing step runs only when the screen is neither licensed nor in free demo.
             If xLicensed = False And xFreeDemo = False Then
                 Main.ShowApplicationClosing()
+                Exit Sub
             End If
 
             Dim ScreenStatecn As SqlConnection

@@ -380,7 +380,7 @@ Partial Class Display2B
         Me.Controls.Add(Me.DisplayPanelC_BG)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "Display2B"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Display2B"
         Me.TopMost = True
         CType(Me.AxShockwaveFlash1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -140,8 +140,17 @@ Friend Module DisplayShared
         Execute("UPDATE AdSpread SET Displayed = 0 WHERE LocUniqueID = @LocUniqueID", tag, "@LocUniqueID", If(locUniqueID, ""))
     End Sub
 
-    ''' <summary>One DisplayLogs row per item shown, dated as Main.UpdateStatusLog dates its Logs row.</summary>
-    Friend Sub WriteDisplayLog(ByVal locationName As String, ByVal locationID As String, ByVal campaignName As String, ByVal duration As Integer)
+    Private ReadOnly unlogged As New HashSet(Of Form)
+
+    ''' <summary>A player starts showing an item, which its first EnterDisplayLog logs.</summary>
+    Friend Sub ItemStarts(ByVal player As Form)
+        unlogged.Add(player)
+    End Sub
+
+    ''' <summary>One DisplayLogs row per item shown, dated as Main.UpdateStatusLog dates its Logs row; the
+    ''' item's other panels, whose renderers log too, add none.</summary>
+    Friend Sub WriteDisplayLog(ByVal player As Form, ByVal locationName As String, ByVal locationID As String, ByVal campaignName As String, ByVal duration As Integer)
+        If Not unlogged.Remove(player) Then Exit Sub
         Dim culture As CultureInfo = Thread.CurrentThread.CurrentCulture
         Try
             Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
@@ -175,6 +184,7 @@ Friend Module DisplayShared
         If Screen.AllScreens.GetUpperBound(0) = 0 Or displayScreen < 0 Or displayScreen > Screen.AllScreens.GetUpperBound(0) Then displayScreen = 0
         Dim b As Rectangle = Screen.AllScreens(displayScreen).Bounds
         f.TopMost = True
+        f.StartPosition = FormStartPosition.Manual
         f.Bounds = b
         Return b
     End Function
@@ -451,11 +461,8 @@ Friend Module DisplayShared
         Dim k As String = If(n = 1, "", n & "_")
         Dim images As String = mapPath & "\Manager\Images\"
         StartMovie(flash, mapPath & "\Manager\Flash\" & CStr(Field(row, "AdFileName" & s)), bg)
-        For Each pair As String() In New String()() {
-                New String() {"BusinessName", "BusinessName" & s}, New String() {"Email", "Email" & s},
-                New String() {"City", "City" & s}, New String() {"State", "State" & s}, New String() {"Zip", "Zip" & s},
-                New String() {"Phone", "Phone" & s}, New String() {"Website", "Website" & s}, New String() {"PageTitle", "PageTitle" & s}}
-            flash.SetVariable(pair(0), CStr(Field(row, pair(1))))
+        For Each name As String In New String() {"BusinessName", "Email", "City", "State", "Zip", "Phone", "Website", "PageTitle"}
+            flash.SetVariable(name, CStr(Field(row, name & s)))
         Next
         flash.SetVariable("Address", CStr(Field(row, If(n = 1, "Add1", "Add" & n & "_1"))))
         flash.SetVariable("Address2", CStr(Field(row, If(n = 1, "Add2", "Add" & n & "_2"))))

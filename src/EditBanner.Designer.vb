@@ -59,7 +59,7 @@ Partial Class EditBanner
         'BannerFeedBindingSource
         '
         Me.BannerFeedBindingSource.DataMember = "BannerFeed"
-        Me.BannerFeedBindingSource.DataSource = Me.DsBannerFeedBindingSource
+        Me.BannerFeedBindingSource.DataSource = Me.DsBannerFeed
         '
         'DsBannerFeedBindingSource
         '

@@ -198,7 +198,7 @@ Partial Public Class Main
     Public Sub RunDisplay()
         CloseAll()
         TSB_RunDisplay.ForeColor = Color.Black
-        Display.Show()
+        DisplayShared.StartPlayers()
     End Sub
 
     ''' <summary>

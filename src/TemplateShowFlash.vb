@@ -180,7 +180,7 @@ Public Class TemplateShowFlash
                 Dim xProductName8 = "Item 8 Line 1"
                 Dim xProductName9 = "Item 9 Line 1"
                 Dim xProductName10 = "Item 10 Line 1"
-                Dim xImage1 As String = xMapPath & "\Manager\Images\" & "Pic1A"
+                Dim xImage1 As String = xMapPath & "\Manager\Images\" & "Pic1A.jpg"
                 Dim xImage2 As String = ""
                 Dim xImage3 As String = ""
                 Dim xImage4 As String = ""
@@ -192,7 +192,7 @@ Public Class TemplateShowFlash
                 Dim xImage10 As String = ""
 
                 ' Only these ten exact names get Pic1A.jpg or Pic1B.jpg. Any other name keeps the
-                ' Pic1A value set above, which has no extension.
+                ' Pic1A.jpg set above.
                 If xTemplateName2 = "1_Product_1001_Generic_Blue_FU.swf" Then
                     xImage1 = xMapPath & "\Manager\Images\" & "Pic1A.jpg"
                 End If
@@ -276,7 +276,7 @@ Public Class TemplateShowFlash
                 End If
 
                 ' A prefix with no block here, such as 7_ or 9_, keeps the defaults set above:
-                ' Pic1A with no extension and empty strings for the rest.
+                ' Pic1A.jpg and empty strings for the rest.
                 If (Microsoft.VisualBasic.Left(xTemplateName2, 10) = "10_Product") Then
                     xImage1 = xMapPath & "\Manager\Images\" & "Pic10A.jpg"
                     xImage2 = xMapPath & "\Manager\Images\" & "Pic10B.jpg"

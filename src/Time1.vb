@@ -150,8 +150,8 @@ Public Class Time1
         End If
 
         Dim Screens As System.Windows.Forms.Screen = System.Windows.Forms.Screen.AllScreens(xDisplayScreen)
-        Dim XPosition As Integer = Screens.Bounds.X
-        Dim YPosition As Integer = Screens.Bounds.Y
+        XPosition = Screens.Bounds.X
+        YPosition = Screens.Bounds.Y
         xScreenWidth = Screens.Bounds.Width
         xScreenHeight = Screens.Bounds.Height
 
