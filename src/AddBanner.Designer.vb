@@ -67,7 +67,7 @@ Partial Class AddBanner
         'tbTitle
         '
         Me.tbTitle.Location = New System.Drawing.Point(110, 45)
-        Me.tbTitle.MaxLength = 100
+        Me.tbTitle.MaxLength = 50
         Me.tbTitle.Name = "tbTitle"
         Me.tbTitle.Size = New System.Drawing.Size(440, 20)
         Me.tbTitle.TabIndex = 3
@@ -83,6 +83,7 @@ Partial Class AddBanner
         'tbMessage
         '
         Me.tbMessage.Location = New System.Drawing.Point(110, 75)
+        Me.tbMessage.MaxLength = 250
         Me.tbMessage.Multiline = True
         Me.tbMessage.Name = "tbMessage"
         Me.tbMessage.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
@@ -92,6 +93,7 @@ Partial Class AddBanner
         'tbURL
         '
         Me.tbURL.Location = New System.Drawing.Point(110, 75)
+        Me.tbURL.MaxLength = 100
         Me.tbURL.Name = "tbURL"
         Me.tbURL.Size = New System.Drawing.Size(440, 20)
         Me.tbURL.TabIndex = 6
