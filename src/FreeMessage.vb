@@ -18,7 +18,11 @@ Public Class FreeMessage
     Private Sub btnPurchase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPurchase.Click
         ' Opens the purchase page with the system's default handler for web addresses, then closes
         ' this notice.
-        Start("http://www.signage-vendor.example")
+        Try
+            Start("http://www.signage-vendor.example")
+        Catch ex As Exception
+            Console.WriteLine(ex.Message)
+        End Try
         Me.Close()
     End Sub
 

@@ -42,7 +42,11 @@ Public Class RemoteServiceMsg
             Main.UpdateStatusLog(xFunctionName, xValue)
         End Try
         ' Redirect the user to the registration page of the website
-        System.Diagnostics.Process.Start("http://www.signage-portal.example/Remote-Service/Register.aspx?LK=" & Uri.EscapeDataString(If(xLocUniqueID, "")) & "&EM=" & Uri.EscapeDataString(If(xEmail, "")))
+        Try
+            System.Diagnostics.Process.Start("http://www.signage-portal.example/Remote-Service/Register.aspx?LK=" & Uri.EscapeDataString(If(xLocUniqueID, "")) & "&EM=" & Uri.EscapeDataString(If(xEmail, "")))
+        Catch ex As Exception
+            Console.WriteLine(ex.Message)
+        End Try
         Me.Close()
     End Sub
 

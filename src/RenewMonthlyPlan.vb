@@ -6,7 +6,11 @@ Public Class RenewMonthlyPlan
 
     Private Sub btnPurchase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPurchase.Click
         ' Launch the website and log user in
-        System.Diagnostics.Process.Start("http://www.signage-portal.example/Remote-Service/Login.aspx")
+        Try
+            System.Diagnostics.Process.Start("http://www.signage-portal.example/Remote-Service/Login.aspx")
+        Catch ex As Exception
+            Console.WriteLine(ex.Message)
+        End Try
         Application.Exit()
     End Sub
 

@@ -309,8 +309,6 @@ CREATE TABLE NewsFolder (
     NewsFolderID int IDENTITY(1,1) PRIMARY KEY, FolderName nvarchar(50)
 );
 
-INSERT INTO NewsFolder (FolderName) VALUES ('News');
-
 -- RSS channels of the banners and the items read from them.
 CREATE TABLE NewsChannel (
     NewsChannelID int IDENTITY(1,1) PRIMARY KEY, UpdateRef int, BannerID int, LocationID int,

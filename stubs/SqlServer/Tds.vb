@@ -80,6 +80,7 @@ Class Session
 
     Sub New(c As TcpClient)
         client = c : ns = c.GetStream()
+        c.NoDelay = True
     End Sub
 
     Sub Run()
@@ -158,6 +159,7 @@ Class Session
         outp = New Buf
         Dim pos = 0, id = 1
         Dim max = packetSize - 8
+        Dim all As New MemoryStream
         Do
             Dim n = Math.Min(max, data.Length - pos)
             Dim last = pos + n >= data.Length
@@ -166,10 +168,11 @@ Class Session
             p(2) = CByte((n + 8) >> 8) : p(3) = CByte((n + 8) And 255)
             p(6) = CByte(id And 255)
             Array.Copy(data, pos, p, 8, n)
-            ns.Write(p, 0, p.Length)
+            all.Write(p, 0, p.Length)
             pos += n : id += 1
             If last Then Exit Do
         Loop
+        ns.Write(all.GetBuffer(), 0, CInt(all.Length))
     End Sub
 
     Private Sub PreLogin()
