@@ -36,7 +36,7 @@ case "${1:-}" in
     cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.* "$out/"
     cp "$out/ixsaVex.Tests.dll.config" "$out/xunit.console.exe.config"  # Mono reads My.Settings from the entry program's config
     set +e
-    xvfb-run -a mono "$out/xunit.console.exe" \
+    HOME="$data" xvfb-run -a mono "$out/xunit.console.exe" \
       "$out/ixsaVex.Tests.dll" -noshadow -parallel none -appdomains denied | tee "$data/xunit.log"
     rc=${PIPESTATUS[0]}
     set -e

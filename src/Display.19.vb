@@ -44,8 +44,8 @@ Partial Public Class Display
         If Not xLicensed And Not xFreeDemo Then Main.ShowApplicationClosing() : Exit Sub
         DisplayShared.MonitorOn("1")
 
-        'banner, clock and logo by account type, as Display2
-        xShowBanner = (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP")
+        'banner and clock by their settings and the account type, logo by account type, as Display2
+        xShowBanner = DisplayShared.Field(row, "ShowBanner", False) And (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP")
         If xShowBanner Then DisplayBanner() Else BannerPanel.Hide()
         TimeTimer.Enabled = (xAccountType = "R3" Or xAccountType = "MP") And xShowTime
         If TimeTimer.Enabled Then ShowTime() Else lblTime.Visible = False

@@ -45,7 +45,7 @@ Partial Public Class Display1A
         If Not xLicensed And Not xFreeDemo Then Main.ShowApplicationClosing() : Exit Sub
         DisplayShared.MonitorOn("1")
 
-        xShowBanner = (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP")
+        xShowBanner = DisplayShared.Field(row, "ShowBanner", False) And (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP")
         If xAccountType = "R2" Then
             ShowixsaVexLogo()
         Else

@@ -27,7 +27,7 @@ Partial Public Class Display1B
         Dim b As Rectangle = DisplayShared.PlaceOnScreen(Me, xDisplayScreen)
         xScreenWidth = b.Width
         xScreenHeight = b.Height
-        xShowBanner = (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP")
+        xShowBanner = DisplayShared.Field(row, "ShowBanner", False) And (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP")
         If xAccountType = "R2" Then
             ShowixsaVexLogo()
         Else

@@ -262,9 +262,9 @@ Partial Public Class Display2
 
         'update display
         Try
-            ' The ShowBanner value read from the database is overwritten here. Only account types
-            ' R3, R2 and MP get a banner.
-            If xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP" Then
+            ' A banner needs the ShowBanner setting read above and an R3, R2 or MP account, as
+            ' DisplayBanner2 does.
+            If xShowBanner And (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP") Then
                 xShowBanner = True
             Else
                 xShowBanner = False

@@ -288,7 +288,7 @@ Partial Public Class Display2A
         'Display and set up the Logo/Text, Time, and BottomBanner
         Try
             'Get ShowBanner Setting
-            If (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP") Then
+            If xShowBanner And (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP") Then
                 xShowBanner = True
             Else
                 xShowBanner = False

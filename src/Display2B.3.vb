@@ -257,9 +257,9 @@ Partial Public Class Display2B
         End Try
 
         Try
-            ' This replaces the ShowBanner value read from the database, so only the account type
-            ' decides whether a banner is allowed.
-            If xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP" Then
+            ' A banner needs the ShowBanner setting read above and an R3, R2 or MP account, as
+            ' DisplayBanner2 does.
+            If xShowBanner And (xAccountType = "R3" Or xAccountType = "R2" Or xAccountType = "MP") Then
                 xShowBanner = True
             Else
                 xShowBanner = False

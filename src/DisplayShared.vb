@@ -207,9 +207,11 @@ Friend Module DisplayShared
     End Sub
 
     ''' <summary>Display2B's FadeIn/FadeOut: TransitionType 1 switches Opacity at once, 2 steps it over about
-    ''' a second.</summary>
+    ''' a second. A form fading in is activated too, which raises it over its partner where Opacity shows nothing
+    ''' (Mono on X11 without a compositor).</summary>
     Friend Sub Fade(ByVal f As Form, ByVal transitionType As Integer, ByVal fadeIn As Boolean)
         Try
+            If fadeIn Then f.Activate()
             If transitionType = 2 Then
                 For counter As Integer = 5 To 100 Step 5
                     f.Opacity = If(fadeIn, counter, 105 - counter) / 100

@@ -194,6 +194,15 @@ Partial Public Class EditContentEdit
         xHasImages = xImageHeight > 0 AndAlso xImageWidth > 0
         xAudioAvailable = True
         SetSectionAd("ASP", xTemplateName)
+        ' As AddContent's GetTemplateDataFromForm: the section's panel takes the template's colour.
+        If Len(xBGColor) > 0 Then
+            Select Case xPresentSection
+                Case "B" : xPanelB_BGColor = "#" & xBGColor
+                Case "C" : xPanelC_BGColor = "#" & xBGColor
+                Case "D" : xPanelD_BGColor = "#" & xBGColor
+                Case Else : xPanelA_BGColor = "#" & xBGColor
+            End Select
+        End If
     End Sub
 
     ''' <summary>

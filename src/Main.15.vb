@@ -59,12 +59,13 @@ Partial Public Class Main
 
                     Dim connection1 As SqlConnection = New SqlConnection(connectionString1)
 
-                    'Delete all news channels
+                    'Delete this location's news channels (the other screen keeps its own)
                     Dim xSQLStmt3 As String
-                    xSQLStmt3 = "Delete FROM NewsChannel"
+                    xSQLStmt3 = "Delete FROM NewsChannel WHERE LocUniqueID = @LocUniqueID"
                     Console.WriteLine(xSQLStmt3)
 
                     Dim command As SqlCommand = New SqlCommand(xSQLStmt3)
+                    command.Parameters.AddWithValue("@LocUniqueID", If(xLocUniqueID, ""))
                     command.Connection = connection1
                     connection1.Open()
                     command.ExecuteNonQuery()
@@ -74,12 +75,13 @@ Partial Public Class Main
                     Dim connectionString2 As String = My.Settings.ixsaVexConnectionString
                     Dim connection2 As SqlConnection = New SqlConnection(connectionString2)
 
-                    'Delete all news items
+                    'Delete this location's news items
                     Dim xSQLStmt4 As String
-                    xSQLStmt4 = "Delete FROM NewsItem"
+                    xSQLStmt4 = "Delete FROM NewsItem WHERE LocationID = @LocationID"
                     Console.WriteLine(xSQLStmt4)
 
                     Dim command2 As SqlCommand = New SqlCommand(xSQLStmt4)
+                    command2.Parameters.AddWithValue("@LocationID", xLocationID)
                     command2.Connection = connection2
                     connection2.Open()
                     command2.ExecuteNonQuery()
@@ -88,9 +90,9 @@ Partial Public Class Main
 
                     Dim connectionString3 As String = My.Settings.ixsaVexConnectionString
                     Dim connection3 As SqlConnection = New SqlConnection(connectionString3)
-                    'Delete All RSS Feeds from BannerFeed
+                    'Delete the RSS Feeds from BannerFeed that no news channel uses any more
                     Dim xSQLStmt5 As String
-                    xSQLStmt5 = "Delete FROM BannerFeed WHERE IsRSSFeed = 1"
+                    xSQLStmt5 = "Delete FROM BannerFeed WHERE IsRSSFeed = 1 AND URL NOT IN (SELECT URL FROM NewsChannel WHERE URL IS NOT NULL)"
                     Console.WriteLine(xSQLStmt5)
 
                     Dim command3 As SqlCommand = New SqlCommand(xSQLStmt5)
@@ -140,13 +142,13 @@ Partial Public Class Main
                     End If
 
                     If IsDBNull(dtRSSFeedDetails.Rows(incRows).Item("LastUpdated")) Then
-                        xLastUpdated = ""
+                        xLastUpdated = #1/1/1900#
                     Else
                         xLastUpdated = dtRSSFeedDetails.Rows(incRows).Item("LastUpdated")
                     End If
 
                     If IsDBNull(dtRSSFeedDetails.Rows(incRows).Item("FeedFolderID")) Then
-                        xNewsFolderID = ""
+                        xNewsFolderID = 0
                     Else
                         xNewsFolderID = dtRSSFeedDetails.Rows(incRows).Item("FeedFolderID")
                     End If
@@ -363,6 +365,8 @@ Partial Public Class Main
 
     Private Sub queryChannels()
         Try
+            ' Items of this pass are stamped from here on, so the clean-up below keeps them.
+            Dim xPassStarted As Date = Now
             Dim xNewsMessage As String
             Dim xNewsAction As String
 
@@ -395,7 +399,7 @@ Partial Public Class Main
 
             'Delete the previous news items.
             If incRows > 0 Then
-                Delete_PreviousNewsItems()
+                Delete_PreviousNewsItems(xPassStarted)
             Else
             End If
 
@@ -417,11 +421,11 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Delete_PreviousNewsItems()
+    Private Sub Delete_PreviousNewsItems(ByVal xPassStarted As Date)
         'cleanup previous news items
         Dim taNewsItem As New rssNewsDataSetTableAdapters.NewsItemTableAdapter
 
-        Dim dateCheckRecentItems As Date = Now
+        Dim dateCheckRecentItems As Date = xPassStarted
         Dim xAddMinutes As Integer = 0
         xAddMinutes = xSyncFrequency * -1
         dateCheckRecentItems = DateAdd(DateInterval.Minute, xAddMinutes, dateCheckRecentItems)

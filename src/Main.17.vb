@@ -27,10 +27,11 @@ Partial Public Class Main
         InitialProcessTimer.Enabled = False
         CheckIfLicensedNLogTextData()
         Try
-            ' As About does it after an upgrade: only active R3 and MP accounts sync on a timer.
+            ' As About does it after an upgrade: only active R3 and MP accounts sync on a timer,
+            ' every SyncFrequency minutes (the designer's hour when that is not set).
             If xIsActive = True And xAccountType = "R3" Or xIsActive = True And xAccountType = "MP" Then
-                UpdateSyncTimer.Interval = xSyncFrequency * 60000
                 UpdateSyncTimer.Enabled = True
+                UpdateSyncTimer.Interval = xSyncFrequency * 60000
             Else
                 UpdateSyncTimer.Enabled = False
             End If

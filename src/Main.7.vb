@@ -125,12 +125,12 @@ Partial Public Class Main
                     Dim sqlconnection3 As New SqlConnection(sqlconnectionstring3)
                     Dim sqlcommand3 As SqlCommand
 
-                    ' This deletes every local AdSpread row, not just those for this location or
-                    ' update reference.
-                    Dim xSQLQuery As String = "Delete FROM AdSpread"
+                    ' Only this location's rows: the other screen keeps its playlist.
+                    Dim xSQLQuery As String = "Delete FROM AdSpread WHERE LocUniqueID = @LocUniqueID"
 
                     Console.WriteLine(xSQLQuery)
                     sqlcommand3 = New SqlCommand(xSQLQuery)
+                    sqlcommand3.Parameters.AddWithValue("@LocUniqueID", If(xLocUniqueID, ""))
                     sqlcommand3.Connection = sqlconnection3
 
                     sqlconnection3.Open()

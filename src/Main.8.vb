@@ -289,12 +289,9 @@ Partial Public Class Main
                         MoonPhase2 = dtWeatherDataDetails.Rows(incRows)("MoonPhase2")
                     End If
 
-                    ' MoonIcon2 is declared Integer while MoonIcon1 is a String. AddWithValue
-                    ' therefore sends @MoonIcon2 as int and @MoonIcon1 as nvarchar, and a
-                    ' non-numeric MoonIcon2 value throws during conversion.
-                    Dim MoonIcon2 As Integer
+                    Dim MoonIcon2 As String
                     If IsDBNull(dtWeatherDataDetails.Rows(incRows)("MoonIcon2")) = True Then
-                        MoonIcon2 = 0
+                        MoonIcon2 = ""
                     Else
                         MoonIcon2 = dtWeatherDataDetails.Rows(incRows)("MoonIcon2")
                     End If

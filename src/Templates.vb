@@ -20,6 +20,8 @@ Public Class Templates
             xValue = "Exception: " & ex.Message
             Main.UpdateStatusLog(xFunctionName, xValue)
         End Try
+        ' The first category is the one shown (Mono leaves the bound list unselected after the fill).
+        If cbTemplateCategory.Items.Count > 0 Then cbTemplateCategory.SelectedIndex = 0
         cbTemplateCategory_SelectedIndexChanged(cbTemplateCategory, EventArgs.Empty)
 
         Me.Location = New Point(0, 0)
