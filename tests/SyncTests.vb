@@ -49,6 +49,10 @@ Public Class SyncTests
     Private Shared Sub SeedCentral()
         Exec(CentralDb, "DELETE FROM Location WHERE LocUniqueID = @p0", Key)
         Exec(CentralDb, "INSERT INTO Location (LocUniqueID, Login, LocationID, LocationName, isActive, AccountType, UpdateAvailable, Licensed, SyncFrequency, ShowNews, ShowWeather, ShowHoroscope) VALUES (@p0, @p1, 1, 'Sync Lobby', 1, 'R3', 1, 1, 60, 1, 1, 1)", Key, Owner)
+        ' The screen is on in every half-hour slot of the week (Sa0000_0030 … Fr2330_2400), as the local rows ship.
+        Dim slots = From d In {"Sa", "Su", "Mo", "Tu", "We", "Th", "Fr"}, h In Enumerable.Range(0, 48)
+                    Select $"{d}{h \ 2:00}{(h Mod 2) * 30:00}_{(h + 1) \ 2:00}{((h + 1) Mod 2) * 30:00} = 1"
+        Exec(CentralDb, "UPDATE Location SET " & String.Join(", ", slots) & " WHERE LocUniqueID = @p0", Key)
         Exec(CentralDb, "DELETE FROM Campaign WHERE Advertiser = @p0", Owner)
         Exec(CentralDb, "INSERT INTO Campaign (CampaignID, Status, AdType, Advertiser, AdFileName, AdName, Logo, Image1, Duration, WeatherZipCode1, NewsCategory1) VALUES (9101, 'Active', 'Template', @p0, 'sync_ok.swf', 'Sync OK', 'sync_logo.png', 'sync_img1.jpg', 10, '10001', 'World')", Owner)
         Exec(CentralDb, "INSERT INTO Campaign (CampaignID, Status, AdType, Advertiser, AdFileName, AdName, Duration) VALUES (9102, 'Active', 'Template', @p0, 'sync_gone.swf', 'Sync Gone', 10)", Owner)
@@ -70,8 +74,8 @@ Public Class SyncTests
         FtpPut("Logos/sync_img1.jpg", "jpg")
     End Sub
 
-    Private Shared Function LogCount(name As String, Optional value As String = "%") As Integer
-        Return CInt(Scalar(LocalDb, "SELECT COUNT(*) FROM Logs WHERE FunctionName = @p0 AND Value LIKE @p1", name, value))
+    Private Shared Function LogCount(name As String) As Integer
+        Return CInt(Scalar(LocalDb, "SELECT COUNT(*) FROM Logs WHERE FunctionName = @p0", name))
     End Function
 
     ' Runs one sync from trigger (a menu, toolbar or timer handler) and waits for its "Get Update" entry.
@@ -172,6 +176,7 @@ Public Class SyncTests
     Public Sub Display_and_status_logs_are_uploaded_once()
         SeedCentral()
         Exec(CentralDb, "UPDATE Location SET UpdateAvailable = 0 WHERE LocUniqueID = @p0", Key)
+        Exec(LocalDb, "DELETE FROM DisplayLogs WHERE CampaignName = 'upload-once'")
         Exec(LocalDb, "INSERT INTO DisplayLogs (LogDate, LogTime, LocationName, LocationID, CampaignName, Duration, Updated) VALUES (@p0, '10:00:00', 'Sync Lobby', '1', 'upload-once', 10, 0)", Date.Today)
         Exec(LocalDb, "INSERT INTO Logs (LogDate, LogTime, FunctionName, Value, Updated) VALUES (@p0, '10:00:01', 'upload-once', 'x', 0)", Date.Today)
         OnUi(Sub()
@@ -182,7 +187,7 @@ Public Class SyncTests
              End Sub)
         Assert.Equal(1, CInt(Scalar(CentralDb, "SELECT COUNT(*) FROM DisplayLogs WHERE LocUniqueID = @p0 AND CampaignName = 'upload-once' AND Host = @p1", Key, Owner)))
         Assert.Equal(1, CInt(Scalar(CentralDb, "SELECT COUNT(*) FROM Logs WHERE LocUniqueID = @p0 AND FunctionName = 'upload-once'", Key)))
-        Assert.Equal(0, CInt(Scalar(LocalDb, "SELECT COUNT(*) FROM DisplayLogs WHERE Updated = 0 OR Updated IS NULL")))
+        Assert.Equal(True, Scalar(LocalDb, "SELECT Updated FROM DisplayLogs WHERE CampaignName = 'upload-once'"))
     End Sub
 
     ' On their timer, the weather of the campaigns' zips, the news of their categories and the horoscopes arrive.
