@@ -6,6 +6,7 @@ Imports ixsaVex
 ' Run Display (the full-screen players of screens 1 and 2) and the content preview, against the stand-in.
 ' Timer Tick handlers are called instead of waiting for an item's duration.
 Public Class PlayerTests
+    Implements IDisposable
 
     Private Const Loc1 As String = "PLAYERLOC001"
     Private Const Loc2 As String = "PLAYERLOC002"
@@ -24,6 +25,13 @@ Public Class PlayerTests
             Exec(LocalDb, "DELETE FROM " & t)
         Next
         SetLocation(2, "", False, False, "")
+    End Sub
+
+    ' After each test: both screens back as shipped (unregistered, unlicensed, no transition, banner or clock), no schedule.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ClearSchedule()
+        SetLocation(1, "", False, False, "")
+        Exec(LocalDb, "UPDATE Location SET LocationName = '', MonitorState = 0 WHERE LocationID IN (1, 2)")
     End Sub
 
     ' A ready campaign scheduled now (every hour and weekday, yesterday to tomorrow) at a location.
