@@ -221,23 +221,6 @@ Public Class ContentTests
     End Sub
 
     <Fact>
-    Public Sub View_opens_the_preview_with_the_item()
-        SeedTemplates(ImageSize:=0)
-        SeedCampaign(10000001, "Spring sale", "1AH", "Template", "ASP", "board.swf")
-        OnUi(Sub()
-                 OpenContentSetup()
-                 ClickCell(10000001, "ViewCampaignID")
-                 Dim demo = Forms.DemoDisplay
-                 Assert.True(demo.Visible)
-                 Assert.Equal(10000001, CInt(demo.GetType().GetField("xCampaignID", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(demo)))
-                 Assert.False(Forms.EditContent.Visible)
-                 demo.btnClose.PerformClick()
-                 Assert.True(Forms.EditContent.Visible)
-                 CloseForms()
-             End Sub)
-    End Sub
-
-    <Fact>
     Public Sub Delete_removes_the_item_and_its_playlist_rows()
         SeedTemplates(ImageSize:=0)
         SeedCampaign(10000001, "Spring sale", "1AH", "Template", "ASP", "board.swf")

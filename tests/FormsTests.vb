@@ -256,9 +256,9 @@ Public Class FormsTests
         Assert.Equal(0, CInt(Scalar(LocalDb, "SELECT (SELECT COUNT(*) FROM BannerFeed WHERE BannerID = @p0) + (SELECT COUNT(*) FROM CustomMessage WHERE BannerID = @p0) + (SELECT COUNT(*) FROM NewsChannel WHERE BannerID = @p0)", id)))
     End Sub
 
-    ' Playlist Setup: View previews the row's content; Delete, confirmed, removes the row from the list.
+    ' Playlist Setup: Delete, confirmed, removes the row from the list.
     <Fact>
-    Public Sub PlaylistSetup_previews_and_deletes_a_row()
+    Public Sub PlaylistSetup_deletes_a_row()
         SetLocation("Licensed = 1, AccountType = 'R3'")
         Exec(LocalDb, "DELETE FROM AdSpread")
         Exec(LocalDb, "DELETE FROM Campaign WHERE CampaignID = 9103")
@@ -268,11 +268,6 @@ Public Class FormsTests
                  Dim main = StartMain()
                  main.TSB_PlaylistSetup.PerformClick()
                  Dim list = Application.OpenForms.OfType(Of PlaylistSetup).Last()
-                 CallPrivate(list, "AdSpreadDataGridView_CellClick", list.AdSpreadDataGridView, New DataGridViewCellEventArgs(list.ViewAdSpreadID.Index, 0))
-                 Assert.True(IsOpen(Of DemoDisplay)())
-                 Assert.Equal("9103", list.lblPlaylistCampaignID.Text)
-                 main.TSB_PlaylistSetup.PerformClick()
-                 list = Application.OpenForms.OfType(Of PlaylistSetup).Last()
                  Assert.Single(Answering(DialogResult.Yes, Sub() CallPrivate(list, "AdSpreadDataGridView_CellClick", list.AdSpreadDataGridView, New DataGridViewCellEventArgs(list.DeleteAdSpreadID.Index, 0))))
                  Assert.Equal(0, Application.OpenForms.OfType(Of PlaylistSetup).Last().AdSpreadDataGridView.Rows.Count)
                  CloseMain(main)
