@@ -88,8 +88,6 @@ Partial Public Class AddContent
             xDesc2_10 = tbItem10Line2.Text.ToString
             xPrice2_10 = tbItem10Line3.Text.ToString
 
-            ' As in section A, this runs after the reads. It covers the page title of this section
-            ' and all thirty item fields.
 
         End If
 
@@ -127,8 +125,6 @@ Partial Public Class AddContent
             xProduct3_10 = tbItem10Line1.Text.ToString
             xDesc3_10 = tbItem10Line2.Text.ToString
             xPrice3_10 = tbItem10Line3.Text.ToString
-            ' Doubling starts straight after the last read, so every value of section C is read
-            ' before any is altered.
 
         End If
 

@@ -19,8 +19,6 @@ Partial Public Class DemoDisplay
     Private Sub Get3HourForecasts_B()
 
         Dim cn As SqlConnection
-        ' |DataDirectory| expands to the AppDomain DataDirectory setting. User Instance attaches
-        ' the .mdf under the Windows user running the screen.
         Dim connectionString As String = My.Settings.ixsaVexConnectionString
 
         cn = New SqlConnection(connectionString)

@@ -27,8 +27,6 @@ Partial Public Class DemoDisplay
         '***************************************************************************
         Dim daConnectionString As String
         Dim daConnection As System.Data.SqlClient.SqlConnection
-        ' |DataDirectory| is replaced at connect time by the application's data directory, so the
-        ' .mdf file must sit there.
         daConnectionString = My.Settings.ixsaVexConnectionString
         daConnection = New System.Data.SqlClient.SqlConnection(daConnectionString)
 

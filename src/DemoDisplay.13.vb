@@ -29,9 +29,6 @@ Partial Public Class DemoDisplay
         Dim strConnection As String
         Dim objAdapter As SqlDataAdapter
         Dim objDataSet As DataSet
-        ' With User Instance=True, SQL Server Express attaches ixsaVex.mdf in a per-user
-        ' instance. |DataDirectory| resolves to the application's data directory, so the file must
-        ' be there at run time.
         strConnection = My.Settings.ixsaVexConnectionString
         ' The connection is created before the Try so the Catch can close it. A malformed
         ' connection string throws here, outside the Catch, and is not written to the status log.

@@ -10,8 +10,6 @@ Partial Public Class DemoDisplay
     ''' logged, never rethrown.
     ''' </summary>
     Private Sub Get7DaysForecasts_C()
-        ' The database file is attached from the application's |DataDirectory| to the local
-        ' SQLEXPRESS instance as a user instance, using the Windows login of the running process.
         Dim strPathToDatabase As String = My.Settings.ixsaVexConnectionString
         ' The connection is created outside the Try so the Catch block can close it. Fill opens it
         ' and closes it again itself, since it is not already open.

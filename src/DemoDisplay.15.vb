@@ -7,7 +7,6 @@ Partial Public Class DemoDisplay
     ''' the call. Errors are caught here and logged, never thrown to the caller.
     ''' </summary>
     Private Sub Get7DaysForecasts_D()
-        'Connection to SQL Express Instance
         Dim sConnStr As String = My.Settings.ixsaVexConnectionString
 
         'Connection object

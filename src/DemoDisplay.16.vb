@@ -21,8 +21,6 @@ Partial Public Class DemoDisplay
             AxShockwaveFlash1.Location = New Point(0, 0)
         End If
 
-        ' User Instance with AttachDbFilename attaches the local .mdf file, and |DataDirectory|
-        ' resolves to the application's data directory.
         Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
         ' Fill opens and closes a closed connection by itself, so the Close calls below only
         ' matter when the connection was left open.

@@ -34,8 +34,6 @@ Partial Public Class DemoDisplay
 			'Get Campaign Information
 			Dim xConn As SqlConnection
 			Dim xConnStr As String
-			' The .mdf is attached from |DataDirectory| as a SQL Express user instance with
-			' Windows authentication, so the file must be in that folder when this runs.
 			xConnStr = My.Settings.ixsaVexConnectionString
 
 			xConn = New SqlConnection(xConnStr)

@@ -23,9 +23,6 @@ Partial Public Class DemoDisplay
                 AxShockwaveFlash3.Location = New Point(0, 0)
             End If
 
-            ' User Instance attaches ixsaVex.mdf from the application's DataDirectory to the
-            ' local SQLEXPRESS instance under the current Windows account. The database file must
-            ' be present there.
             Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
             Dim sqlConnection As New SqlClient.SqlConnection(sConnectionString)
             Dim strSql As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

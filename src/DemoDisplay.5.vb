@@ -27,8 +27,6 @@ Partial Public Class DemoDisplay
                 AxShockwaveFlash4.Location = New Point(0, 0)
             End If
 
-            ' |DataDirectory| is expanded by ADO.NET when the connection opens. User Instance
-            ' attaches the .mdf under the current Windows user.
             Dim oConnected4 As String = My.Settings.ixsaVexConnectionString
 
             Dim oConnect4 As New SqlConnection(oConnected4)

@@ -23,8 +23,6 @@ Partial Public Class DemoDisplay
             AxShockwaveFlash2.Location = New Point(0, 0)
         End If
 
-        ' User Instance attaches ixsaVex.mdf from the application's data directory under the
-        ' current Windows account.
         Dim myDataBase As String = My.Settings.ixsaVexConnectionString
         Dim myConnection As New SqlClient.SqlConnection(myDataBase)
 

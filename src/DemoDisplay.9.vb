@@ -8,8 +8,6 @@ Partial Public Class DemoDisplay
     ''' before the failure keep their new values and the rest keep their old ones.
     ''' </summary>
     Private Sub Get3HourForecasts_A()
-        ' The database is the file ixsaVex.mdf in the application's data directory. It is
-        ' attached to the local SQL Server Express instance with Windows authentication.
         Dim xDBConnection As String = My.Settings.ixsaVexConnectionString
         'Connect to the SQL Database
         Dim xCon As New SqlConnection(xDBConnection)

@@ -13,9 +13,6 @@ Partial Public Class DemoDisplay
     Private Sub Get7DaysForecasts_B()
         Dim SQLConn As SqlConnection
         Dim SQLString As String
-        ' Attaches the .mdf from the application's data directory as a SQL Server Express user
-        ' instance under Windows authentication, so the database file must be reachable from that
-        ' directory at run time.
         SQLString = My.Settings.ixsaVexConnectionString
         SQLConn = New SqlConnection(SQLString)
         Try

@@ -9,8 +9,6 @@ Partial Public Class Display
     Private Sub Get3HourForecasts_D()
         Dim dbConnection As SqlClient.SqlConnection
         Dim connectionString As String
-        ' The User Instance connection attaches ixsaVex.mdf from |DataDirectory|, which
-        ' resolves to the application's data directory at run time.
         connectionString = My.Settings.ixsaVexConnectionString
 
         dbConnection = New SqlClient.SqlConnection(connectionString)

@@ -18,8 +18,6 @@ Partial Public Class Display
     ''' new values and the rest keep old ones, so a partial update is possible.
     ''' </summary>
     Private Sub Get7DaysForecasts_B()
-        ' User Instance with AttachDbFilename attaches the .mdf under the current Windows account.
-        ' ADO.NET replaces |DataDirectory| with the application domain's data directory.
         Dim connectionString7 As String = My.Settings.ixsaVexConnectionString
         Dim conn7 As New SqlClient.SqlConnection(connectionString7)
         Try

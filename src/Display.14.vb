@@ -25,9 +25,6 @@ Partial Public Class Display
         Dim xConnection As SqlClient.SqlConnection
         Dim xConnectionString As String
 
-        ' User Instance with AttachDbFilename attaches the .mdf under |DataDirectory| to a
-        ' per-user SQL Server Express instance. Integrated Security means the current Windows
-        ' account must be able to open it.
         xConnectionString = My.Settings.ixsaVexConnectionString
         xConnection = New SqlClient.SqlConnection(xConnectionString)
 

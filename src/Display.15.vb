@@ -19,8 +19,6 @@ Partial Public Class Display
         '18.7 Connect to database and fill data adapters
 
         Dim m_sConnection As String = My.Settings.ixsaVexConnectionString
-        ' The connection string attaches the database file from |DataDirectory| as a user instance
-        ' using Windows authentication.
         Dim cnADODB As SqlConnection = New SqlConnection(m_sConnection)
 
         Try

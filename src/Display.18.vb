@@ -24,9 +24,6 @@ Partial Public Class Display
         ' their new values and the rest keep their old ones.
         Dim cn As SqlConnection
 
-        ' User Instance=True attaches the .mdf in a per-user child instance of SQL Express.
-        ' |DataDirectory| resolves to the application folder unless the AppDomain sets it
-        ' otherwise.
         Dim sConnectionString As String = My.Settings.ixsaVexConnectionString
 
         Dim sSQLHoroscope As String

@@ -91,7 +91,6 @@ Partial Public Class Display
             DisplayShared.HideContent(inner)
             Dim row As DataRow = Nothing
             If DisplayShared.NextAdSpread(xLocUniqueID, xAdSpreadID, xCampaignID, xDuration) Then row = DisplayShared.CampaignRow(xCampaignID)
-            If xDuration < 1 Then xDuration = 30
             DisplayTimer.Interval = (xDuration + 1) * 1000
             DisplayTimer.Enabled = True
             If row Is Nothing Then

@@ -45,9 +45,6 @@ Partial Public Class Display
             End If
 
 
-            ' |DataDirectory| is resolved by ADO.NET to the application's data directory. The
-            ' database file is attached to a SQL Express user instance under the current Windows
-            ' login.
             Dim xConnStr As String = My.Settings.ixsaVexConnectionString
             Dim xSQLConn As SqlConnection = New SqlConnection(xConnStr)
             Dim xSQLStr1 As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

@@ -24,8 +24,6 @@ Partial Public Class Display
                 AxShockwaveFlash3.Size = New Size(xDisplayPanelC_W, xDisplayPanelC_H)
                 AxShockwaveFlash3.Location = New Point(0, 0)
             End If
-            ' User Instance attaches ixsaVex.mdf from the application's data directory to the
-            ' local SQLEXPRESS instance under the current Windows account.
             Dim cString As String = My.Settings.ixsaVexConnectionString
             ' The connection is not opened here; the adapter's Fill opens it and closes it again
             ' when it finds it closed.

@@ -12,9 +12,7 @@ Partial Public Class Display
     Private Sub GetTodaysForecasts_A()
         Dim objectConnection_weatherData As SqlConnection
         Dim xLocation_objectConnection_weatherData As String
-        ' |DataDirectory| is replaced at run time by the application's data directory, and User
-        ' Instance attaches the .mdf to a per-user SQL Server Express instance. Each call builds
-        ' and drops its own connection from this string.
+        ' Each call builds and drops its own connection from this string.
         xLocation_objectConnection_weatherData = My.Settings.ixsaVexConnectionString
         objectConnection_weatherData = New SqlConnection(xLocation_objectConnection_weatherData)
         Try

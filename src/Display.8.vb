@@ -16,8 +16,6 @@ Partial Public Class Display
   ''' every field keeps its previous value. Any failure is logged, not thrown.
   ''' </summary>
   Private Sub Get3HourForecasts_A()
-    ' |DataDirectory| is resolved at runtime from the application domain's DataDirectory setting,
-    ' so the .mdf path depends on where the program runs.
     Dim cnDataDirectory As String = My.Settings.ixsaVexConnectionString
     Dim cnData As New SqlConnection(cnDataDirectory)
     Try

@@ -17,8 +17,6 @@ Partial Public Class Display
         Dim conData As SqlClient.SqlConnection
         Dim daForecasts As SqlClient.SqlDataAdapter
         Dim ds As DataSet
-        ' AttachDbFilename resolves |DataDirectory| at run time and attaches the file to a SQL
-        ' Server Express user instance, so the .mdf must be present there.
         Dim strConnectionString As String = My.Settings.ixsaVexConnectionString
 
         conData = New SqlClient.SqlConnection(strConnectionString)

@@ -13,9 +13,6 @@ Partial Public Class Display1A
         '3-hour interval forecasts
 
         Dim connectionString As String
-        ' Attaches the .mdf found under |DataDirectory| to a local SQL Express user instance with
-        ' Windows authentication. The file must exist there and the account must be allowed to
-        ' create a user instance.
         connectionString = My.Settings.ixsaVexConnectionString
 
         Dim dbConnection As SqlConnection

@@ -16,9 +16,6 @@ Partial Public Class Display1A
     Private Sub Get3HourForecasts_C()
         Dim cnSqlConnection As SqlConnection
         Dim strSqlConnectionString As String
-        ' |DataDirectory| resolves to the application's data directory. User Instance=True
-        ' attaches ixsaVex.mdf to a per-user SQL Server Express instance, so the local
-        ' SQLEXPRESS instance must be installed.
         strSqlConnectionString = My.Settings.ixsaVexConnectionString
         cnSqlConnection = New SqlConnection(strSqlConnectionString)
         Try

@@ -12,8 +12,6 @@ Partial Public Class Display1A
     ''' </summary>
     Private Sub Get3HourForecasts_D()
         Dim MyConnection As SqlConnection
-        ' |DataDirectory| is replaced at run time with the application's data directory, so the
-        ' .mdf path is not fixed in the code.
         Dim DBConnection As String = (My.Settings.ixsaVexConnectionString)
         MyConnection = New SqlConnection(DBConnection)
         Try

@@ -10,8 +10,6 @@ Partial Public Class Display1A
     ''' </summary>
     Private Sub Get7DaysForecasts_A()
         Dim cnWeatherData As SqlConnection
-        ' |DataDirectory| is resolved when the program runs. User Instance=True attaches the .mdf
-        ' to a per-user SQL Express instance rather than a shared database.
         Dim xConnString As String = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here. SqlDataAdapter.Fill opens a closed connection
         ' itself and closes it again when it finishes.

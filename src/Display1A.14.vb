@@ -12,8 +12,6 @@ Partial Public Class Display1A
     ''' </summary>
     Private Sub Get7DaysForecasts_B()
 
-        ' User Instance attaches the .mdf through a per-user SQL Express instance. ADO.NET expands
-        ' |DataDirectory| to the application's data directory at connection time.
         Dim connectionString As String = My.Settings.ixsaVexConnectionString
         Dim conn As SqlClient.SqlConnection = New SqlClient.SqlConnection(connectionString)
 

@@ -23,8 +23,6 @@ Partial Public Class Display1A
     ''' fields. Errors are not rethrown; they are logged and the method returns normally.
     ''' </summary>
     Private Sub Get7DaysForecasts_C()
-        ' AttachDbFilename with |DataDirectory| resolves the .mdf path against the application
-        ' domain's data directory, so the database file must be there at run time.
         Dim xSQLConnectString As String = My.Settings.ixsaVexConnectionString
         Dim cnnDB As New SqlConnection(xSQLConnectString)
         Try

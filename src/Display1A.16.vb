@@ -23,10 +23,6 @@ Partial Public Class Display1A
     ''' fields are left as they were when the failure happened.
     ''' </summary>
     Private Sub Get7DaysForecasts_D()
-        ' User Instance=True attaches ixsaVex.mdf to a separate SQL Server Express instance
-        ' run for the current Windows user, and this requires Integrated Security. ADO.NET
-        ' replaces |DataDirectory| with the AppDomain's data directory, which for a desktop app
-        ' defaults to the executable's folder.
         Dim connectionString As String = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here. Fill opens it because it starts closed, and Fill
         ' closes it again before returning.

@@ -59,8 +59,6 @@ Partial Public Class Display1A
             Me.AxShockwaveFlash3.Location = New Point(0, 0)
         End If
 
-        ' Attaches the local ixsaVex.mdf from the application's data directory in a user
-        ' instance of SQL Express, using Windows authentication.
         SQLConnectionStr3 = My.Settings.ixsaVexConnectionString
 
         SQLConnection3 = New SqlConnection(SQLConnectionStr3)

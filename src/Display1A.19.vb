@@ -20,8 +20,7 @@ Partial Public Class Display1A
     ''' </summary>
     Private Sub GetHoroscope_A()
 
-        ' A new connection is made on each call and is not shared between the loaders. The user
-        ' instance attaches the database file from the DataDirectory folder.
+        ' A new connection is made on each call and is not shared between the loaders.
         Dim conHoroscope_A As SqlConnection
 
         ' Connection String
@@ -550,8 +549,7 @@ Partial Public Class Display1A
 
     End Sub
     ''' <summary>
-    ''' This sub has no Handles clause, so it runs only when attached with AddHandler. Two ticks
-    ''' make one full flash cycle.
+    ''' Two ticks make one full flash cycle.
     ''' </summary>
     Private Sub DPLogoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPLogoTimer.Tick
         ' this timer handles the flashing dplogo

@@ -28,9 +28,6 @@ Partial Public Class Display1A
 
             Dim connection As SqlConnection
             Dim strConnectionString As String
-            ' |DataDirectory| is expanded by ADO.NET to the application's data directory. The
-            ' database file is attached to a local SQL Express user instance under the current
-            ' Windows login.
             strConnectionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(strConnectionString)
             Dim strSQL As String

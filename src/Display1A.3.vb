@@ -34,9 +34,6 @@ Partial Public Class Display1A
             End If
 
             Dim daConnectionString As String
-            ' |DataDirectory| is resolved by ADO.NET to the application's data directory. User
-            ' Instance attaches ixsaVex.mdf under the current Windows user, using Integrated
-            ' Security.
             daConnectionString = My.Settings.ixsaVexConnectionString
             Dim daConnection As SqlConnection = New SqlConnection(daConnectionString)
             Dim daSQLString As String

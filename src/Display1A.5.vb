@@ -28,8 +28,6 @@ Partial Public Class Display1A
             AxShockwaveFlash1.Size = New System.Drawing.Size(xDisplayPanelA_W, xDisplayPanelA_H)
             AxShockwaveFlash1.Location = New System.Drawing.Point(0, 0)
         End If
-        ' This attaches the local ixsaVex.mdf from the application data directory through a
-        ' SQL Express user instance under the Windows login.
         Dim connectionString As String = My.Settings.ixsaVexConnectionString
         Dim xConnection As New SqlClient.SqlConnection(connectionString)
         Dim salesCMD As String

@@ -23,8 +23,6 @@ Partial Public Class Display1A
     ''' </summary>
     Private Sub Get3HourForecasts_A()
 
-        ' |DataDirectory| resolves to the application's data directory. User Instance attaches the
-        ' .mdf under the current Windows user through SQL Server Express.
         Dim xConnection As String = My.Settings.ixsaVexConnectionString
 
         Dim myConnection As New SqlConnection(xConnection)

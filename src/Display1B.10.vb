@@ -18,9 +18,6 @@ Partial Public Class Display1B
     Private Sub Get3HourForecasts_C()
 
         Dim nnConnectionString2 As String
-        ' |DataDirectory| is resolved at run time to the application's data directory. With User
-        ' Instance=True, the .mdf is attached to a per-user SQL Express instance when the
-        ' connection is opened.
         nnConnectionString2 = My.Settings.ixsaVexConnectionString
         Dim nnDBConnection2 As New SqlConnection(nnConnectionString2)
 

@@ -13,8 +13,6 @@ Partial Public Class Display1B
         'CREATE the SQL connection.
         Dim MyCon11 As SqlConnection
         Dim ConnectionString11 As String
-        ' User Instance with AttachDbFilename attaches the .mdf file under the DataDirectory path
-        ' to a per-user SQL Server Express instance on first connect.
         ConnectionString11 = My.Settings.ixsaVexConnectionString
         MyCon11 = New SqlConnection(ConnectionString11)
 

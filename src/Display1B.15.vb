@@ -11,8 +11,6 @@ Partial Public Class Display1B
 
         Dim xConnection As SqlConnection
         Dim xConnStr As String
-        ' The database file path is resolved through |DataDirectory|. The local SQLEXPRESS
-        ' instance attaches the file in a user instance under the current Windows login.
         xConnStr = My.Settings.ixsaVexConnectionString
         ' The connection is created before the Try so the Catch can close it. An exception from
         ' this constructor is not caught or logged here.

@@ -30,8 +30,7 @@ Partial Public Class Display1B
 
         '// create the connection ...
         Dim xConnect As SqlClient.SqlConnection
-        ' User Instance attaches ixsaVex.mdf from the app's DataDirectory. Fill opens the
-        ' connection itself and leaves it closed again afterwards.
+        ' Fill opens the connection itself and leaves it closed again afterwards.
         xConnect = New SqlClient.SqlConnection(xDataSource)
 
         Try

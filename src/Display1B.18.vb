@@ -7,8 +7,6 @@ Partial Public Class Display1B
     ''' </summary>
     Private Sub GetHoroscope_A()
         Dim conString_A As String
-        ' The database is attached from the application's data directory as a SQL Server Express
-        ' user instance, under the current Windows login.
         conString_A = My.Settings.ixsaVexConnectionString
         Dim connection_A As New SqlClient.SqlConnection(conString_A)
         Try
@@ -471,8 +469,7 @@ Partial Public Class Display1B
     End Sub
 
     ''' <summary>
-    ''' This sub has no Handles clause, so it runs only when attached with AddHandler. Each tick
-    ''' swaps the text artwork between image A and image B.
+    ''' Each tick swaps the text artwork between image A and image B.
     ''' </summary>
     Private Sub DPLogoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPLogoTimer.Tick
         ' The image is chosen from the flag before the flag flips, so the flag records which text
@@ -490,9 +487,6 @@ Partial Public Class Display1B
         End If
     End Sub
 
-    ''' <summary>
-    ''' This sub has no Handles clause, so it runs only when attached with AddHandler.
-    ''' </summary>
     Private Sub DPLogoPositionTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPLogoPositionTimer.Tick
 
         ' The position flips before it is applied, so each tick moves the art to the other corner.

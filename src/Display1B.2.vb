@@ -25,8 +25,6 @@ Partial Public Class Display1B
             End If
             Dim MyConnection As SqlConnection
             Dim strCnx As String
-            ' This attaches the local ixsaVex.mdf from the application's data directory as a
-            ' SQL Express user instance, using Windows authentication.
             strCnx = My.Settings.ixsaVexConnectionString
             ' The connection is never opened here. SqlDataAdapter.Fill opens a closed connection
             ' for the query and closes it again.

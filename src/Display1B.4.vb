@@ -30,8 +30,6 @@ Partial Public Class Display1B
 
             End If
 
-            ' This attaches ixsaVex.mdf from |DataDirectory| to the local SQL Server Express
-            ' instance as a user instance, using the Windows login.
             Dim connectionString As String = My.Settings.ixsaVexConnectionString
             ' The connection is never opened here. Fill opens a closed connection for the read and
             ' closes it again afterwards.

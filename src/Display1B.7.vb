@@ -7,9 +7,6 @@ Partial Public Class Display1B
 	''' </summary>
 	Private Sub GetTodaysForecasts_A()
 		Dim ConnectionString As String
-		' |DataDirectory| is resolved at run time to the application's data directory, so
-		' ixsaVex.mdf must be there. User Instance=True attaches it in a per-user SQL Server
-		' Express instance under the current Windows login.
 		ConnectionString = My.Settings.ixsaVexConnectionString
 		Dim myConnection As New SqlClient.SqlConnection(ConnectionString)
 		Try

@@ -11,9 +11,6 @@ Partial Public Class Display1B
     Private Sub Get3HourForecasts_A()
 
         Dim mySqlConnection As SqlConnection
-        ' The database file is found through |DataDirectory| and attached to a user instance of
-        ' the local SQLEXPRESS server, so it is tied to where the application's data directory
-        ' points.
         Dim mySqlString As String = My.Settings.ixsaVexConnectionString
         mySqlConnection = New SqlConnection(mySqlString)
 

@@ -10,9 +10,6 @@ Partial Class Display1B
     Private Sub Get3HourForecasts_B()
         Dim myConnection As System.Data.SqlClient.SqlConnection
         Dim myConnectionString As String
-        ' User Instance with AttachDbFilename attaches the ixsaVex.mdf file from the
-        ' |DataDirectory| folder to a per-user SQL Express instance. That file must be present
-        ' there or the open inside Fill throws and the catch below logs it.
         myConnectionString = My.Settings.ixsaVexConnectionString
         myConnection = New System.Data.SqlClient.SqlConnection(myConnectionString)
         Try

@@ -31,8 +31,6 @@ Partial Public Class Display2
 
             ' Loading Campaign Data
             Dim cnString As String
-            ' The database file is attached from the application data directory as a per-user
-            ' instance of the local SQL Express server.
             cnString = My.Settings.ixsaVexConnectionString
             Dim cnDB As New SqlConnection(cnString)
 

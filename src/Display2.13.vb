@@ -28,8 +28,6 @@ Partial Public Class Display2
         'Create the connections
         Dim MyConnection As SqlConnection
         Dim ConnectionString As String
-        ' ADO.NET resolves |DataDirectory| at run time. User Instance=True attaches
-        ' ixsaVex.mdf to a per-user SQL Server Express instance.
         ConnectionString = (My.Settings.ixsaVexConnectionString)
         ' The connection is created outside the Try, so the Catch can also close it.
         MyConnection = New SqlConnection(ConnectionString)

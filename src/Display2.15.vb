@@ -30,9 +30,6 @@ Partial Public Class Display2
         End If
 
 
-        ' The database is the ixsaVex.mdf file in the application's data directory. It is
-        ' attached to the local SQLEXPRESS instance as a user instance under the current Windows
-        ' account.
         Dim pCPConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim cnn As New SqlConnection(pCPConnectionString)
         Try

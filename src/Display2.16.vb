@@ -22,8 +22,6 @@ Partial Public Class Display2
             AxShockwaveFlash4.Location = New Point(0, 0)
         End If
 
-        ' A user instance attaches ixsaVex.mdf from the DataDirectory folder to the local
-        ' SQLEXPRESS instance, using Windows authentication.
         Dim daConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim daSQLConnection As New SqlConnection(daConnectionString)
         Dim daSQLDataAdapter As SqlDataAdapter

@@ -19,8 +19,6 @@ Partial Public Class Display2
     ''' </summary>
     Private Sub GetTodaysForecasts_A()
 
-        ' User Instance=True attaches ixsaVex.mdf from the |DataDirectory| folder to a
-        ' per-user SQL Server Express instance, so the file must be present there at run time.
         Dim cn As SqlConnection = New SqlConnection(My.Settings.ixsaVexConnectionString)
 
         Try

@@ -10,8 +10,6 @@ Partial Public Class Display2
     ''' rethrown, so callers always continue with whatever values the fields hold afterwards.
     ''' </summary>
     Private Sub Get3HourForecasts_A()
-        ' |DataDirectory| is replaced at run time with the application's data directory, so the
-        ' .mdf file is found relative to the running program.
         Dim xConnectionString As String = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here; SqlDataAdapter.Fill opens a closed connection
         ' itself and closes it again when done.

@@ -9,8 +9,6 @@ Partial Public Class Display2
     ''' </summary>
     Private Sub Get3HourForecasts_B()
 
-        ' |DataDirectory| is resolved from the application domain's DataDirectory setting. User
-        ' Instance attaches the file under the current Windows user.
         Dim cConnString As String = My.Settings.ixsaVexConnectionString
 
         Dim oConnection = New SqlConnection(cConnString)

@@ -11,8 +11,6 @@ Partial Public Class Display2
     ''' matches, nothing is assigned and every slot keeps the value it held before the call.
     ''' </summary>
     Private Sub Get3HourForecasts_C()
-        ' User Instance with AttachDbFilename attaches the ixsaVex.mdf file found under the
-        ' application's DataDirectory to a local SQL Server Express instance.
         Dim AppConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim AppConnection As New SqlConnection(AppConnectionString)
 

@@ -14,8 +14,6 @@ Partial Public Class Display2
         'This subroutine gets the 3 Hourly Forecast Data From The Database
 
         Dim mySqlConnection As SqlConnection
-        ' The database file is attached from the application's data directory as a SQL Server
-        ' Express user instance under the current Windows login.
         Dim strConnString As String = My.Settings.ixsaVexConnectionString
         mySqlConnection = New SqlConnection(strConnString)
 

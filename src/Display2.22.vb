@@ -17,8 +17,6 @@ Partial Public Class Display2
         Dim objDataSet1 As DataSet
 
 
-        ' This is a user instance of SQL Express. |DataDirectory| resolves to the application's
-        ' data directory, so ixsaVex.mdf has to be found there at run time.
         Dim provider1 As String = My.Settings.ixsaVexConnectionString
         Dim oConnection1 As SqlConnection = New SqlConnection(provider1)
 

@@ -10,8 +10,6 @@ Partial Public Class Display2
     ''' </summary>
     Private Sub Get7DaysForecasts_C()
         Dim xMySQLServerWeather As String
-        ' AttachDbFilename with |DataDirectory| resolves the .mdf path against the application's
-        ' data directory, so the file must be there at run time.
         xMySQLServerWeather = My.Settings.ixsaVexConnectionString
         Dim xMyConnectionWeather As New SqlConnection(xMySQLServerWeather)
         Try

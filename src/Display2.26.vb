@@ -21,8 +21,6 @@ Partial Public Class Display2
 
         ' Get the campaign details
         Dim ConStr As String
-        ' User Instance attaches ixsaVex.mdf from the application's DataDirectory under the
-        ' current Windows account through SQL Server Express.
         ConStr = My.Settings.ixsaVexConnectionString
         Dim MyConnection As New SqlClient.SqlConnection(ConStr)
         Try

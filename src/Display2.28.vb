@@ -12,9 +12,7 @@ Partial Public Class Display2
     '------------------------------------------------------------------------------------------------------------
 
     Private Sub GetHoroscope_A()
-        ' Loads the newest HoroscopeData row into the _A fields. AttachDbFilename with
-        ' |DataDirectory| is resolved by ADO.NET when connecting, so the .mdf is found relative to
-        ' the application's data directory.
+        ' Loads the newest HoroscopeData row into the _A fields.
         Dim sHoroscopeCon As String = My.Settings.ixsaVexConnectionString
         Dim HoroscopeCon As New SqlConnection(sHoroscopeCon)
 

@@ -49,9 +49,6 @@ Partial Public Class Display2
             Dim strSQLCmd As String
             Dim intRows As Integer
 
-            ' This connects to a local SQL Server Express user instance that attaches the database
-            ' file. |DataDirectory| is resolved from the application domain's DataDirectory
-            ' setting.
             cnString = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(cnString)
 

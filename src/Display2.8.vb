@@ -33,10 +33,8 @@ Partial Public Class Display2
                 AxShockwaveFlash4.Size = New System.Drawing.Size(xDisplayPanelD_W, xDisplayPanelD_H)
                 AxShockwaveFlash4.Location = New System.Drawing.Point(0, 0)
             End If
-            ' This is a SQL Server Express user instance that attaches ixsaVex.mdf from the
-            ' DataDirectory folder using Windows authentication. The connection is never opened
-            ' here because SqlDataAdapter.Fill opens a closed connection and closes it again when
-            ' done.
+            ' The connection is never opened here because SqlDataAdapter.Fill opens a closed
+            ' connection and closes it again when done.
             Dim sCampaignDB$ = My.Settings.ixsaVexConnectionString
             Dim conn As New SqlConnection(sCampaignDB)
             Dim sSQL$ = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

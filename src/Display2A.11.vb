@@ -10,8 +10,6 @@ Partial Public Class Display2A
         'This sub will locate 3 Hour Forecast data and store it so that the screen can be populated.
 
         Dim DBConnection As System.Data.SqlClient.SqlConnection
-        ' |DataDirectory| is resolved at run time to the application's data directory, where the
-        ' attached .mdf file must be.
         Dim xConnString As String = My.Settings.ixsaVexConnectionString
         ' The connection is created outside the Try so that the Catch can close it. A malformed
         ' connection string throws here, outside the Try, and reaches the caller.

@@ -11,8 +11,6 @@ Partial Public Class Display2A
 
         Dim xConnectionString As String
         Dim xConnection As SqlConnection
-        ' The database file is attached from the application's data directory when the connection
-        ' opens, using the current Windows account.
         xConnectionString = My.Settings.ixsaVexConnectionString
         xConnection = New SqlConnection(xConnectionString)
 

@@ -18,9 +18,6 @@ Partial Public Class Display2A
         Dim cn As SqlConnection
         Dim iRowCount As Integer
 
-        ' |DataDirectory| is replaced at run time with the application's data directory. User
-        ' Instance attaches ixsaVex.mdf to a SQL Express instance run for the current user, so
-        ' the file must be present there.
         cnStr = My.Settings.ixsaVexConnectionString
         cn = New SqlConnection(cnStr)
 

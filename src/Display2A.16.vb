@@ -23,8 +23,6 @@ Partial Public Class Display2A
 #Region "Database Connectivity"
         ' Setup the data connection.
         Dim MyConnString As String
-        ' Uses the local SQL Server Express instance, attaches the .mdf file at run time from the
-        ' |DataDirectory| folder, and signs in with the current Windows account.
         MyConnString = My.Settings.ixsaVexConnectionString
         ' The connection is not opened here. Fill opens a closed connection itself and leaves it
         ' closed again when it finishes.

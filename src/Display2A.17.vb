@@ -18,9 +18,7 @@ Partial Public Class Display2A
     Private Sub Get7DaysForecasts_D()
 
         ' Loads the seven-day forecast for xWeatherZipCode4 into the _D fields, five text values
-        ' per day plus two Celsius values. The database file is attached from |DataDirectory|
-        ' through a SQL Server Express user instance with Windows authentication, so the .mdf must
-        ' be present there whenever this runs.
+        ' per day plus two Celsius values.
         Dim MyConString As String = My.Settings.ixsaVexConnectionString
 
         ' The connection is not opened here; Fill opens it only for the query and leaves it closed

@@ -51,7 +51,6 @@ Partial Public Class Display2A
             Me.BringToFront()
             Dim row As DataRow = Nothing
             If DisplayShared.NextAdSpread(xLocUniqueID, xAdSpreadID, xCampaignID, xDuration) Then row = DisplayShared.CampaignRow(xCampaignID)
-            If xDuration < 1 Then xDuration = 30
             If row Is Nothing Then
                 For Each p As Panel In outer
                     p.Visible = False

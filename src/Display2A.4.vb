@@ -25,8 +25,6 @@ Partial Public Class Display2A
                 AxShockwaveFlash1.Location = New Point(0, 0)
             End If
 
-            ' User Instance attaches ixsaVex.mdf from the application's data directory to the
-            ' local SQLEXPRESS instance under the current Windows account.
             Dim conString As String = My.Settings.ixsaVexConnectionString
             Dim conn As SqlConnection = New SqlConnection(conString)
             Dim xFindRecord As String = "SELECT * FROM Campaign WHERE CampaignID = @CampaignID"

@@ -33,9 +33,6 @@ Partial Public Class Display2A
 
             Dim objMasterConnection As SqlConnection
             Dim xConnStr As String
-            ' ADO.NET replaces |DataDirectory| with the application's data directory at run time.
-            ' User Instance attaches ixsaVex.mdf to a per-user SQL Express instance, so no
-            ' server-side database setup is needed.
             xConnStr = My.Settings.ixsaVexConnectionString
             objMasterConnection = New SqlConnection(xConnStr)
 

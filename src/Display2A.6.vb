@@ -35,8 +35,6 @@ Partial Public Class Display2A
             Dim connectionString As String
             Dim cn As SqlConnection
 
-            ' AttachDbFilename with |DataDirectory| attaches ixsaVex.mdf from the
-            ' application's data directory to the local SQL Express instance as a user instance.
             connectionString = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(connectionString)
 

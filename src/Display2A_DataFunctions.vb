@@ -17,8 +17,6 @@ Partial Public Class Display2A
     ''' </summary>
     Private Sub Get7DaysForecasts_C()
 
-        ' ADO.NET resolves |DataDirectory| to the application's data directory. User Instance
-        ' attaches the database file to a per-user SQL Server Express instance.
         Dim xConnectStringWD As String = My.Settings.ixsaVexConnectionString
         Dim xConnection1 As New SqlConnection(xConnectStringWD)
 

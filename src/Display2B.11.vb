@@ -10,9 +10,6 @@ Partial Public Class Display2B
     ''' and the log name. A change to the query or to a column must be made in all four.
     ''' </summary>
     Private Sub GetTodaysForecasts_A()
-        ' |DataDirectory| resolves to the application's data directory, which for a Windows Forms
-        ' program is the executable's folder unless it is set otherwise. User Instance=True runs a
-        ' separate SQL Server Express instance under the current Windows user.
         Dim myConnectionString As String = My.Settings.ixsaVexConnectionString
         Dim objConnection As New System.Data.SqlClient.SqlConnection(myConnectionString)
 

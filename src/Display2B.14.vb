@@ -14,8 +14,6 @@ Partial Public Class Display2B
     ''' </summary>
     Private Sub Get3HourForecasts_C()
         Dim xConnection As String
-        ' This connection string attaches ixsaVex.mdf from the application's data directory as a
-        ' user instance under the current Windows login.
         xConnection = My.Settings.ixsaVexConnectionString
         ' The connection is never opened here. Fill opens it for the query and closes it again, so
         ' both Close calls below run on a closed connection.

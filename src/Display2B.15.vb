@@ -14,9 +14,6 @@ Partial Public Class Display2B
     ''' </summary>
     Private Sub Get3HourForecasts_D()
         Dim xConnection As SqlConnection
-        ' |DataDirectory| is resolved at run time to the application's data directory. The .mdf
-        ' file is attached from there to the local SQLEXPRESS instance under the current Windows
-        ' account.
         Dim myConnectString As String = My.Settings.ixsaVexConnectionString
         xConnection = New SqlConnection(myConnectString)
 

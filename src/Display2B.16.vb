@@ -17,8 +17,6 @@ Partial Public Class Display2B
     ''' </summary>
     Private Sub Get7DaysForecasts_A()
 
-        ' |DataDirectory| is replaced at connect time by the application domain's data directory.
-        ' User Instance attaches the file to a per-user SQL Server Express instance.
         Dim DatabaseName As String = My.Settings.ixsaVexConnectionString
         Dim Database As New SqlClient.SqlConnection(DatabaseName)
 

@@ -10,9 +10,6 @@ Partial Public Class Display2B
 
         'Create a new instance of SqlConnection.
         Dim CN As SqlClient.SqlConnection
-        ' |DataDirectory| is resolved at run time to the application's data directory. User
-        ' Instance=True attaches the .mdf file to a per-user SQL Server Express instance under the
-        ' Windows account of the running process.
         Dim CS As String = My.Settings.ixsaVexConnectionString
 
         CN = New SqlClient.SqlConnection(CS)

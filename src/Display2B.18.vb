@@ -18,8 +18,6 @@ Partial Public Class Display2B
         Dim DataSet As System.Data.DataSet
 
 
-        ' Attaches ixsaVex.mdf from the |DataDirectory| folder to a SQL Server Express user
-        ' instance, using the Windows login of the running process.
         Dim STRING_CONNECTION As String = My.Settings.ixsaVexConnectionString
         MyConnection = New SqlClient.SqlConnection(STRING_CONNECTION)
         Try

@@ -10,8 +10,6 @@ Partial Public Class Display2B
     ''' </summary>
     Private Sub Get7DaysForecasts_D()
         Dim sqlConnection1 As SqlConnection
-        ' The database file is attached from the DataDirectory folder into a per-user SQL Server
-        ' Express instance. The .mdf must be present there for any query to run.
         Dim connectionString As String = My.Settings.ixsaVexConnectionString
         sqlConnection1 = New SqlConnection(connectionString)
 

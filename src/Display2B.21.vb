@@ -23,8 +23,7 @@ Partial Public Class Display2B
             AxShockwaveFlash3.Location = New Point(0, 0)
         End If
 
-        ' Attaches the local ixsaVex.mdf through a SQL Server Express user instance with Windows
-        ' login. Each method builds its own connection.
+        ' Each method builds its own connection.
         Dim strConnection As String = (My.Settings.ixsaVexConnectionString)
         Dim TheConnection As New System.Data.SqlClient.SqlConnection(strConnection)
 

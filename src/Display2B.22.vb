@@ -7,8 +7,6 @@ Partial Public Class Display2B
     ''' </summary>
     Private Sub GetHoroscope_A()
 
-        ' Uses the local SQL Server Express instance and attaches ixsaVex.mdf from the
-        ' application's DataDirectory as a user instance, with Windows authentication.
         Dim _sqlString As String = My.Settings.ixsaVexConnectionString
         Dim _cnt As New SqlClient.SqlConnection(_sqlString)
 

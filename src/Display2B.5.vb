@@ -24,8 +24,6 @@ Partial Public Class Display2B
 
             Dim cn As SqlConnection
             Dim cnString As String
-            ' This attaches ixsaVex.mdf from the application's DataDirectory to a local SQL
-            ' Express user instance, using Windows authentication.
             cnString = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(cnString)
 

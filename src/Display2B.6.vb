@@ -40,8 +40,6 @@ Partial Public Class Display2B
                 AxShockwaveFlash3.Location = New Point(0, 0)
             End If
 
-            ' The database file ixsaVex.mdf is attached from the application's data directory
-            ' into a SQL Express user instance under the current Windows login.
             Dim connString3 As String = My.Settings.ixsaVexConnectionString
             Dim myConnection As SqlClient.SqlConnection
             myConnection = New SqlClient.SqlConnection(connString3)

@@ -32,8 +32,6 @@ Partial Public Class Display2B
             End If
 
             Dim myConnStrng As String
-            ' A user instance of SQL Server Express attaches the .mdf file from the application's
-            ' DataDirectory. It uses the Windows account the program runs under.
             myConnStrng = My.Settings.ixsaVexConnectionString
 
             Dim myConnection As New SqlConnection(myConnStrng)

@@ -34,7 +34,7 @@ Friend Module DisplayShared
 #End Region
 
 #Region "Data"
-    ''' <summary>The column's value, or dflt when the row is Nothing or the value is NULL.</summary>
+    ''' <summary>The column's value, or dflt when the row is Nothing or the column is absent or NULL.</summary>
     Friend Function Field(ByVal row As DataRow, ByVal column As String, Optional ByVal dflt As Object = "") As Object
         If row Is Nothing OrElse Not row.Table.Columns.Contains(column) OrElse IsDBNull(row(column)) Then Return dflt
         Return row(column)
@@ -99,41 +99,39 @@ Friend Module DisplayShared
         Return FirstRow("SELECT * FROM Campaign WHERE CampaignID = @CampaignID", "DSP_Campaign", "@CampaignID", campaignID)
     End Function
 
-    ''' <summary>The players' AdSpread filter (Display2B's ResetAdSpread): this location, ready, not yet
-    ''' displayed, this hour's TimeSlot (TimeSlot1 is 0:00-0:59), today's weekday, within its dates.</summary>
-    Private Function AdSpreadSql(ByVal columns As String) As String
-        Return "SELECT " & columns & " FROM AdSpread WHERE (Displayed = 0) AND (LocUniqueID = @LocUniqueID) AND (TimeSlot" &
-            (Now.Hour + 1) & " = 1) AND (" & Now.DayOfWeek.ToString() & " = 1) AND (StartDate <= @StartDate) AND " &
-            "(EndDate >= @Today) AND (ReadyForDisplay = 1) ORDER BY PlayListNumber"
+    ''' <summary>The first row of the players' AdSpread filter (Display2B's ResetAdSpread): this location, ready,
+    ''' not yet displayed, this hour's TimeSlot (TimeSlot1 is 0:00-0:59), today's weekday, within its dates.</summary>
+    Private Function AdSpreadRow(ByVal columns As String, ByVal locUniqueID As String, ByVal tag As String) As DataRow
+        Return FirstRow("SELECT " & columns & " FROM AdSpread WHERE (Displayed = 0) AND (LocUniqueID = @LocUniqueID) AND (TimeSlot" &
+            (Now.Hour + 1) & " = 1) AND (" & Now.DayOfWeek.ToString() & " = 1) AND (StartDate <= @Today) AND " &
+            "(EndDate >= @Today) AND (ReadyForDisplay = 1) ORDER BY PlayListNumber", tag, "@LocUniqueID", If(locUniqueID, ""), "@Today", Now.Date)
     End Function
 
     ''' <summary>
     ''' The next item for the location: the first AdSpread row of the filter by PlayListNumber. When every
-    ''' row has been displayed, the location's Displayed flags are cleared and the list starts over.
+    ''' row has been displayed, the location's Displayed flags are cleared and the list starts over. A
+    ''' duration below 1 (or none yet, with nothing scheduled) is 30 seconds.
     ''' </summary>
     Friend Function NextAdSpread(ByVal locUniqueID As String, ByRef adSpreadID As Integer, ByRef campaignID As Integer, ByRef duration As Integer) As Boolean
-        For pass As Integer = 1 To 2
-            Dim row As DataRow = FirstRow(AdSpreadSql("TOP 1 AdSpreadID, CampaignID, Duration"), "DSP_NextAd",
-                "@LocUniqueID", If(locUniqueID, ""), "@StartDate", Now.Date, "@Today", Now.Date)
-            If row IsNot Nothing Then
-                adSpreadID = CInt(row("AdSpreadID"))
-                campaignID = CInt(row("CampaignID"))
-                duration = CInt(Field(row, "Duration", 30))
-                If duration < 1 Then duration = 30
-                Return True
-            End If
-            If pass = 1 Then ClearAdSpread(locUniqueID, "DSP_NextAd_U")
-        Next
-        Return False
+        Dim row As DataRow = AdSpreadRow("TOP 1 AdSpreadID, CampaignID, Duration", locUniqueID, "DSP_NextAd")
+        If row Is Nothing Then
+            ClearAdSpread(locUniqueID, "DSP_NextAd_U")
+            row = AdSpreadRow("TOP 1 AdSpreadID, CampaignID, Duration", locUniqueID, "DSP_NextAd")
+        End If
+        If row IsNot Nothing Then
+            adSpreadID = CInt(row("AdSpreadID"))
+            campaignID = CInt(row("CampaignID"))
+            duration = CInt(Field(row, "Duration", 30))
+        End If
+        If duration < 1 Then duration = 30
+        Return row IsNot Nothing
     End Function
 
     ''' <summary>Display2B's ResetAdSpread: marks the item displayed and, when no item is left for this hour
     ''' and weekday, clears the location's Displayed flags.</summary>
     Friend Sub MarkAdSpread(ByVal adSpreadID As Integer, ByVal locUniqueID As String, ByVal tag As String)
         Execute("UPDATE AdSpread SET Displayed = 1 WHERE AdSpreadID = @AdSpreadID", tag & "_RAS_T_1", "@AdSpreadID", adSpreadID)
-        If FirstRow(AdSpreadSql("AdSpreadID"), tag & "_RAS_R", "@LocUniqueID", If(locUniqueID, ""), "@StartDate", Now.Date, "@Today", Now.Date) Is Nothing Then
-            ClearAdSpread(locUniqueID, tag & "_RAS_U")
-        End If
+        If AdSpreadRow("AdSpreadID", locUniqueID, tag & "_RAS_R") Is Nothing Then ClearAdSpread(locUniqueID, tag & "_RAS_U")
     End Sub
 
     Friend Sub ClearAdSpread(ByVal locUniqueID As String, ByVal tag As String)
@@ -178,10 +176,10 @@ Friend Module DisplayShared
 #End Region
 
 #Region "Screen"
-    ''' <summary>Puts a player on its monitor (Location.DisplayScreen; with one monitor the primary one),
+    ''' <summary>Puts a player on its monitor (Location.DisplayScreen; the first one when that monitor is missing),
     ''' topmost, and returns that monitor's bounds.</summary>
     Friend Function PlaceOnScreen(ByVal f As Form, ByVal displayScreen As Integer) As Rectangle
-        If Screen.AllScreens.GetUpperBound(0) = 0 Or displayScreen < 0 Or displayScreen > Screen.AllScreens.GetUpperBound(0) Then displayScreen = 0
+        If displayScreen < 0 Or displayScreen > Screen.AllScreens.GetUpperBound(0) Then displayScreen = 0
         Dim b As Rectangle = Screen.AllScreens(displayScreen).Bounds
         f.TopMost = True
         f.StartPosition = FormStartPosition.Manual

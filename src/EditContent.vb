@@ -33,8 +33,6 @@ Public Class EditContent
         
         ' Find if Remote Service Management is active
         Try
-            ' The same connection string is repeated in every method here; a change to the
-            ' database location must be made in each one.
             Dim DSconnection As String = My.Settings.ixsaVexConnectionString
             Dim DSConn As New SqlClient.SqlConnection(DSconnection)
             Dim daLocationIsActive As String = "SELECT isActive, AccountType FROM Location WHERE LocationID = '1'"

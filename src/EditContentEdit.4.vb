@@ -63,9 +63,8 @@ Partial Public Class EditContentEdit
 
         Try
             Dim sConnection As SqlConnection
-            ' This attaches ixsaVex.mdf from the DataDirectory as a user instance; the campaign
-            ' query below uses the same string. Fill opens a closed connection itself and closes
-            ' it again afterwards, so there is no explicit Open here.
+            ' The campaign query below uses the same string. Fill opens a closed connection itself
+            ' and closes it again afterwards, so there is no explicit Open here.
             Dim tmpconnectString As String = My.Settings.ixsaVexConnectionString
             sConnection = New SqlClient.SqlConnection(tmpconnectString)
 

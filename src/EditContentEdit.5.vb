@@ -55,9 +55,7 @@ Partial Public Class EditContentEdit
             sConnection = My.Settings.ixsaVexConnectionString
 
 
-            ' The connection string attaches ixsaVex.mdf from the application's DataDirectory
-            ' as a user instance of SQL Server Express with Windows login. The connection is
-            ' opened only after the command is fully built.
+            ' The connection is opened only after the command is fully built.
             oConnection = New SqlConnection(sConnection)
 
             ' Every @name in this statement needs a matching AddWithValue below, or SQL Server

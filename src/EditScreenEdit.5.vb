@@ -31,11 +31,6 @@ Partial Public Class EditScreenEdit
                 ' so a change to any parameter must be made in both blocks and in the procedure.
                 Dim xConnection As SqlConnection
                 Dim xConnectionString As String
-                ' AttachDbFilename with |DataDirectory| resolves against the application domain's
-                ' DataDirectory setting. User Instance=True runs SQL Server Express as a per-user
-                ' instance that attaches the .mdf file. The same string is built again for
-                ' location 2, and both copies must change together or the two locations would be
-                ' written to different databases.
                 xConnectionString = My.Settings.ixsaVexConnectionString
                 xConnection = New SqlConnection(xConnectionString)
                 ' Open runs before the inner Try, so an error here reaches only the outer Catch.
@@ -488,7 +483,6 @@ Partial Public Class EditScreenEdit
 
                 Dim xConnection As SqlConnection
                 Dim xConnectionString As String
-                ' Same connection string as the location 1 block; keep the two identical.
                 xConnectionString = My.Settings.ixsaVexConnectionString
                 xConnection = New SqlConnection(xConnectionString)
                 ' Opened outside the inner Try, as for location 1, so a failure here skips the

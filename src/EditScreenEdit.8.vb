@@ -34,8 +34,6 @@ Partial Public Class EditScreenEdit
             'capture DateTime:
             Dim xDateTime As String = Now
 
-            ' Attaches ixsaVex.mdf from the application data directory to the local SQLEXPRESS
-            ' instance under the current Windows login.
             Dim sConString As String = My.Settings.ixsaVexConnectionString
 
             Dim sSQLquery As String

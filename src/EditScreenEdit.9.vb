@@ -17,20 +17,20 @@ Partial Public Class EditScreenEdit
             sqlDA.Fill(daDS, "daLocation")
             Dim xRow As DataRow = daDS.Tables("daLocation").Rows(0)
 
-            xAccountType = CStr(LocationValue(xRow, "AccountType", ""))
-            xLocationName = CStr(LocationValue(xRow, "LocationName", ""))
-            xOrientation = CStr(LocationValue(xRow, "Orientation", " "))
-            xBusinessName = CStr(LocationValue(xRow, "BusinessName", " "))
-            xContactPerson = CStr(LocationValue(xRow, "ContactPerson", " "))
-            xAddress1 = CStr(LocationValue(xRow, "Address1", " "))
-            xAddress2 = CStr(LocationValue(xRow, "Address2", " "))
-            xCity = CStr(LocationValue(xRow, "City", " "))
-            xState = CStr(LocationValue(xRow, "State", " "))
-            xZip = CStr(LocationValue(xRow, "Zip", " "))
-            xCountry = CStr(LocationValue(xRow, "Country", " "))
-            xTel = CStr(LocationValue(xRow, "Tel", " "))
-            xFax = CStr(LocationValue(xRow, "Fax", " "))
-            xEmail = CStr(LocationValue(xRow, "Email", " "))
+            xAccountType = CStr(DisplayShared.Field(xRow, "AccountType", ""))
+            xLocationName = CStr(DisplayShared.Field(xRow, "LocationName", ""))
+            xOrientation = CStr(DisplayShared.Field(xRow, "Orientation", " "))
+            xBusinessName = CStr(DisplayShared.Field(xRow, "BusinessName", " "))
+            xContactPerson = CStr(DisplayShared.Field(xRow, "ContactPerson", " "))
+            xAddress1 = CStr(DisplayShared.Field(xRow, "Address1", " "))
+            xAddress2 = CStr(DisplayShared.Field(xRow, "Address2", " "))
+            xCity = CStr(DisplayShared.Field(xRow, "City", " "))
+            xState = CStr(DisplayShared.Field(xRow, "State", " "))
+            xZip = CStr(DisplayShared.Field(xRow, "Zip", " "))
+            xCountry = CStr(DisplayShared.Field(xRow, "Country", " "))
+            xTel = CStr(DisplayShared.Field(xRow, "Tel", " "))
+            xFax = CStr(DisplayShared.Field(xRow, "Fax", " "))
+            xEmail = CStr(DisplayShared.Field(xRow, "Email", " "))
 
             tbScreenName.Text = xLocationName
             tbLocName.Text = Trim(xBusinessName)
@@ -44,26 +44,26 @@ Partial Public Class EditScreenEdit
             tbEmail.Text = Trim(xEmail)
 
             ' Clock defaults as the clock form (Time1) reads them.
-            xShowTime = CBool(LocationValue(xRow, "ShowTime", False))
-            xTimeStyle = CStr(LocationValue(xRow, "TimeStyle", "12H"))
-            xTimeSize = CStr(LocationValue(xRow, "TimeSize", "M"))
-            xTimePosition = CStr(LocationValue(xRow, "TimePosition", "TR"))
-            xTimeFont = CStr(LocationValue(xRow, "TimeFont", "Arial"))
-            xTimeBackColor = CStr(LocationValue(xRow, "TimeBackColor", "#000000"))
-            xTimeTextColor = CStr(LocationValue(xRow, "TimeTextColor", "#FFFFFF"))
+            xShowTime = CBool(DisplayShared.Field(xRow, "ShowTime", False))
+            xTimeStyle = CStr(DisplayShared.Field(xRow, "TimeStyle", "12H"))
+            xTimeSize = CStr(DisplayShared.Field(xRow, "TimeSize", "M"))
+            xTimePosition = CStr(DisplayShared.Field(xRow, "TimePosition", "TR"))
+            xTimeFont = CStr(DisplayShared.Field(xRow, "TimeFont", "Arial"))
+            xTimeBackColor = CStr(DisplayShared.Field(xRow, "TimeBackColor", "#000000"))
+            xTimeTextColor = CStr(DisplayShared.Field(xRow, "TimeTextColor", "#FFFFFF"))
 
-            xMonday = CBool(LocationValue(xRow, "Monday", True))
-            xTuesday = CBool(LocationValue(xRow, "Tuesday", True))
-            xWednesday = CBool(LocationValue(xRow, "Wednesday", True))
-            xThursday = CBool(LocationValue(xRow, "Thursday", True))
-            xFriday = CBool(LocationValue(xRow, "Friday", True))
-            xSaturday = CBool(LocationValue(xRow, "Saturday", True))
-            xSunday = CBool(LocationValue(xRow, "Sunday", True))
+            xMonday = CBool(DisplayShared.Field(xRow, "Monday", True))
+            xTuesday = CBool(DisplayShared.Field(xRow, "Tuesday", True))
+            xWednesday = CBool(DisplayShared.Field(xRow, "Wednesday", True))
+            xThursday = CBool(DisplayShared.Field(xRow, "Thursday", True))
+            xFriday = CBool(DisplayShared.Field(xRow, "Friday", True))
+            xSaturday = CBool(DisplayShared.Field(xRow, "Saturday", True))
+            xSunday = CBool(DisplayShared.Field(xRow, "Sunday", True))
 
             ' The 336 slot fields (xMo0000_0030 … xSu2330_2400) carry their column's name after the x.
             For Each xField As Reflection.FieldInfo In Me.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                 If xField.FieldType Is GetType(Boolean) AndAlso xField.Name Like "x[MTWFS][ouehra]####_####" Then
-                    xField.SetValue(Me, CBool(LocationValue(xRow, xField.Name.Substring(1), False)))
+                    xField.SetValue(Me, CBool(DisplayShared.Field(xRow, xField.Name.Substring(1), False)))
                 End If
             Next
             xUpdateLocation1 = True
@@ -79,11 +79,5 @@ Partial Public Class EditScreenEdit
             Main.UpdateStatusLog(xFunctionName, xValue)
         End Try
     End Sub
-
-    ''' <summary>The row's value, or the fallback when the column is absent or NULL.</summary>
-    Private Shared Function LocationValue(ByVal xRow As DataRow, ByVal xColumn As String, ByVal xFallback As Object) As Object
-        If xRow.Table.Columns.Contains(xColumn) AndAlso Not IsDBNull(xRow(xColumn)) Then Return xRow(xColumn)
-        Return xFallback
-    End Function
 
 End Class

@@ -54,9 +54,6 @@ Partial Public Class Main
 	''' </summary>
 	Private Sub Check_Image8Available()
 		Try
-			' AttachDbFilename with |DataDirectory| attaches ixsaVex.mdf from the
-			' application's data directory to the local SQL Express instance, running as a user
-			' instance.
 			Dim mySQLConnectionString As String = My.Settings.ixsaVexConnectionString
 			Dim myConnection As SqlConnection = New SqlConnection(mySQLConnectionString)
 			Dim mySQLCommand As String = "SELECT * FROM Campaign WHERE Image8Available = 'No'"

@@ -45,9 +45,6 @@ Partial Public Class Main
             Dim strSQL As String
 
             Dim connetionString As String
-            ' |DataDirectory| is replaced at run time by the application's data directory, so the
-            ' .mdf is found there rather than at a fixed path. User Instance=True attaches it to a
-            ' per-user SQL Express instance.
             connetionString = My.Settings.ixsaVexConnectionString
             connection = New SqlConnection(connetionString)
             ' Only rows still flagged 'No' are loaded, so a flag of 'Yes' is never checked again,

@@ -43,8 +43,6 @@ Partial Public Class Main
             Dim RecAvail As Boolean
             Dim incRows As Integer
 
-            ' User Instance attaches ixsaVex.mdf from the |DataDirectory| folder to a private
-            ' SQL Server Express instance for the current Windows user.
             cnnAString = My.Settings.ixsaVexConnectionString
             cnnA = New SqlConnection(cnnAString)
 

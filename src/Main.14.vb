@@ -471,8 +471,8 @@ IncRowsLabel:
 
             StatusLabel.Text = "Updating Custom Message"
 
-            ' Set on every call before Open, since the end of the fetch below closes and disposes
-            ' this shared connection.
+            ' Made anew on every call before Open, since the end of the fetch below closes and
+            ' disposes it.
             condbixsaVex = New SqlConnection(My.Settings.CustomMessageServiceConnectionString)
 
             'Open Connection and Retrieve Data.

@@ -272,8 +272,6 @@ Partial Public Class Main
             Dim myCommand7 As System.Data.SqlClient.SqlCommand
             Dim mySQL7 As String
             Dim MyConnectionString7 As String
-            ' AttachDbFilename with |DataDirectory| attaches ixsaVex.mdf from the application's
-            ' data directory to a per-user SQL Server Express instance.
             MyConnectionString7 = My.Settings.ixsaVexConnectionString
             myConnection7 = New System.Data.SqlClient.SqlConnection(MyConnectionString7)
 

@@ -1126,9 +1126,6 @@ Partial Public Class Main
         Try
 
             Dim cn As SqlConnection
-            ' At run time |DataDirectory| is replaced with the application's data directory. User
-            ' Instance=True attaches the .mdf to a per-user SQL Express instance, and Integrated
-            ' Security signs in with the current Windows account.
             Dim strConn As String = My.Settings.ixsaVexConnectionString
             cn = New SqlConnection(strConn)
 

@@ -2511,10 +2511,6 @@ Partial Public Class Main
                 End If
                 Dim Conn1 As SqlConnection
                 Dim ConnStr1 As String
-                ' This uses a SQL Server Express user instance with integrated security, so it
-                ' runs under the current Windows account. |DataDirectory| resolves to the
-                ' application's data directory, which for a Windows Forms program is its base
-                ' folder unless the AppDomain sets it otherwise.
                 ConnStr1 = My.Settings.ixsaVexConnectionString
                 Conn1 = New SqlConnection(ConnStr1)
                 ' Open is outside the inner Try. If it fails, the catch below logs

@@ -30,10 +30,6 @@ Partial Public Class Main
             Dim CampaignUpdateRef As Integer
             Dim tempConn As SqlConnection
 
-            ' |DataDirectory| is replaced by the application's data directory when connecting, and
-            ' User Instance=True runs the database under a per-user SQL Server Express instance.
-            ' The same string appears four times in this method, and all four must name the same
-            ' file.
             tempConn = New SqlConnection(My.Settings.ixsaVexConnectionString)
             ' Ordering is by CampaignID, not by UpdateRef. The base is therefore the UpdateRef of
             ' the row with the highest CampaignID, which need not be the highest UpdateRef in the
@@ -135,9 +131,8 @@ Partial Public Class Main
             ' Set before the server is contacted. Nothing in this method sets it back.
             StatusLabel.Text = "Updating Content Information"
 
-            ' This connection field is closed and disposed after the fill below, so its connection
-            ' string is set again on every call before Open. The number after the comma in Data
-            ' Source is the TCP port.
+            ' This connection field is closed and disposed after the fill below, so a new one is
+            ' made on every call before Open.
             condbixsaVex = New SqlConnection(My.Settings.RemoteServiceConnectionString)
 
             condbixsaVex.Open()
@@ -2332,9 +2327,7 @@ Partial Public Class Main
                         Dim tempConn As SqlConnection
                         ' Each row gets a new local connection, opened outside the Try below. If
                         ' Open fails, the exception goes to the outer catch and the pass ends. A
-                        ' failure inside the Try loses only this row. This string must match the
-                        ' other three local connection strings in this method, which all attach
-                        ' the same ixsaVex.mdf.
+                        ' failure inside the Try loses only this row.
                         tempConn = New SqlConnection(My.Settings.ixsaVexConnectionString)
                         tempConn.Open()
 

@@ -2014,10 +2014,6 @@ Partial Public Class Main
                     ' recsCheckZip is declared and set to 0 before the Try, so if the lookup
                     ' throws it stays 0. The row then goes to the insert branch.
                     Dim recsCheckZip As Integer = 0
-                    ' This local connection string is a SQL Server Express user instance that
-                    ' attaches ixsaVex.mdf from |DataDirectory|, a path ADO.NET resolves from the
-                    ' application's DataDirectory setting. The same string appears again in both
-                    ' write branches, and all three copies must change together.
                     Dim mySqlConnectionString1 As String = My.Settings.ixsaVexConnectionString
                     Dim cncheckZip As New SqlConnection(mySqlConnectionString1)
                     Try

@@ -21,21 +21,21 @@ Partial Public Class ScreenDetails
             DXDA.Fill(DS, "daLocation")
             Dim xRow As DataRow = DS.Tables("daLocation").Rows(0)
 
-            IsActive = CBool(LocationValue(xRow, "isActive", False))
-            xAccountType = CStr(LocationValue(xRow, "AccountType", ""))
-            xLocationName = CStr(LocationValue(xRow, "LocationName", ""))
-            xMonday = CBool(LocationValue(xRow, "Monday", False))
-            xTuesday = CBool(LocationValue(xRow, "Tuesday", False))
-            xWednesday = CBool(LocationValue(xRow, "Wednesday", False))
-            xThursday = CBool(LocationValue(xRow, "Thursday", False))
-            xFriday = CBool(LocationValue(xRow, "Friday", False))
-            xSaturday = CBool(LocationValue(xRow, "Saturday", False))
-            xSunday = CBool(LocationValue(xRow, "Sunday", False))
+            IsActive = CBool(DisplayShared.Field(xRow, "isActive", False))
+            xAccountType = CStr(DisplayShared.Field(xRow, "AccountType", ""))
+            xLocationName = CStr(DisplayShared.Field(xRow, "LocationName", ""))
+            xMonday = CBool(DisplayShared.Field(xRow, "Monday", False))
+            xTuesday = CBool(DisplayShared.Field(xRow, "Tuesday", False))
+            xWednesday = CBool(DisplayShared.Field(xRow, "Wednesday", False))
+            xThursday = CBool(DisplayShared.Field(xRow, "Thursday", False))
+            xFriday = CBool(DisplayShared.Field(xRow, "Friday", False))
+            xSaturday = CBool(DisplayShared.Field(xRow, "Saturday", False))
+            xSunday = CBool(DisplayShared.Field(xRow, "Sunday", False))
             ' The slot field xMo0000_0030 holds the column Mo0000_0030, and so on for all 336.
             For xDay As Integer = 0 To 6
                 For xSlot As Integer = 0 To 47
                     Dim xColumn As String = xDayKeys(xDay) & SlotName(xSlot)
-                    SlotField(xColumn).SetValue(Me, CBool(LocationValue(xRow, xColumn, False)))
+                    SlotField(xColumn).SetValue(Me, CBool(DisplayShared.Field(xRow, xColumn, False)))
                 Next
             Next
             DS.Dispose()
@@ -66,12 +66,6 @@ Partial Public Class ScreenDetails
 
     Private Shared Function LED(ByVal xOn As Boolean) As Image
         Return If(xOn, My.Resources.Green15_LED, My.Resources.Red15_LED)
-    End Function
-
-    ''' <summary>The row's value, or the fallback when the column is absent or NULL.</summary>
-    Private Shared Function LocationValue(ByVal xRow As DataRow, ByVal xColumn As String, ByVal xFallback As Object) As Object
-        If xRow.Table.Columns.Contains(xColumn) AndAlso Not IsDBNull(xRow(xColumn)) Then Return xRow(xColumn)
-        Return xFallback
     End Function
 
     ''' <summary>The legend and day pictures show their LED at the left and their Tag text beside it.</summary>

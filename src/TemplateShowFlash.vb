@@ -37,8 +37,6 @@ Public Class TemplateShowFlash
         Try
             Dim sqlConnection1 As SqlConnection
             Dim myConnectionString As String
-            ' |DataDirectory| resolves to the application's data directory, and User Instance
-            ' attaches the .mdf under the current Windows user.
             myConnectionString = My.Settings.ixsaVexConnectionString
             sqlConnection1 = New SqlConnection(myConnectionString)
 

@@ -39,7 +39,8 @@ Friend Module TestSupport
         Rows(db, sql, values)
     End Sub
 
-    ' Runs body on its own STA thread (as a WinForms program runs) and rethrows what it threw.
+    ' Runs body on its own STA thread (as a WinForms program runs) and rethrows what it threw. The forms the
+    ' body left open on that thread (notices shown without an owner outlive the main window) go with it.
     Friend Sub OnUi(body As Action)
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
@@ -47,6 +48,10 @@ Friend Module TestSupport
                                     body()
                                 Catch ex As Exception
                                     failure = ex
+                                Finally
+                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) Not x.InvokeRequired).ToList()
+                                        If Not f.IsDisposed Then f.Dispose()
+                                    Next
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)

@@ -20,7 +20,7 @@ Namespace EACompression
             Dim list As New List(Of ZipFile)
             Using zip As New SZ.ZipFile(path)
                 For Each entry As SZ.ZipEntry In zip
-                    list.Add(New ZipFile(entry.Name))
+                    list.Add(New ZipFile())
                 Next
             End Using
             _path = path
@@ -57,13 +57,8 @@ Namespace EACompression
         End Function
     End Class
 
-    ''' <summary>An entry of a ZipArchive.</summary>
+    ''' <summary>An entry of a ZipArchive (the program only counts them).</summary>
     Public Class ZipFile
-        Friend Sub New(ByVal name As String)
-            Me.Name = name
-        End Sub
-
-        Public ReadOnly Property Name As String
     End Class
 
 End Namespace

@@ -209,6 +209,9 @@ Namespace KellermanSoftware.ThemedWizard
 
         Friend Owner As Wizard
         Private _wizardColor As Color = SystemColors.ControlText
+        Private _title As String = ""
+        Private _subtitle As String = ""
+        Private _icon As Image
 
         Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
@@ -234,21 +237,7 @@ Namespace KellermanSoftware.ThemedWizard
             End Set
         End Property
 
-        Protected Shared Sub DrawImage(ByVal g As Graphics, ByVal image As Image, ByVal bounds As Rectangle)
-            If image IsNot Nothing Then g.DrawImage(image, bounds)
-        End Sub
-    End Class
-
-    ''' <summary>A page with a header band that shows Title, Subtitle and Icon.</summary>
-    Public Class InteriorPage
-        Inherits WizardPage
-
-        Private Const HeaderHeight As Integer = 64
-        Private _title As String = ""
-        Private _subtitle As String = ""
-        Private _icon As Image
-        Private _headerImage As Image
-
+        ''' <summary>Title, Subtitle and Icon: shown by the pages that have a header (InteriorPage, WelcomePage).</summary>
         Public Property Title As String
             Get
                 Return _title
@@ -278,6 +267,18 @@ Namespace KellermanSoftware.ThemedWizard
                 Invalidate()
             End Set
         End Property
+
+        Protected Shared Sub DrawImage(ByVal g As Graphics, ByVal image As Image, ByVal bounds As Rectangle)
+            If image IsNot Nothing Then g.DrawImage(image, bounds)
+        End Sub
+    End Class
+
+    ''' <summary>A page with a header band that shows Title, Subtitle and Icon.</summary>
+    Public Class InteriorPage
+        Inherits WizardPage
+
+        Private Const HeaderHeight As Integer = 64
+        Private _headerImage As Image
 
         Public Property HeaderPanelBackgroundImage As Image
             Get
@@ -294,10 +295,10 @@ Namespace KellermanSoftware.ThemedWizard
             Dim g As Graphics = e.Graphics
             Dim header As New Rectangle(0, 0, Width, HeaderHeight)
             If _headerImage Is Nothing Then g.FillRectangle(Brushes.White, header) Else DrawImage(g, _headerImage, header)
-            DrawImage(g, _icon, New Rectangle(Width - HeaderHeight + 8, 8, HeaderHeight - 16, HeaderHeight - 16))
+            DrawImage(g, Icon, New Rectangle(Width - HeaderHeight + 8, 8, HeaderHeight - 16, HeaderHeight - 16))
             Using titleFont As New Font(Font, FontStyle.Bold), brush As New SolidBrush(WizardColor)
-                g.DrawString(_title, titleFont, brush, 15, 10)
-                g.DrawString(_subtitle, Font, brush, 30, 32)
+                g.DrawString(Title, titleFont, brush, 15, 10)
+                g.DrawString(Subtitle, Font, brush, 30, 32)
             End Using
             g.DrawLine(SystemPens.ControlDark, 0, HeaderHeight, Width, HeaderHeight)
         End Sub
@@ -308,40 +309,7 @@ Namespace KellermanSoftware.ThemedWizard
         Inherits WizardPage
 
         Private Const LeftPanelWidth As Integer = 164
-        Private _title As String = ""
-        Private _subtitle As String = ""
-        Private _icon As Image
         Private _leftImage As Image
-
-        Public Property Title As String
-            Get
-                Return _title
-            End Get
-            Set(ByVal value As String)
-                _title = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property Subtitle As String
-            Get
-                Return _subtitle
-            End Get
-            Set(ByVal value As String)
-                _subtitle = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property Icon As Image
-            Get
-                Return _icon
-            End Get
-            Set(ByVal value As Image)
-                _icon = value
-                Invalidate()
-            End Set
-        End Property
 
         Public Property LeftPanelBackgroundImage As Image
             Get
@@ -357,11 +325,11 @@ Namespace KellermanSoftware.ThemedWizard
             MyBase.OnPaint(e)
             Dim g As Graphics = e.Graphics
             DrawImage(g, _leftImage, New Rectangle(0, 0, LeftPanelWidth, Height))
-            DrawImage(g, _icon, New Rectangle(16, 16, 48, 48))
+            DrawImage(g, Icon, New Rectangle(16, 16, 48, 48))
             Dim textWidth As Integer = Math.Max(Width - LeftPanelWidth - 30, 10)
             Using titleFont As New Font(Font.FontFamily, 14, FontStyle.Bold), brush As New SolidBrush(WizardColor)
-                g.DrawString(_title, titleFont, brush, New RectangleF(LeftPanelWidth + 15, 20, textWidth, 80))
-                g.DrawString(_subtitle, Font, brush, New RectangleF(LeftPanelWidth + 15, 110, textWidth, Height - 120))
+                g.DrawString(Title, titleFont, brush, New RectangleF(LeftPanelWidth + 15, 20, textWidth, 80))
+                g.DrawString(Subtitle, Font, brush, New RectangleF(LeftPanelWidth + 15, 110, textWidth, Height - 120))
             End Using
         End Sub
     End Class

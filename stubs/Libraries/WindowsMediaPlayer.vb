@@ -79,10 +79,6 @@ Namespace WMPLib
         Public Sub play()
             _player.Playing = _player.URL <> ""
         End Sub
-
-        Public Sub [stop]()
-            _player.Playing = False
-        End Sub
     End Class
 
 End Namespace

@@ -32,11 +32,7 @@ Class Result
     Public CurCmd As Integer
 End Class
 
-Class SqlError
-    Public Number As Integer
-    Public Message As String
-End Class
-
+''' <summary>A SQL Server error (number and message): thrown while a request runs, then sent as an ERROR token.</summary>
 Class SqlFailure
     Inherits Exception
     Public Number As Integer
@@ -152,7 +148,7 @@ Class Catalog
         If c IsNot Nothing AndAlso runner Is session Then c.Cancel()
     End Sub
 
-    Public Function RunBatch(sql As String, named As List(Of KeyValuePair(Of String, Object)), ByRef err As SqlError, session As Object) As List(Of Result)
+    Public Function RunBatch(sql As String, named As List(Of KeyValuePair(Of String, Object)), ByRef err As SqlFailure, session As Object) As List(Of Result)
         Dim values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         If named IsNot Nothing Then
             For Each kv In named
@@ -174,11 +170,11 @@ Class Catalog
         Return results
     End Function
 
-    Public Function RunProc(name As String, ps As List(Of KeyValuePair(Of String, Object)), ByRef err As SqlError, session As Object) As List(Of Result)
+    Public Function RunProc(name As String, ps As List(Of KeyValuePair(Of String, Object)), ByRef err As SqlFailure, session As Object) As List(Of Result)
         Dim results As New List(Of Result)
         Dim p As Proc = Nothing
         If Not procs.TryGetValue(name.Replace("[", "").Replace("]", "").Replace("dbo.", ""), p) Then
-            err = New SqlError With {.Number = 2812, .Message = "Could not find stored procedure '" & name & "'."}
+            err = New SqlFailure(2812, "Could not find stored procedure '" & name & "'.")
             Return results
         End If
         Dim values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
@@ -219,16 +215,16 @@ Class Catalog
         Return results
     End Function
 
-    Private Shared Function ToError(ex As Exception) As SqlError
-        If TypeOf ex Is SqlFailure Then Return New SqlError With {.Number = CType(ex, SqlFailure).Number, .Message = ex.Message}
+    Private Shared Function ToError(ex As Exception) As SqlFailure
+        If TypeOf ex Is SqlFailure Then Return CType(ex, SqlFailure)
         Dim msg = ex.Message.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Last().Trim()
         Dim m = Regex.Match(msg, "^(?:no such column: |table \S+ has no column named )(.+)$")
-        If m.Success Then Return New SqlError With {.Number = 207, .Message = "Invalid column name '" & m.Groups(1).Value & "'."}
+        If m.Success Then Return New SqlFailure(207, "Invalid column name '" & m.Groups(1).Value & "'.")
         m = Regex.Match(msg, "^no such table: (.+)$")
-        If m.Success Then Return New SqlError With {.Number = 208, .Message = "Invalid object name '" & m.Groups(1).Value & "'."}
-        If msg.Contains("UNIQUE constraint failed") Then Return New SqlError With {.Number = 2627, .Message = "Violation of PRIMARY KEY constraint. Cannot insert duplicate key (" & msg & ")."}
+        If m.Success Then Return New SqlFailure(208, "Invalid object name '" & m.Groups(1).Value & "'.")
+        If msg.Contains("UNIQUE constraint failed") Then Return New SqlFailure(2627, "Violation of PRIMARY KEY constraint. Cannot insert duplicate key (" & msg & ").")
         If Trace Then Console.Error.WriteLine(ex.ToString())
-        Return New SqlError With {.Number = If(TypeOf ex Is SqliteException, 102, 50000), .Message = msg}
+        Return New SqlFailure(If(TypeOf ex Is SqliteException, 102, 50000), msg)
     End Function
 
     ''' <summary>Runs one statement; Nothing for statements that only set session options.</summary>
@@ -288,7 +284,7 @@ Class Catalog
                 Dim i = ci
                 Dim k As ColKind
                 If decl(i) <> "" Then
-                    k = KindOf(NormType(decl(i)))
+                    k = KindOf(decl(i))
                 Else
                     Dim vals = res.Rows.Select(Function(rw) rw(i)).Where(Function(v) Not TypeOf v Is DBNull).ToList()
                     Dim f = vals.FirstOrDefault()

@@ -224,7 +224,7 @@ Class Session
         Dim hdr = BitConverter.ToInt32(m, 0)
         Dim sql = Encoding.Unicode.GetString(m, hdr, m.Length - hdr)
         If Trace Then Console.WriteLine("batch: " & sql)
-        Dim err As SqlError = Nothing
+        Dim err As SqlFailure = Nothing
         Dim results = db.RunBatch(sql, Nothing, err, Me)
         WriteResults(results, &HFD, err Is Nothing)
         If err IsNot Nothing Then Failure(&HFD, err.Number, err.Message)
@@ -251,7 +251,7 @@ Class Session
                 If (status And 2) = 0 Then ps.Add(New KeyValuePair(Of String, Object)(pName, v))
             End While
             If Trace Then Console.WriteLine("rpc " & name & ": " & String.Join(", ", ps.Select(Function(p) p.Key & "=" & Convert.ToString(p.Value))))
-            Dim err As SqlError = Nothing
+            Dim err As SqlFailure = Nothing
             Dim results As List(Of Result)
             If name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
                 Dim named = ps.Skip(2).ToList()
