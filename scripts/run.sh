@@ -24,7 +24,7 @@ servers() { # $1 = data folder
   pids+=($!)
   /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -u ixsavex -P ixsavex -d "$1/ftp" > "$1/ftp.log" 2>&1 &
   pids+=($!)
-  for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
+  for _ in $(seq 150); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
 }
 
 case "${1:-}" in
@@ -33,7 +33,7 @@ case "${1:-}" in
     data=$(mktemp -d)
     servers "$data"
     out=tests/bin/Debug/net48
-    cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.* "$out/"
+    cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net472/xunit.* "$out/"
     cp "$out/ixsaVex.Tests.dll.config" "$out/xunit.console.exe.config"  # Mono reads My.Settings from the entry program's config
     set +e
     HOME="$data" xvfb-run -a mono "$out/xunit.console.exe" \
