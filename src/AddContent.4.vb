@@ -17,8 +17,6 @@ Partial Public Class AddContent
         Dim ImageName As String = ""
         Dim FileNam As String
         Dim FileTmpLocation As String
-        ' The copies below need these folders beside the program.
-        For Each folder As String In New String() {"Images", "Audio", "CustomAds"} : IO.Directory.CreateDirectory(xMapPath & "\Manager\" & folder) : Next
 
         ' Len gives 0 for an empty or Nothing string, so unused slots are skipped. The test needs
         ' at least four characters, e.g. "a.png" (5) passes and "abc" does not.

@@ -353,11 +353,13 @@ Friend Module DisplayShared
         End Try
     End Function
 
-    ''' <summary>Hides what the last item showed in the panels.</summary>
+    ''' <summary>Hides what the last item showed in the panels and clears its pictures, so an item whose picture
+    ''' fails to load shows none.</summary>
     Friend Sub HideContent(ByVal inner() As Panel)
         For Each p As Panel In inner
             For Each c As Control In p.Controls
                 c.Hide()
+                If TypeOf c Is PictureBox Then CType(c, PictureBox).Image = Nothing
             Next
         Next
     End Sub

@@ -207,9 +207,11 @@ Partial Public Class EditContentEdit
 
     ''' <summary>
     ''' The item pages start empty, with page 1 showing what the section holds; AddInfoNData carries
-    ''' each next page.
+    ''' each next page. The upload pages show the section's stored logo, picture and images (under
+    ''' Manager\Images); a slot with none shows an empty box.
     ''' </summary>
     Private Sub StartItems()
+        Dim stored() As String
         For Each page As Control In InfoPages()
             For Each c As Control In page.Controls
                 If TypeOf c Is TextBox Then c.Text = ""
@@ -217,10 +219,19 @@ Partial Public Class EditContentEdit
         Next
         Select Case xPresentSection
             Case "B" : tbPageTitle1.Text = xPageTitle2 : tbItem1Line1.Text = xProduct2_1 : tbItem1Line2.Text = xDesc2_1 : tbItem1Line3.Text = xPrice2_1
+                stored = New String() {xLogo2, xGraphic2, xImage2_1, xImage2_2, xImage2_3, xImage2_4, xImage2_5, xImage2_6, xImage2_7, xImage2_8, xImage2_9, xImage2_10}
             Case "C" : tbPageTitle1.Text = xPageTitle3 : tbItem1Line1.Text = xProduct3_1 : tbItem1Line2.Text = xDesc3_1 : tbItem1Line3.Text = xPrice3_1
+                stored = New String() {xLogo3, xGraphic3, xImage3_1, xImage3_2, xImage3_3, xImage3_4, xImage3_5, xImage3_6, xImage3_7, xImage3_8, xImage3_9, xImage3_10}
             Case "D" : tbPageTitle1.Text = xPageTitle4 : tbItem1Line1.Text = xProduct4_1 : tbItem1Line2.Text = xDesc4_1 : tbItem1Line3.Text = xPrice4_1
+                stored = New String() {xLogo4, xGraphic4, xImage4_1, xImage4_2, xImage4_3, xImage4_4, xImage4_5, xImage4_6, xImage4_7, xImage4_8, xImage4_9, xImage4_10}
             Case Else : tbPageTitle1.Text = xPageTitle : tbItem1Line1.Text = xProduct1 : tbItem1Line2.Text = xDesc1 : tbItem1Line3.Text = xPrice1
+                stored = New String() {xLogo, xGraphic, xImage1, xImage2, xImage3, xImage4, xImage5, xImage6, xImage7, xImage8, xImage9, xImage10}
         End Select
+        Dim boxes() As PictureBox = {pbGenLogo, pbGenPicture, pbUploadImage1, pbUploadImage2, pbUploadImage3, pbUploadImage4, pbUploadImage5, _
+                                     pbUploadImage6, pbUploadImage7, pbUploadImage8, pbUploadImage9, pbUploadImage10}
+        For i As Integer = 0 To 11
+            AutosizeOldImage(IO.Path.GetFullPath(xMapPath & "\Manager\Images\" & stored(i)), boxes(i))
+        Next
     End Sub
 
     ''' <summary>

@@ -17,8 +17,6 @@ Partial Public Class EditContentEdit
 		Dim ImagesForUploadNN As String = ""
 		Dim ImagesForUploadNN2 As String
 		Dim ImagesForUploadPath As String
-		' The copies below need these folders beside the program.
-		For Each folder As String In New String() {"Images", "Audio", "CustomAds"} : IO.Directory.CreateDirectory(xMapPath & "\Manager\" & folder) : Next
 
 		' A name of three characters or fewer means the slot is skipped. An empty string or
 		' Nothing gives Len 0, and "abc" gives 3, so both are skipped; "a.png" gives 5 and is

@@ -87,9 +87,10 @@ Public Class FreeMessage
             ViewReports.Show()
         End If
 
-        ' For Display.vb only the toolbar button colour changes, and no form is opened.
+        ' Display.vb starts the display through Main's ScreenCheckTimer, as Main's start screen does.
         If xDisplayName = "Display.vb" Then
             Main.TSB_RunDisplay.ForeColor = Color.Black
+            Main.ScreenCheckTimer.Enabled = True
         End If
     End Sub
 

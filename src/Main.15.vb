@@ -470,15 +470,8 @@ Partial Public Class Main
         CheckMontlyPlanSubscription()
 
         If xExpiredMonthlyServicePlan = True Then
-            'Close all current windows
-            CloseAll()
-
-            'Set Shutdown Timer to True
-            xShutdownNow = True
-
-            'Show the renewal form
-            RenewMonthlyPlan.MdiParent = Me
-            RenewMonthlyPlan.Show()
+            'Close all current windows and show the renewal notice
+            ShowRenewMonthlyPlan()
 
             xIsActive = False
 

@@ -31,7 +31,7 @@ Partial Public Class Main
             ' every SyncFrequency minutes (the designer's hour when that is not set).
             If xIsActive = True And xAccountType = "R3" Or xIsActive = True And xAccountType = "MP" Then
                 UpdateSyncTimer.Enabled = True
-                UpdateSyncTimer.Interval = xSyncFrequency * 60000
+                If xSyncFrequency > 0 Then UpdateSyncTimer.Interval = xSyncFrequency * 60000
             Else
                 UpdateSyncTimer.Enabled = False
             End If
@@ -213,20 +213,28 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Neither licensed nor a free demo: the notice whose only ways on are purchase or closing
-    ''' the program.
+    ''' the program. Modal, as RenewMonthlyPlan: nothing behind it can be used while it is up, and
+    ''' the program ends when it closes.
     ''' </summary>
     Public Sub ShowApplicationClosing()
         CloseAll()
         xShutdownNow = True
-        GetLicense.MdiParent = Me
-        GetLicense.Show()
+        ' Nor may the sync or the screen schedule put up a second notice or the display behind it.
+        UpdateSyncTimer.Enabled = False
+        ScreenOnOffTimer.Enabled = False
+        GetLicense.ShowDialog()
+        ' Close Application only closes the dialog; the program ends here, out of the dialog's own
+        ' message loop (an Application.Exit inside it ends that loop alone under Mono).
+        Application.Exit()
     End Sub
 
     Public Sub ShowRenewMonthlyPlan()
         CloseAll()
         xShutdownNow = True
-        RenewMonthlyPlan.MdiParent = Me
-        RenewMonthlyPlan.Show()
+        UpdateSyncTimer.Enabled = False
+        ScreenOnOffTimer.Enabled = False
+        RenewMonthlyPlan.ShowDialog()
+        Application.Exit()
     End Sub
 
     ''' <summary>

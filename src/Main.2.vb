@@ -231,6 +231,7 @@ Partial Public Class Main
                 xLogTime = xLogHour & xLogMinute & xLogSecond
                 Dim sFile As String = "C:\ixsaVexLogs\" & xLogDate & ".txt"
                 Try
+                    System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(sFile))
                     Dim file As New System.IO.StreamWriter(sFile, True)
                     ' Each line is comma separated and ends with a fixed ",N" field. Commas inside
                     ' the value are turned into " -" to keep the field count, so "a,b" is written

@@ -63,6 +63,7 @@ Public Class RSSManager
             ' With no resolver, external DTDs and entities named in the feed are not fetched.
             rssDoc.XmlResolver = Nothing
             rssDoc.Load(rssStream)
+            wResponse.Close()
             ' Select the items of the rss channel
             Dim nodes As XmlNodeList = rssDoc.SelectNodes("rss/channel/item")
 

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Shown when the monthly plan has expired. Both buttons end the whole application, not just this
-''' form.
+''' Shown modal when the monthly plan has expired. Both buttons close it, and Main.ShowRenewMonthlyPlan
+''' then ends the whole application.
 ''' </summary>
 Public Class RenewMonthlyPlan
 
@@ -11,10 +11,10 @@ Public Class RenewMonthlyPlan
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try
-        Application.Exit()
+        Me.Close()
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Application.Exit()
+        Me.Close()
     End Sub
 End Class

@@ -145,11 +145,15 @@ Public Class ContentTests
              End Sub)
     End Sub
 
+    ' The stored picture shows on its upload page.
     <Fact>
     Public Sub Edit_shows_the_saved_item_and_saves_changes()
-        Dim cat = SeedTemplates(ImageSize:=0)
-        SeedCampaign(10000001, "Summer menu", "1AH", "Template", "ASP", "board.swf")
-        Exec(LocalDb, "UPDATE Campaign SET LayoutBorderThick = 20, LayoutBGColor = '#FF0000', PanelA_BGColor = '#FFCC00', PageTitle = 'Drinks', " &
+        Dim cat = SeedTemplates(ImageSize:=100)
+        Dim kept = ManagerFile("Images", "kept.png")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(kept))
+        IO.File.Copy(Picture("kept.png", 40, 30), kept, True)
+        SeedCampaign(10000001, "Summer menu", "1AH", "Template", "ASP", "menu.swf")
+        Exec(LocalDb, "UPDATE Campaign SET LayoutBorderThick = 20, LayoutBGColor = '#FF0000', PanelA_BGColor = '#00FF00', PageTitle = 'Drinks', " &
              "Product1 = 'Tea', Desc1 = 'Green', Price1 = '2.50', Image1 = 'kept.png', Audio4 = 'd.mp3'")
         OnUi(Sub()
                  Dim ec = OpenEditContent(10000001)
@@ -166,9 +170,12 @@ Public Class ContentTests
                  NextPage(w)
                  ec.lbTemplateCategory.SelectedValue = cat
                  NextPage(w)
-                 Assert.Equal("board.swf", ec.lbTemplate.SelectedValue)
-                 ec.lbTemplate.SelectedValue = "menu.swf"
+                 Assert.Equal("menu.swf", ec.lbTemplate.SelectedValue)
+                 ec.lbTemplate.SelectedValue = "board.swf"
                  NextPage(w)
+                 NextPage(w)
+                 Assert.Equal(ec.UploadImage1.PageIndex, w.CurrentPageIndex)
+                 Assert.Equal(New Size(40, 30), ec.pbUploadImage1.Image.Size)
                  NextPage(w)
                  Assert.Equal(ec.AddInfo1.PageIndex, w.CurrentPageIndex)
                  Assert.Equal({"Drinks", "Tea", "Green", "2.50"}, {ec.tbPageTitle1.Text, ec.tbItem1Line1.Text, ec.tbItem1Line2.Text, ec.tbItem1Line3.Text})
@@ -182,7 +189,7 @@ Public Class ContentTests
                  CloseForms()
              End Sub)
         Dim row = Rows(LocalDb, "SELECT * FROM Campaign").Rows.Cast(Of DataRow).Single()
-        Assert.Equal({"Summer menu 2", "1AH", "#FF0000", "Template", "ASP", "menu.swf", "#00FF00"},
+        Assert.Equal({"Summer menu 2", "1AH", "#FF0000", "Template", "ASP", "board.swf", "#FFCC00"},
                      {row("AdName"), row("Layout"), row("LayoutBGColor"), row("AdType"), row("MediaType"), row("AdFileName"), row("PanelA_BGColor")})
         Assert.Equal(20, CInt(row("LayoutBorderThick")))
         Assert.Equal({"Drinks", "Tea", "Green", "2.75", "kept.png", "d.mp3"}, {row("PageTitle"), row("Product1"), row("Desc1"), row("Price1"), row("Image1"), row("Audio4")})
@@ -218,6 +225,24 @@ Public Class ContentTests
         Dim row = Rows(LocalDb, "SELECT * FROM Campaign").Rows(0)
         Assert.Equal({"2AH", "Custom", "PNG", "poster.png", "URL", "URL", "https://example.com/new"},
                      {row("Layout"), row("AdType"), row("MediaType"), row("AdFileName"), row("AdType2"), row("MediaType2"), row("AdFileName2")})
+    End Sub
+
+    ' Cancel lies inside the wizard's button strip (the form scales by font) and leaves without saving.
+    <Fact>
+    Public Sub Edit_cancel_closes_the_wizard_without_saving()
+        SeedTemplates(ImageSize:=0)
+        SeedCampaign(10000001, "Spring sale", "1AH", "Template", "ASP", "board.swf")
+        OnUi(Sub()
+                 Dim ec = OpenEditContent(10000001)
+                 ec.tbTitle.Text = "Autumn sale"
+                 Dim cancel = AllControls(ec.WizardEditContent).OfType(Of Button).First(Function(b) b.Text = "Cancel")
+                 Assert.True(cancel.Visible AndAlso cancel.Left >= 0 AndAlso cancel.Right <= cancel.Parent.ClientSize.Width, cancel.Bounds.ToString & " in " & cancel.Parent.ClientSize.ToString)
+                 PressWizard(ec.WizardEditContent, "Cancel")
+                 Assert.True(ec.IsDisposed)
+                 Assert.True(Forms.EditContent.Visible)
+                 CloseForms()
+             End Sub)
+        Assert.Equal("Spring sale", Scalar(LocalDb, "SELECT AdName FROM Campaign"))
     End Sub
 
     <Fact>
@@ -293,12 +318,12 @@ Public Class ContentTests
 
     ' One category with two templates of one item each: 'Price board' (board.swf, FFCC00, item images of
     ' ImageSize x 1.5 ImageSize; 0 for none) and 'A menu' (menu.swf, 00FF00, no images). No content items;
-    ' Content Setup open for local editing. Returns the category's ID.
+    ' licensed R3, Content Setup open for local editing. Returns the category's ID.
     Private Shared Function SeedTemplates(ImageSize As Integer) As Integer
         Exec(LocalDb, "DELETE FROM Campaign")
         Exec(LocalDb, "DELETE FROM Templates")
         Exec(LocalDb, "DELETE FROM TemplateCategory")
-        Exec(LocalDb, "UPDATE Location SET isActive = 0 WHERE LocationID = 1")
+        MainWindowTests.SetLocation("Licensed = 1, AccountType = 'R3'")
         Exec(LocalDb, "INSERT INTO TemplateCategory (CategoryName, BelongsToLogin) VALUES ('Retail', '')")
         Dim cat = CInt(Scalar(LocalDb, "SELECT TemplateCategoryID FROM TemplateCategory WHERE CategoryName = 'Retail'"))
         Const insert = "INSERT INTO Templates (TemplateCategoryID, Category, Description, TemplateName, TemplateImage, Items, Color, Height, Width, " &

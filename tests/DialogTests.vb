@@ -124,7 +124,7 @@ Public Class DialogTests
     ' ---- Notices ----
 
     ' The start shows the free notice (unlicensed free demo) or the free PRO notice (R2); "continue" opens
-    ' the screen Location.HomePage names.
+    ' the screen Location.HomePage names ("Display.vb" starts the display).
     <Fact>
     Public Sub Notices_continue_to_the_home_page_screen()
         OnUi(Sub()
@@ -138,6 +138,10 @@ Public Class DialogTests
                          Assert.True(Application.OpenForms.OfType(Of Global.ixsaVex.Templates).Any(), state)
                          CloseForms()
                      Next
+                     Exec(LocalDb, "UPDATE Location SET HomePage = 'Display.vb', Licensed = 0, FreeDemo = 1 WHERE LocationID = 1")
+                     StartMain()
+                     F.FreeMessage.btnFree.PerformClick()
+                     Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of Global.ixsaVex.Display).Any(Function(d) d.Visible), 10))
                  Finally
                      CloseForms()
                  End Try
@@ -200,8 +204,10 @@ Public Class DialogTests
                      Assert.Contains("This feature is available in the PRO+ Edition", said)
                      Assert.False(Application.OpenForms.OfType(Of Global.ixsaVex.RunAtStart).Any())
                      CloseForms()
-                     Exec(LocalDb, "UPDATE Location SET Licensed = 0, FreeDemo = 0, AccountType = 'MP' WHERE LocationID = 1")
-                     StartMain().StartupOptionsToolStripMenuItem.PerformClick()
+                     Exec(LocalDb, "UPDATE Location SET Licensed = 0, FreeDemo = 1, AccountType = 'MP' WHERE LocationID = 1")
+                     StartMain()
+                     F.FreeMessage.btnFree.PerformClick()
+                     F.Main.StartupOptionsToolStripMenuItem.PerformClick()
                      Assert.False(F.RunAtStart.btnStartStop.Visible)
                      Assert.Equal("This feature is available in the PRO and PRO+ Licensed versions", F.RunAtStart.lblStartStop.Text)
                  Finally

@@ -3,15 +3,24 @@ Imports ixsaVex
 
 Public Class MainWindowTests
 
-    ' The shipped data is unregistered and unlicensed: the start runs through the loading screen to the licence notice.
+    ' The shipped data is unregistered and unlicensed: the start runs through the loading screen to the licence
+    ' notice, shown modal: the main window with its toolbar and menus is disabled behind it. Close Application ends
+    ' the program.
     <Fact>
     Public Sub Start_with_shipped_data_ends_in_licence_notice()
-        Exec(LocalDb, "UPDATE Location SET Licensed = 0, FreeDemo = 0 WHERE LocationID = 1")
+        SetLocation("")
         OnUi(Sub()
                  Dim main = Global.ixsaVex.My.MyProject.Forms.Main
-                 main.Show()
-                 Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of Global.ixsaVex.GetLicense).Any(), 60))
-                 main.Close()
+                 Dim blocked As Boolean
+                 WhenShown(Of GetLicense)(Sub(notice)
+                                              blocked = notice.Modal AndAlso Not main.Enabled
+                                              notice.btnClose.PerformClick()
+                                          End Sub,
+                                          Sub()
+                                              main.Show()
+                                              Assert.True(WaitFor(Function() main.IsDisposed, 60))
+                                          End Sub)
+                 Assert.True(blocked)
              End Sub)
     End Sub
 
@@ -98,7 +107,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Toolbar_and_status_bar_items_toggle_the_bars()
-        SetLocation("")
+        SetLocation("FreeDemo = 1")
         OnUi(Sub()
                  Dim main = StartMain()
                  main.ToolBarToolStripMenuItem.PerformClick()
@@ -113,7 +122,7 @@ Public Class MainWindowTests
              End Sub)
     End Sub
 
-    ' Licensed: Close asks, No keeps the window; Exit with Yes ends it. Unlicensed: Exit ends it without a question.
+    ' Licensed: Close asks, No keeps the window; Exit with Yes ends it. Unlicensed (free demo): Exit ends it without a question.
     <Fact>
     Public Sub Close_asks_when_licensed_and_Exit_ends_the_program()
         SetLocation("Licensed = 1, AccountType = 'R3'")
@@ -124,7 +133,7 @@ Public Class MainWindowTests
                  Assert.Single(Answering(DialogResult.Yes, Sub() main.ExitToolStripMenuItem.PerformClick()))
                  Assert.True(main.IsDisposed)
              End Sub)
-        SetLocation("")
+        SetLocation("FreeDemo = 1")
         OnUi(Sub()
                  Dim main = StartMain()
                  Assert.Empty(Answering(DialogResult.No, Sub() main.ExitToolStripMenuItem.PerformClick()))
@@ -135,7 +144,7 @@ Public Class MainWindowTests
     ' The tray icon carries the menu. (Xvfb has no window manager, so the minimized state itself can't be seen here.)
     <Fact>
     Public Sub Tray_menu_minimizes_restores_and_exits()
-        SetLocation("")
+        SetLocation("FreeDemo = 1")
         OnUi(Sub()
                  Dim main = StartMain()
                  Assert.Same(main.ContextMenu1, main.NotifyIcon.ContextMenu)
@@ -204,10 +213,15 @@ Public Class MainWindowTests
             OnUi(Sub()
                      Dim main = StartMain()
                      main.TSB_Home.PerformClick()
-                     main.UpdateSyncTimer_Tick(main.UpdateSyncTimer, EventArgs.Empty)
-                     Assert.Equal(c.Renew, IsOpen(Of RenewMonthlyPlan)())
-                     Assert.Equal(Not c.Renew, IsOpen(Of HomePage)())
-                     CloseMain(main)
+                     Dim blocked As Boolean
+                     WhenShown(Of RenewMonthlyPlan)(Sub(notice)
+                                                        blocked = notice.Modal AndAlso Not main.Enabled
+                                                        notice.btnClose.PerformClick()
+                                                    End Sub,
+                                                    Sub() main.UpdateSyncTimer_Tick(main.UpdateSyncTimer, EventArgs.Empty))
+                     Assert.Equal(c.Renew, blocked)
+                     Assert.Equal(c.Renew, main.IsDisposed)
+                     If Not c.Renew Then Assert.True(IsOpen(Of HomePage)()) : CloseMain(main)
                  End Sub)
         Next
     End Sub
@@ -215,7 +229,7 @@ Public Class MainWindowTests
     ' Synchronize Remote Updates runs a sync pass on its own thread; the pass logs its end.
     <Fact>
     Public Sub Sync_menu_runs_a_sync_pass()
-        SetLocation("RemoteService = 1")
+        SetLocation("FreeDemo = 1, RemoteService = 1")
         Exec(LocalDb, "DELETE FROM Logs WHERE FunctionName = 'Get Update'")
         OnUi(Sub()
                  Dim main = StartMain()

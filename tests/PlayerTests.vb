@@ -219,7 +219,8 @@ Public Class PlayerTests
              End Sub)
     End Sub
 
-    ' Neither licensed nor a free demo: Run Display ends in the licence notice, and nothing plays.
+    ' Neither licensed nor a free demo: Run Display ends in the modal licence notice, nothing plays, and Close
+    ' Application ends the program.
     <Fact>
     Public Sub Run_Display_unlicensed_ends_in_licence_notice()
         ClearSchedule()
@@ -227,11 +228,15 @@ Public Class PlayerTests
         ScheduleTwo(Loc1)
         OnUi(Sub()
                  Dim main = ShowManager()
-                 RunDisplay(main)
-                 WaitFor(Function() False, 1)
-                 Assert.NotNull(Open(Of GetLicense)())
+                 Dim modal As Boolean
+                 WhenShown(Of GetLicense)(Sub(notice)
+                                              modal = notice.Modal
+                                              notice.btnClose.PerformClick()
+                                          End Sub, Sub() RunDisplay(main))
+                 Assert.True(modal)
                  Assert.Null(Open(Of Display)())
                  Assert.Empty(LoggedNames("1"))
+                 Assert.True(main.IsDisposed)
                  CloseAll(main)
              End Sub)
     End Sub
@@ -407,6 +412,26 @@ Public Class PlayerTests
                  Assert.True(d.DisplayTimer.Enabled)
                  Tick(d, "DisplayTimer_Tick", d.DisplayTimer)
                  Assert.EndsWith("Bakery_Template.swf", d.AxShockwaveFlash1.Movie)
+                 CloseAll(main)
+             End Sub)
+    End Sub
+
+    ' Two pictures, the second's file missing: during the second's turn the picture box holds no picture of the first.
+    <Fact>
+    Public Sub Missing_picture_shows_no_picture_of_the_item_before()
+        ClearSchedule()
+        SetLocation(1, Loc1, True, False, "")
+        ScheduleTwo(Loc1)
+        Exec(LocalDb, "UPDATE Campaign SET AdType = 'Custom', AdFileName = 'poster.png' WHERE CampaignID = 9101")
+        Exec(LocalDb, "UPDATE Campaign SET AdFileName = 'gone.png' WHERE CampaignID = 9102")
+        OnUi(Sub()
+                 Dim main = ShowManager()
+                 RunDisplay(main)
+                 Dim d = Open(Of Display)()
+                 Assert.NotNull(d.pbShowPlaylistPicture.Image)
+                 Tick(d, "DisplayTimer_Tick", d.DisplayTimer)
+                 Assert.Null(d.pbShowPlaylistPicture.Image)
+                 Assert.Equal(1, CInt(Scalar(LocalDb, "SELECT COUNT(*) FROM Logs WHERE FunctionName = 'DSP_Custom_1'")))
                  CloseAll(main)
              End Sub)
     End Sub

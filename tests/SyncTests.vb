@@ -16,9 +16,6 @@ Public Class SyncTests
             Dim value As Object = If(f = "xMapPath", CObj(Application.StartupPath), Threading.Thread.CurrentThread.CurrentCulture)
             GetType(Global.ixsaVex.Main).GetField(f, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(main, value)
         Next
-        For Each folder In {"Images", "Audio", "CustomAds", "Flash", "Temp"}
-            Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Manager", folder))
-        Next
         main.CheckIfLicensedNLogTextData()
         Return main
     End Function
@@ -45,7 +42,7 @@ Public Class SyncTests
     End Sub
 
     ' Central location (active, account R3, licensed, update waiting), two campaigns and their playlist rows, a custom
-    ' message and an RSS feed; the FTP server holds the media of campaign 9101 only; local location 1 registered.
+    ' ad, a custom message and an RSS feed; the FTP server holds the media of 9101 and 9103 only; local location 1 registered.
     Private Shared Sub SeedCentral()
         Exec(CentralDb, "DELETE FROM Location WHERE LocUniqueID = @p0", Key)
         Exec(CentralDb, "INSERT INTO Location (LocUniqueID, Login, LocationID, LocationName, isActive, AccountType, UpdateAvailable, Licensed, SyncFrequency, ShowNews, ShowWeather, ShowHoroscope) VALUES (@p0, @p1, 1, 'Sync Lobby', 1, 'R3', 1, 1, 60, 1, 1, 1)", Key, Owner)
@@ -55,6 +52,8 @@ Public Class SyncTests
         Exec(CentralDb, "UPDATE Location SET " & String.Join(", ", slots) & " WHERE LocUniqueID = @p0", Key)
         Exec(CentralDb, "DELETE FROM Campaign WHERE Advertiser = @p0", Owner)
         Exec(CentralDb, "INSERT INTO Campaign (CampaignID, Status, AdType, Advertiser, AdFileName, AdName, Logo, Image1, Duration, WeatherZipCode1, NewsCategory1) VALUES (9101, 'Active', 'Template', @p0, 'sync_ok.swf', 'Sync OK', 'sync_logo.png', 'sync_img1.jpg', 10, '10001', 'World')", Owner)
+        Exec(CentralDb, "UPDATE Campaign SET Audio1 = 'sync_a1.mp3' WHERE CampaignID = 9101")
+        Exec(CentralDb, "INSERT INTO Campaign (CampaignID, Status, AdType, Advertiser, AdFileName, AdName, Duration) VALUES (9103, 'Active', 'Custom', @p0, 'sync_ad.swf', 'Sync Custom', 10)", Owner)
         Exec(CentralDb, "INSERT INTO Campaign (CampaignID, Status, AdType, Advertiser, AdFileName, AdName, Duration) VALUES (9102, 'Active', 'Template', @p0, 'sync_gone.swf', 'Sync Gone', 10)", Owner)
         Exec(CentralDb, "DELETE FROM AdSpread WHERE LocUniqueID = @p0", Key)
         Exec(CentralDb, "INSERT INTO AdSpread (DateAdded, TimeAdded, Login, Status, CampaignID, CampaignName, LocationID, LocUniqueID, Duration, StartDate, EndDate, PlayListNumber, TimeSlot1, Monday) VALUES (@p0, @p0, @p1, 'Running', 9101, 'Sync OK', 1, @p2, 10, @p3, @p4, 1, 1, 1)",
@@ -66,12 +65,14 @@ Public Class SyncTests
         Exec(CentralDb, "DELETE FROM RSSFeed WHERE LocUniqueID = @p0", Key)
         Exec(CentralDb, "INSERT INTO RSSFeed (Host, LocUniqueID, Active, BannerID, Title, URL, FeedFolderID) VALUES (@p0, @p1, 1, 2, 'Sync feed', 'http://127.0.0.1/sync.xml', 1)", Owner, Key)
         Exec(LocalDb, "UPDATE Location SET LocUniqueID = @p0, Host = '', Licensed = 0, AccountType = '', RemoteService = 1, isActive = 1, LogTextData = 0 WHERE LocationID = 1", Key)
-        Exec(LocalDb, "DELETE FROM Campaign WHERE CampaignID IN (9101, 9102)")
+        Exec(LocalDb, "DELETE FROM Campaign WHERE CampaignID IN (9101, 9102, 9103)")
         Exec(LocalDb, "DELETE FROM AdSpread WHERE LocUniqueID = @p0", Key)
         Exec(LocalDb, "UPDATE Location SET LocUniqueID = '' WHERE LocationID = 2")
         FtpPut("Flash/sync_ok.swf", "swf")
         FtpPut("Logos/sync_logo.png", "png")
         FtpPut("Logos/sync_img1.jpg", "jpg")
+        FtpPut("Audio/sync_a1.mp3", "mp3")
+        FtpPut("Flash/sync_ad.swf", "ad")
     End Sub
 
     Private Shared Function LogCount(name As String) As Integer
@@ -98,16 +99,24 @@ Public Class SyncTests
 
     ' Both screens back to the shipped state: unregistered and unlicensed.
     Public Sub Dispose() Implements IDisposable.Dispose
-        Exec(LocalDb, "UPDATE Location SET LocUniqueID = '', Host = '', Licensed = 0, AccountType = '', isActive = 0, RemoteService = 0 WHERE LocationID IN (1, 2)")
+        Exec(LocalDb, "UPDATE Location SET LocUniqueID = '', Host = '', Licensed = 0, AccountType = '', isActive = 0, RemoteService = 0, LogTextData = 0 WHERE LocationID IN (1, 2)")
     End Sub
 
-    ' The menu's sync pulls the location's settings (licence flags included), both campaigns and their playlist
-    ' rows, the custom message and the RSS URL, fetches the media the FTP server holds and marks that campaign
-    ' ready; the one whose ad is missing on the server stays not ready.
+    ' The menu's sync pulls the location's settings (licence flags included), the campaigns and their playlist
+    ' rows, the custom message and the RSS URL, fetches the media the FTP server holds into the Manager folders
+    ' the program ships with, and marks those campaigns ready; the one whose ad is missing on the server stays
+    ' not ready. With LogTextData each event goes to the day's text file and to Logs.
     <Fact>
     Public Sub Menu_sync_pulls_settings_content_playlist_and_media()
         SeedCentral()
-        If File.Exists(MediaFile) Then File.Delete(MediaFile)
+        Exec(LocalDb, "UPDATE Location SET LogTextData = 1 WHERE LocationID = 1")
+        Exec(CentralDb, "UPDATE Location SET LogTextData = 1 WHERE LocUniqueID = @p0", Key)
+        Dim media = {"Flash/sync_ok.swf", "Images/sync_img1.jpg", "Audio/sync_a1.mp3", "CustomAds/sync_ad.swf"}.Select(Function(f) Path.Combine(Application.StartupPath, "Manager", f)).ToArray
+        For Each f In media
+            If File.Exists(f) Then File.Delete(f)
+            Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(f), ".gitkeep")), "shipped: " & f)
+        Next
+        Dim textLog = "C:\ixsaVexLogs\" & Format(Now, "MMddyyyy") & ".txt"
         OnUi(Sub()
                  Dim main = StartedMain()
                  Sync(Sub() CallPrivate(main, "GetRemoteUpdatesToolStripMenuItem_Click", main, EventArgs.Empty))
@@ -115,10 +124,11 @@ Public Class SyncTests
              End Sub)
         Dim loc = Rows(LocalDb, "SELECT Host, LocationName, Licensed, AccountType, SyncFrequency FROM Location WHERE LocationID = 1").Rows(0)
         Assert.Equal({Owner, "Sync Lobby", "True", "R3", "60"}, loc.ItemArray.Select(Function(v) v.ToString).ToArray)
-        Assert.Equal("True|False", Flat(Rows(LocalDb, "SELECT ReadyForDisplay FROM Campaign WHERE CampaignID IN (9101, 9102) ORDER BY CampaignID")))
+        Assert.Equal("True|False|True", Flat(Rows(LocalDb, "SELECT ReadyForDisplay FROM Campaign WHERE CampaignID IN (9101, 9102, 9103) ORDER BY CampaignID")))
         Assert.Equal("9101,True|9102,False", Flat(Rows(LocalDb, "SELECT CampaignID, ReadyForDisplay FROM AdSpread WHERE LocUniqueID = @p0 ORDER BY CampaignID", Key)))
-        Assert.True(File.Exists(MediaFile))
-        Assert.True(File.Exists(Path.Combine(Application.StartupPath, "Manager", "Images", "sync_img1.jpg")))
+        Assert.All(media, Sub(f) Assert.True(File.Exists(f), f))
+        Assert.Contains(",Get Update,Done", File.ReadAllText(textLog))
+        File.Delete(textLog)
         Assert.Equal("Sync message text", Scalar(LocalDb, "SELECT Message FROM CustomMessage WHERE LocUniqueID = @p0", Key))
         Assert.Equal("http://127.0.0.1/sync.xml", Scalar(LocalDb, "SELECT URL FROM NewsChannel WHERE LocUniqueID = @p0", Key))
         Assert.Equal(0, CInt(Scalar(CentralDb, "SELECT COUNT(*) FROM Location WHERE LocUniqueID = @p0 AND UpdateAvailable = 1", Key)))
@@ -217,7 +227,8 @@ Public Class SyncTests
         End Try
     End Sub
 
-    ' The RSS news step: RSSManager reads each channel's feed over HTTP and the items land in NewsItem.
+    ' The RSS news step: on every tick RSSManager reads each channel's feed over HTTP and the items land in NewsItem
+    ' (more ticks than the two connections a host gets).
     <Fact>
     Public Sub Rss_news_items_arrive_from_the_channel_feeds()
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -232,6 +243,7 @@ Public Class SyncTests
                                                    Do
                                                        Dim ctx = http.GetContext()
                                                        Dim b = Text.Encoding.UTF8.GetBytes("<rss version=""2.0""><channel><title>T</title><item><title>Sync item one</title><link>http://127.0.0.1/1</link><description>First</description></item><item><title>Sync item two</title></item></channel></rss>")
+                                                       ctx.Response.ContentLength64 = b.Length ' as a file server sends it
                                                        ctx.Response.OutputStream.Write(b, 0, b.Length)
                                                        ctx.Response.Close()
                                                    Loop
@@ -247,9 +259,11 @@ Public Class SyncTests
             Exec(LocalDb, "INSERT INTO NewsChannel (UpdateRef, BannerID, LocationID, LocUniqueID, Title, URL, NewsFolderID) VALUES (1, 1, 1, @p0, 'Sync feed', @p1, 1)", Key, "http://127.0.0.1:" & port & "/feed.xml")
             OnUi(Sub()
                      Dim main = StartedMain()
-                     Dim done = LogCount("News Items - Update")
-                     main.CustomAndRSSTimer_Tick(main.CustomAndRSSTimer, EventArgs.Empty)
-                     Assert.True(WaitFor(Function() LogCount("News Items - Update") > done, 30))
+                     For tick = 1 To 3
+                         Dim done = LogCount("News Items - Update")
+                         main.CustomAndRSSTimer_Tick(main.CustomAndRSSTimer, EventArgs.Empty)
+                         Assert.True(WaitFor(Function() LogCount("News Items - Update") > done, 30), "tick " & tick)
+                     Next
                      main.Close()
                  End Sub)
             Assert.Equal("Sync item one|Sync item two", Flat(Rows(LocalDb, "SELECT Title FROM NewsItem ORDER BY NewsItemID")))
@@ -257,6 +271,21 @@ Public Class SyncTests
             http.Stop()
             Exec(LocalDb, "DELETE FROM NewsChannel")
         End Try
+    End Sub
+
+    ' An active R3 location with the shipped SyncFrequency 0 starts without an InitialProcess error: the sync timer
+    ' keeps the designer's hour.
+    <Fact>
+    Public Sub Start_with_sync_frequency_0_keeps_the_hourly_sync_timer()
+        MainWindowTests.SetLocation("Licensed = 1, AccountType = 'R3', isActive = 1, SyncFrequency = 0")
+        Dim errors = LogCount("Error: InitialProcess")
+        OnUi(Sub()
+                 Dim main = MainWindowTests.StartMain()
+                 Assert.True(main.UpdateSyncTimer.Enabled)
+                 Assert.Equal(3600000, main.UpdateSyncTimer.Interval)
+                 MainWindowTests.CloseMain(main)
+             End Sub)
+        Assert.Equal(errors, LogCount("Error: InitialProcess"))
     End Sub
 
     ' Two screens: the second, registered but without playlist or feeds of its own, leaves the first screen's

@@ -71,6 +71,21 @@ Friend Module TestSupport
         Return False
     End Function
 
+    ' Runs body; once a form of type T is up, hands it to onShown from a timer. A modal notice runs its own message
+    ' loop, which holds the body until the notice is closed: onShown is where the test sees it and closes it.
+    Friend Sub WhenShown(Of T As Form)(onShown As Action(Of T), body As Action)
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                       If f Is Nothing Then Return
+                                       timer.Stop()
+                                       onShown(f)
+                                   End Sub
+            timer.Start()
+            body()
+        End Using
+    End Sub
+
     ' Calls a member of the program that is not Public (handlers, Private Subs) by name.
     Friend Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
         Dim m = target.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static Or

@@ -70,7 +70,11 @@ Namespace KellermanSoftware.ThemedWizard
             _pages = New WizardPageCollection(Me)
             _strip.Controls.AddRange(New Control() {_btnHelp, _btnBack, _btnNext, _btnFinish, _btnCancel})
             AddHandler _strip.Paint, Sub(s, e) e.Graphics.DrawLine(SystemPens.ControlDark, 0, 0, _strip.Width, 0)
-            AddHandler _strip.Resize, Sub(s, e) LayoutButtons()
+            ' A form that scales by font resizes the strip and its buttons one after the other, in either order:
+            ' each of them places the buttons again.
+            For Each c As Control In New Control() {_strip, _btnHelp, _btnBack, _btnNext, _btnFinish, _btnCancel}
+                AddHandler c.Resize, Sub(s, e) LayoutButtons()
+            Next
             AddHandler _btnBack.Click, AddressOf OnBack
             AddHandler _btnNext.Click, AddressOf OnNext
             AddHandler _btnFinish.Click, Sub(s, e) RaiseEvent FinishButtonClick(Me, New WizardClickEventArgs())
