@@ -213,27 +213,29 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Neither licensed nor a free demo: the notice whose only ways on are purchase or closing
-    ''' the program. Modal, as RenewMonthlyPlan: nothing behind it can be used while it is up, and
-    ''' the program ends when it closes.
+    ''' the program.
     ''' </summary>
     Public Sub ShowApplicationClosing()
+        ShowClosingNotice(GetLicense)
+    End Sub
+
+    Public Sub ShowRenewMonthlyPlan()
+        ShowClosingNotice(RenewMonthlyPlan)
+    End Sub
+
+    ''' <summary>
+    ''' Shows a licence notice modal: nothing behind it can be used while it is up, and the program
+    ''' ends when it closes.
+    ''' </summary>
+    Private Sub ShowClosingNotice(ByVal notice As Form)
         CloseAll()
         xShutdownNow = True
         ' Nor may the sync or the screen schedule put up a second notice or the display behind it.
         UpdateSyncTimer.Enabled = False
         ScreenOnOffTimer.Enabled = False
-        GetLicense.ShowDialog()
-        ' Close Application only closes the dialog; the program ends here, out of the dialog's own
+        notice.ShowDialog()
+        ' The notice's buttons only close it; the program ends here, out of the dialog's own
         ' message loop (an Application.Exit inside it ends that loop alone under Mono).
-        Application.Exit()
-    End Sub
-
-    Public Sub ShowRenewMonthlyPlan()
-        CloseAll()
-        xShutdownNow = True
-        UpdateSyncTimer.Enabled = False
-        ScreenOnOffTimer.Enabled = False
-        RenewMonthlyPlan.ShowDialog()
         Application.Exit()
     End Sub
 

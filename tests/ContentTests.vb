@@ -150,7 +150,6 @@ Public Class ContentTests
     Public Sub Edit_shows_the_saved_item_and_saves_changes()
         Dim cat = SeedTemplates(ImageSize:=100)
         Dim kept = ManagerFile("Images", "kept.png")
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(kept))
         IO.File.Copy(Picture("kept.png", 40, 30), kept, True)
         SeedCampaign(10000001, "Summer menu", "1AH", "Template", "ASP", "menu.swf")
         Exec(LocalDb, "UPDATE Campaign SET LayoutBorderThick = 20, LayoutBGColor = '#FF0000', PanelA_BGColor = '#00FF00', PageTitle = 'Drinks', " &

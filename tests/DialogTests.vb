@@ -302,7 +302,6 @@ Public Class DialogTests
         Exec(LocalDb, "INSERT INTO Templates (Type, BelongsToLogin, ServiceType, Category, TemplateCategoryID, Description, Items, TemplateName, TemplateImage, FileSize, Active, Licensed) " &
              "VALUES ('Flash', 'Local', 'Pro', 'DlgView', @p0, 'View test', 1, @p1, 'x.jpg', @p2, 'Y', 1)", category, swf, listedSize)
         Dim rowID = CInt(Scalar(LocalDb, "SELECT MAX(RowID) FROM Templates WHERE TemplateName = @p0", swf))
-        Directory.CreateDirectory(Flash)
         File.WriteAllBytes(Path.Combine(Flash, swf), New Byte(fileSize - 1) {})
         Dim player As AxShockwaveFlashObjects.AxShockwaveFlash = Nothing, said As List(Of String) = Nothing
         OnUi(Sub()

@@ -50,8 +50,6 @@ Public Class PlayerTests
     ' Manager\CustomAds.
     Private Shared Sub ScheduleTwo(uniqueID As String)
         Dim root = Path.Combine(Application.StartupPath, "Manager")
-        Directory.CreateDirectory(Path.Combine(root, "Flash"))
-        Directory.CreateDirectory(Path.Combine(root, "CustomAds"))
         File.WriteAllBytes(Path.Combine(root, "Flash", "Bakery_Template.swf"), {70, 87, 83})
         Using bmp As New Bitmap(8, 8)
             bmp.Save(Path.Combine(root, "CustomAds", "poster.png"), Imaging.ImageFormat.Png)
