@@ -21,7 +21,10 @@ Friend Module DisplayShared
     Friend Sub StartPlayers()
         Dim row1 As DataRow = LocationRow("1")
         Dim row2 As DataRow = LocationRow("2")
-        If Fades(row1) Then Display1A.Show() Else Display.Show()
+        Dim player1 As Form = If(Fades(row1), CType(Display1A, Form), Display)
+        player1.Show()
+        ' A licence notice put up by screen 1's player has ended the program and disposed every form.
+        If player1.IsDisposed Then Exit Sub
         If row2 IsNot Nothing AndAlso Len(CStr(Field(row2, "LocUniqueID"))) > 9 Then
             If Fades(row2) Then Display2A.Show() Else Display2.Show()
         End If

@@ -62,8 +62,12 @@ Public Class RSSManager
             Dim rssDoc As XmlDocument = New XmlDocument
             ' With no resolver, external DTDs and entities named in the feed are not fetched.
             rssDoc.XmlResolver = Nothing
-            rssDoc.Load(rssStream)
-            wResponse.Close()
+            ' The response is closed whether or not the feed parses, or its connection stays taken.
+            Try
+                rssDoc.Load(rssStream)
+            Finally
+                wResponse.Close()
+            End Try
             ' Select the items of the rss channel
             Dim nodes As XmlNodeList = rssDoc.SelectNodes("rss/channel/item")
 

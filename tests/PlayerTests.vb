@@ -217,13 +217,15 @@ Public Class PlayerTests
              End Sub)
     End Sub
 
-    ' Neither licensed nor a free demo: Run Display ends in the modal licence notice, nothing plays, and Close
-    ' Application ends the program.
+    ' Screen 1 neither licensed nor a free demo, screen 2 licensed: Run Display ends in screen 1's modal licence notice,
+    ' nothing plays, Close Application ends the program, and screen 2's player is not started after it.
     <Fact>
     Public Sub Run_Display_unlicensed_ends_in_licence_notice()
         ClearSchedule()
         SetLocation(1, Loc1, False, False, "R3")
+        SetLocation(2, Loc2, True, False, "R3")
         ScheduleTwo(Loc1)
+        Dim state2 = Scalar(LocalDb, "SELECT MonitorState FROM Location WHERE LocationID = 2")
         OnUi(Sub()
                  Dim main = ShowManager()
                  Dim modal As Boolean
@@ -235,8 +237,10 @@ Public Class PlayerTests
                  Assert.Null(Open(Of Display)())
                  Assert.Empty(LoggedNames("1"))
                  Assert.True(main.IsDisposed)
+                 Assert.Null(Open(Of Display2)())
                  CloseAll(main)
              End Sub)
+        Assert.Equal(state2, Scalar(LocalDb, "SELECT MonitorState FROM Location WHERE LocationID = 2"))
     End Sub
 
     ' A free demo plays with the trial notice, and its 30-minute timer closes the display.

@@ -228,7 +228,8 @@ Public Class SyncTests
     End Sub
 
     ' The RSS news step: on every tick RSSManager reads each channel's feed over HTTP and the items land in NewsItem
-    ' (more ticks than the two connections a host gets).
+    ' (more ticks than the two connections a host gets). A feed served malformed twice is logged, and the next ticks
+    ' fetch the good feed again.
     <Fact>
     Public Sub Rss_news_items_arrive_from_the_channel_feeds()
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -240,13 +241,14 @@ Public Class SyncTests
         http.Start()
         Dim server As New Threading.Thread(Sub()
                                                Try
-                                                   Do
+                                                   For served = 1 To Integer.MaxValue
                                                        Dim ctx = http.GetContext()
-                                                       Dim b = Text.Encoding.UTF8.GetBytes("<rss version=""2.0""><channel><title>T</title><item><title>Sync item one</title><link>http://127.0.0.1/1</link><description>First</description></item><item><title>Sync item two</title></item></channel></rss>")
+                                                       Dim feed = "<rss version=""2.0""><channel><title>T</title><item><title>Sync item one</title><link>http://127.0.0.1/1</link><description>First</description></item><item><title>Sync item two</title></item></channel></rss>"
+                                                       Dim b = Text.Encoding.UTF8.GetBytes(If(served <= 2, feed.Substring(0, 60), feed))
                                                        ctx.Response.ContentLength64 = b.Length ' as a file server sends it
                                                        ctx.Response.OutputStream.Write(b, 0, b.Length)
                                                        ctx.Response.Close()
-                                                   Loop
+                                                   Next
                                                Catch ex As Exception
                                                End Try
                                            End Sub)
@@ -259,10 +261,11 @@ Public Class SyncTests
             Exec(LocalDb, "INSERT INTO NewsChannel (UpdateRef, BannerID, LocationID, LocUniqueID, Title, URL, NewsFolderID) VALUES (1, 1, 1, @p0, 'Sync feed', @p1, 1)", Key, "http://127.0.0.1:" & port & "/feed.xml")
             OnUi(Sub()
                      Dim main = StartedMain()
-                     For tick = 1 To 3
-                         Dim done = LogCount("News Items - Update")
+                     For tick = 1 To 5
+                         Dim outcome = If(tick <= 2, "Error: Get RSS Items-2", "News Items - Update")
+                         Dim done = LogCount(outcome)
                          main.CustomAndRSSTimer_Tick(main.CustomAndRSSTimer, EventArgs.Empty)
-                         Assert.True(WaitFor(Function() LogCount("News Items - Update") > done, 30), "tick " & tick)
+                         Assert.True(WaitFor(Function() LogCount(outcome) > done, 30), "tick " & tick)
                      Next
                      main.Close()
                  End Sub)
