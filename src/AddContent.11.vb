@@ -137,47 +137,46 @@ Partial Public Class AddContent
                 ' Image.FromFile keeps the file locked until the image is disposed. Drawing into a
                 ' new bitmap and disposing bmpIn releases the lock while the preview stays
                 ' visible.
-                Dim bmpIn As Bitmap = CType(Drawing.Image.FromFile(ImagePath), Bitmap)
-                ' Each ratio is the image size divided by the box size. A box with zero width or
-                ' height gives an infinite ratio; the new Bitmap then gets a zero dimension and
-                ' throws, which the catch logs.
-                Dim dBLratio As Double = bmpIn.Width / picBox.Width
-                Dim dBLetio As Double = bmpIn.Height / picBox.Height
-                Dim scale As Double
-                ' Scales by the larger ratio so both sides fit. For example, a 1600x900 image in a
-                ' 400x300 box gives ratios 4 and 3, so scale 4 and an output of 400x225.
-                If dBLratio > 1 Or dBLetio > 1 Then
-                    If dBLratio > dBLetio Then
-                        scale = dBLratio
+                Using bmpIn As Bitmap = CType(Drawing.Image.FromFile(ImagePath), Bitmap)
+                    ' Each ratio is the image size divided by the box size. A box with zero width or
+                    ' height gives an infinite ratio; each side of the new Bitmap is then kept at
+                    ' one pixel or more.
+                    Dim dBLratio As Double = bmpIn.Width / picBox.Width
+                    Dim dBLetio As Double = bmpIn.Height / picBox.Height
+                    Dim scale As Double
+                    ' Scales by the larger ratio so both sides fit. For example, a 1600x900 image in a
+                    ' 400x300 box gives ratios 4 and 3, so scale 4 and an output of 400x225.
+                    If dBLratio > 1 Or dBLetio > 1 Then
+                        If dBLratio > dBLetio Then
+                            scale = dBLratio
+                        Else
+                            scale = dBLetio
+                        End If
+                        ' CInt rounds half to even, so a very thin image could round a side to 0;
+                        ' each side is kept at 1 or more, e.g. 10000x1 in a 100x100 box gives a
+                        ' height of 0.01, which becomes 1.
+                        Dim bmpOut As New Bitmap(Math.Max(1, CInt(bmpIn.Width / scale)), Math.Max(1, CInt(bmpIn.Height / scale)))
+                        ' Carries the source DPI over to the copy.
+                        bmpOut.SetResolution(bmpIn.HorizontalResolution, bmpIn.VerticalResolution)
+                        Using g As Graphics = Graphics.FromImage(bmpOut)
+                            g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                            g.DrawImage(bmpIn, New Rectangle(0, 0, bmpOut.Width, bmpOut.Height), 0, 0, bmpIn.Width, bmpIn.Height, GraphicsUnit.Pixel)
+                        End Using
+                        picBox.Image = bmpOut
                     Else
-                        scale = dBLetio
+
+                        ' The image already fits in the box, so it is copied 1:1. How it sits in the
+                        ' box is decided by pSizeMode, which defaults to CenterImage.
+                        Dim bmpOut As New Bitmap(bmpIn.Width, bmpIn.Height)
+                        bmpOut.SetResolution(bmpIn.HorizontalResolution, bmpIn.VerticalResolution)
+                        Using g As Graphics = Graphics.FromImage(bmpOut)
+                            g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                            g.DrawImage(bmpIn, New Rectangle(0, 0, bmpIn.Width, bmpIn.Height), 0, 0, bmpIn.Width, bmpIn.Height, GraphicsUnit.Pixel)
+                        End Using
+
+                        picBox.Image = bmpOut
                     End If
-                    ' CInt rounds half to even, so a very thin image can round a side to 0 and
-                    ' make the Bitmap constructor throw, e.g. 10000x1 in a 100x100 box gives a
-                    ' height of 0.01.
-                    Dim bmpOut As New Bitmap(CInt(bmpIn.Width / scale), CInt(bmpIn.Height / scale))
-                    ' Carries the source DPI over to the copy.
-                    bmpOut.SetResolution(bmpIn.HorizontalResolution, bmpIn.VerticalResolution)
-                    Dim g As Graphics = Graphics.FromImage(bmpOut)
-                    g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                    g.DrawImage(bmpIn, New Rectangle(0, 0, CInt(bmpIn.Width / scale), CInt(bmpIn.Height / scale)), 0, 0, bmpIn.Width, bmpIn.Height, GraphicsUnit.Pixel)
-                    g.Dispose()
-                    bmpIn.Dispose()
-                    picBox.Image = bmpOut
-                Else
-
-                    ' The image already fits in the box, so it is copied 1:1. How it sits in the
-                    ' box is decided by pSizeMode, which defaults to CenterImage.
-                    Dim bmpOut As New Bitmap(bmpIn.Width, bmpIn.Height)
-                    bmpOut.SetResolution(bmpIn.HorizontalResolution, bmpIn.VerticalResolution)
-                    Dim g As Graphics = Graphics.FromImage(bmpOut)
-                    g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                    g.DrawImage(bmpIn, New Rectangle(0, 0, bmpIn.Width, bmpIn.Height), 0, 0, bmpIn.Width, bmpIn.Height, GraphicsUnit.Pixel)
-                    g.Dispose()
-                    bmpIn.Dispose()
-
-                    picBox.Image = bmpOut
-                End If
+                End Using
             Else
                 picBox.Image = Nothing
             End If
