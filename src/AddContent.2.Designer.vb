@@ -284,7 +284,7 @@ Partial Class AddContent
         'pbLayout3CV
         '
         Me.pbLayout3CV.ErrorImage = Nothing
-        Me.pbLayout3CV.Image = My.Resources.Resources.Layout3AV
+        Me.pbLayout3CV.Image = My.Resources.Resources.Layout3CV
         Me.pbLayout3CV.InitialImage = Nothing
         Me.pbLayout3CV.Location = New System.Drawing.Point(369, 114)
         Me.pbLayout3CV.Name = "pbLayout3CV"
@@ -306,7 +306,7 @@ Partial Class AddContent
         'pbLayout3BV
         '
         Me.pbLayout3BV.ErrorImage = Nothing
-        Me.pbLayout3BV.Image = My.Resources.Resources.Layout3AV
+        Me.pbLayout3BV.Image = My.Resources.Resources.Layout3BV
         Me.pbLayout3BV.InitialImage = Nothing
         Me.pbLayout3BV.Location = New System.Drawing.Point(230, 114)
         Me.pbLayout3BV.Name = "pbLayout3BV"
