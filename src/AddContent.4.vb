@@ -12,8 +12,8 @@ Partial Public Class AddContent
     ''' and 4 images, then audio, then custom content, then creation.
     ''' </summary>
     Private Sub WizAddContent_FinishButtonClick1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WizAddContent.FinishButtonClick
-        ' ImageName is reused by every copy below and is never reset between slots, so each block
-        ' reads it only after its own copy call.
+        ' ImageName is reused by every copy below, so each block reads it only after its own copy
+        ' call. Each custom-content block first sets it to the picked file's name.
         Dim ImageName As String = ""
         Dim FileNam As String
         Dim FileTmpLocation As String
@@ -461,6 +461,7 @@ Partial Public Class AddContent
         If Len(xUploadCustomContentn) > 3 Then
             FileNam = xUploadCustomContent
             FileTmpLocation = xMapPath & "\Manager\CustomAds\" & xUploadCustomContentn
+            ImageName = xUploadCustomContentn
             ' Only the last characters of the path are compared, and UCase makes the test
             ' case-blind. For example, "clip.swf" and "CLIP.SWF" both match ".SWF". A name with no
             ' listed extension goes through neither copy call.
@@ -508,8 +509,8 @@ Partial Public Class AddContent
             If UCase(Microsoft.VisualBasic.Right(FileTmpLocation, 5)) = ".JPEG" Then
                 CopyImage(xImageHeight, xImageWidth, FileNam, FileTmpLocation, ImageName)
             End If
-            ' ImageName is read whether or not a branch above ran. The ad file name is whatever
-            ' ImageName holds at this point.
+            ' With an extension in none of the lists above nothing is copied, and the ad file name
+            ' is the picked file's name.
             xUploadCustomContentn = ImageName
             xAdFileName = ImageName
         End If
@@ -519,6 +520,7 @@ Partial Public Class AddContent
         If Len(xUploadCustomContentn_2) > 3 Then
             FileNam = xUploadCustomContent_2
             FileTmpLocation = xMapPath & "\Manager\CustomAds\" & xUploadCustomContentn_2
+            ImageName = xUploadCustomContentn_2
             If UCase(Microsoft.VisualBasic.Right(FileTmpLocation, 4)) = ".SWF" Then
                 CopyNonImage(FileNam, FileTmpLocation, ImageName)
             End If
@@ -558,6 +560,7 @@ Partial Public Class AddContent
         If Len(xUploadCustomContentn_3) > 3 Then
             FileNam = xUploadCustomContent_3
             FileTmpLocation = xMapPath & "\Manager\CustomAds\" & xUploadCustomContentn_3
+            ImageName = xUploadCustomContentn_3
             If UCase(Microsoft.VisualBasic.Right(FileTmpLocation, 4)) = ".SWF" Then
                 CopyNonImage(FileNam, FileTmpLocation, ImageName)
             End If
@@ -597,6 +600,7 @@ Partial Public Class AddContent
         If Len(xUploadCustomContentn_4) > 3 Then
             FileNam = xUploadCustomContent_4
             FileTmpLocation = xMapPath & "\Manager\CustomAds\" & xUploadCustomContentn_4
+            ImageName = xUploadCustomContentn_4
             If UCase(Microsoft.VisualBasic.Right(FileTmpLocation, 4)) = ".SWF" Then
                 CopyNonImage(FileNam, FileTmpLocation, ImageName)
             End If
