@@ -82,7 +82,14 @@ Partial Public Class AddContent
         strSQLCampaignID = "SELECT TOP 1 CampaignID FROM Campaign ORDER BY CampaignID DESC"
         daCampaignID = New SqlClient.SqlDataAdapter(strSQLCampaignID, objConnection)  'contains CampaignID list
         dsCampaignID = New DataSet
-        daCampaignID.Fill(dsCampaignID, "daCampaignID")
+        Try
+            daCampaignID.Fill(dsCampaignID, "daCampaignID")
+        Catch
+            If Not curCulture.ToString = "en-US" Then
+                Thread.CurrentThread.CurrentCulture = curCulture
+            End If
+            Throw
+        End Try
         intCountCampaignID = dsCampaignID.Tables("daCampaignID").Rows.Count  'get number rows of returned data
 
         'get latest campaign id and increase by 1
@@ -163,8 +170,11 @@ Partial Public Class AddContent
                 objCommand1.Parameters.AddWithValue("@p" & intIndex, If(arrValues(intIndex), ""))
             Next
             objConnection1.Open()
-            objCommand1.ExecuteNonQuery()
-            objCommand1.Connection.Close()
+            Try
+                objCommand1.ExecuteNonQuery()
+            Finally
+                objCommand1.Connection.Close()
+            End Try
 
             'Flag ad as created
             xContentCreated = True
