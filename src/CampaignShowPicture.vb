@@ -87,6 +87,7 @@ Public Class CampaignShowPicture
         Dim bmpNew As System.Drawing.Bitmap
         Dim gr As System.Drawing.Graphics
         Dim Ratio, RatioX, RatioY As Double
+        Dim bmp As System.Drawing.Bitmap = Nothing
         Try
             'Clear Image
             picBox.Image = Nothing
@@ -94,7 +95,6 @@ Public Class CampaignShowPicture
             picBox.SizeMode = pSizeMode
             If System.IO.File.Exists(ImagePath) Then
                 ' Open the image from file
-                Dim bmp As System.Drawing.Bitmap
                 ' FromFile keeps the file open until the bitmap is disposed. The copy into bmpNew
                 ' and the Dispose below let the file go, so even an image that needs no resize is
                 ' copied.
@@ -113,7 +113,7 @@ Public Class CampaignShowPicture
                         Ratio = RatioY
                     End If
                     ' Work out the New Height and Width taking out the greater ratio
-                    bmpNew = New System.Drawing.Bitmap(CInt(bmp.Width / Ratio), CInt(bmp.Height / Ratio))
+                    bmpNew = New System.Drawing.Bitmap(Math.Max(1, CInt(bmp.Width / Ratio)), Math.Max(1, CInt(bmp.Height / Ratio)))
                     ' set the display resolution of the new image the same as the old one
                     bmpNew.SetResolution(bmp.HorizontalResolution, bmp.VerticalResolution)
                     ' Create a graphics object for the new image
@@ -121,7 +121,7 @@ Public Class CampaignShowPicture
                     ' Set the Interpolation to get a high quality resize
                     gr.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
                     ' Place the new resized image into the new smaller box
-                    gr.DrawImage(bmp, New Rectangle(0, 0, CInt(bmp.Width / Ratio), CInt(bmp.Height / Ratio)), 0, 0, bmp.Width, bmp.Height, GraphicsUnit.Pixel)
+                    gr.DrawImage(bmp, New Rectangle(0, 0, bmpNew.Width, bmpNew.Height), 0, 0, bmp.Width, bmp.Height, GraphicsUnit.Pixel)
                     ' dispose of uneeded objects
                     gr.Dispose()
                 Else
@@ -149,6 +149,7 @@ Public Class CampaignShowPicture
 
         Catch ex As Exception
             ' Unreadable or non-image files end up here and are logged, not thrown.
+            If bmp IsNot Nothing Then bmp.Dispose()
             Console.WriteLine(ex.Message)
             xFunctionName = "CSP_Autosize"
             xValue = "Error: " & ex.Message
