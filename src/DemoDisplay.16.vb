@@ -113,15 +113,9 @@ Partial Public Class DemoDisplay
                     xAudio1 = ds.Tables("daCampaignView").Rows(0)("Audio1")
                 End If
 
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1 'New_20090909
-                Else
-
-                End If
                 ' xAudio1 is reassigned from the row just above, so the folder prefix is added
-                ' once per load. An empty Audio1 still gets the prefix, leaving only the Audio
-                ' folder path.
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                ' once per load. An empty Audio1 stays empty.
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
             End If
 
@@ -416,12 +410,7 @@ Partial Public Class DemoDisplay
                     xAudio2 = ds.Tables("daCampaignView").Rows(0)("Audio2")
                 End If
 
-                If Len(xAudio2) > 3 Then
-                    xAudio1 = xAudio2
-                Else
-
-                End If
-                xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
 
             End If
 
@@ -483,7 +472,7 @@ Partial Public Class DemoDisplay
                 AxShockwaveFlash2.SetVariable("Line10", xCapricorn_B)
                 AxShockwaveFlash2.SetVariable("Line11", xAquarius_B)
                 AxShockwaveFlash2.SetVariable("Line12", xPisces_B)
-                AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
 
                 AxShockwaveFlash2.Play()
                 Exit Sub
@@ -578,7 +567,7 @@ Partial Public Class DemoDisplay
             AxShockwaveFlash2.SetVariable("StarSign", xStarSign_B)
             AxShockwaveFlash2.SetVariable("TodayDate", TodayDate)
             AxShockwaveFlash2.SetVariable("Horoscope", Horoscope)
-            AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+            AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
             AxShockwaveFlash2.Play()
 
         Catch ex As Exception
