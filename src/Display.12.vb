@@ -36,9 +36,16 @@ Partial Public Class Display
             ' The table name here must match the one given to Fill, or the lookup returns Nothing
             ' and the Rows access throws.
             Dim X_A As Integer = DsForecasts_A.Tables("daForecasts").Rows.Count
-            ' With no row for the zip code, every forecast field keeps whatever it held before
-            ' this call; nothing is cleared, so the screen can go on showing an older forecast.
+            ' With no row for the zip code, every forecast field is set to empty text, so the
+            ' screen does not go on showing an older forecast.
             If X_A = 0 Then
+                xForecastDay1_A = "" : xForecastWx1_A = "" : xForecastHiF1_A = "" : xForecastLoF1_A = "" : xForecastHiC1_A = "" : xForecastLoC1_A = "" : xForecastIcon1_A = ""
+                xForecastDay2_A = "" : xForecastWx2_A = "" : xForecastHiF2_A = "" : xForecastLoF2_A = "" : xForecastHiC2_A = "" : xForecastLoC2_A = "" : xForecastIcon2_A = ""
+                xForecastDay3_A = "" : xForecastWx3_A = "" : xForecastHiF3_A = "" : xForecastLoF3_A = "" : xForecastHiC3_A = "" : xForecastLoC3_A = "" : xForecastIcon3_A = ""
+                xForecastDay4_A = "" : xForecastWx4_A = "" : xForecastHiF4_A = "" : xForecastLoF4_A = "" : xForecastHiC4_A = "" : xForecastLoC4_A = "" : xForecastIcon4_A = ""
+                xForecastDay5_A = "" : xForecastWx5_A = "" : xForecastHiF5_A = "" : xForecastLoF5_A = "" : xForecastHiC5_A = "" : xForecastLoC5_A = "" : xForecastIcon5_A = ""
+                xForecastDay6_A = "" : xForecastWx6_A = "" : xForecastHiF6_A = "" : xForecastLoF6_A = "" : xForecastHiC6_A = "" : xForecastLoC6_A = "" : xForecastIcon6_A = ""
+                xForecastDay7_A = "" : xForecastWx7_A = "" : xForecastHiF7_A = "" : xForecastLoF7_A = "" : xForecastHiC7_A = "" : xForecastLoC7_A = "" : xForecastIcon7_A = ""
             Else
                 ' Only the first row is read, so if the table holds more than one row for the same
                 ' zip code, the rest are ignored.
