@@ -114,10 +114,7 @@ Partial Public Class Display
                 Else : xAudio1 = ds.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
 
-                If (Len(xAudio1) > 3) Then xAudio1 = xAudio1
-                ' The folder prefix is always added, so a null Audio1 becomes the bare Audio
-                ' folder path ending in a backslash.
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
             End If
             cnDataBase.Close()
@@ -334,8 +331,7 @@ Partial Public Class Display
                 Else : xAudio2 = ds.Tables("daCampaignView").Rows(0).Item("Audio2")
                 End If
 
-                If (Len(xAudio2) > 3) Then xAudio1 = xAudio2
-                xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
 
             End If
             cnDataBase.Close()
@@ -384,7 +380,7 @@ Partial Public Class Display
                     AxShockwaveFlash2.SetVariable("StarSign", xStarSign_B)
                     AxShockwaveFlash2.SetVariable("TodayDate", TodayDate)
                     AxShockwaveFlash2.SetVariable("Horoscope", xHoroscope)
-                    AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                     AxShockwaveFlash2.Play()
 
                 Else
@@ -414,7 +410,7 @@ Partial Public Class Display
                     AxShockwaveFlash2.SetVariable("Line10", xCapricorn_B)
                     AxShockwaveFlash2.SetVariable("Line11", xAquarius_B)
                     AxShockwaveFlash2.SetVariable("Line12", xPisces_B)
-                    AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                     AxShockwaveFlash2.Play()
                 End If
 
