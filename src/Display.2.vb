@@ -58,6 +58,7 @@ Partial Public Class Display
             xDataAdapter1.Fill(xDataSet1, "daCampaignView")
             ' Only row 0 is read below. Any further rows returned for the same ID are ignored.
             Dim i1 As Integer = xDataSet1.Tables("daCampaignView").Rows.Count()
+            Dim xFlashFailed As Boolean = False
 
 
             ' With no matching row, every field keeps the value from the previous call and the
@@ -445,10 +446,6 @@ Partial Public Class Display
                     xAudio1 = xDataSet1.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
 
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
-
                 ' The folder prefix is added even when the column was empty. For example, with
                 ' xMapPath "C:\Player" and an empty Logo, Flash receives
                 ' "C:\Player\Manager\Images\" rather than "". The movie has to treat a path ending
@@ -470,11 +467,10 @@ Partial Public Class Display
                 xImage9 = xMapPath & "\Manager\Images\" & xImage9
                 xImage10 = xMapPath & "\Manager\Images\" & xImage10
                 '++
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
                 ' Errors from the Flash control are caught here under "DSP_Template_1". Execution
-                ' then continues, so the showing is still logged even though the movie may not
-                ' have played.
+                ' then continues, but the showing is not written to the display history log.
                 Try
 
 
@@ -578,12 +574,15 @@ Partial Public Class Display
                     xFunctionName = "DSP_Template_1"
                     xValue = "Error: " & ex.Message
                     Main.UpdateStatusLog(xFunctionName, xValue)
+                    xFlashFailed = True
                 End Try
 
             End If
 
             '++ Write to the Display History Log.
-            EnterDisplayLog(xCampaignName, xDuration)
+            If Not xFlashFailed Then
+                EnterDisplayLog(xCampaignName, xDuration)
+            End If
 
         Catch ex As Exception
             Console.WriteLine(ex.Message)
