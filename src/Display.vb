@@ -1506,7 +1506,7 @@ Partial Public Class Display
     ''' the ANSI alias, the URL is converted to the system code page before the call.
     ''' </summary>
     Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias _
-   "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Long
+   "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Integer
 
 #End Region
 
