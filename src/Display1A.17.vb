@@ -119,13 +119,10 @@ Partial Public Class Display1A
                 Else
                     xAudio1 = xDataSet1.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
                 ' The prefix is added only after the row is read. For example, xMapPath "C:\App"
-                ' and Audio1 "leo.mp3" give "C:\App\Manager\Audio\leo.mp3". An empty Audio1 leaves
-                ' just the folder path ending in a backslash.
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                ' and Audio1 "leo.mp3" give "C:\App\Manager\Audio\leo.mp3". An empty Audio1 stays
+                ' empty.
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
             End If
             xConnect.Close()
@@ -398,9 +395,8 @@ Partial Public Class Display1A
                     xAudio2 = xDataSet1.Tables("daCampaignView").Rows(0).Item("Audio2")
                 End If
                 If Len(xAudio2) > 3 Then
-                    xAudio1 = xAudio2
+                    xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
                 End If
-                xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
 
             End If
             xConnect.Close()
@@ -507,7 +503,7 @@ Partial Public Class Display1A
                     AxShockwaveFlash2.SetVariable("StarSign", xStarSign_B)
                     AxShockwaveFlash2.SetVariable("TodayDate", xDate1)
                     AxShockwaveFlash2.SetVariable("Horoscope", xHoroscope_B)
-                    AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                     AxShockwaveFlash2.Play()
                 Else
                     ' This overwrites xAdFileName2 with the fixed twelve-sign movie for any type
@@ -535,7 +531,7 @@ Partial Public Class Display1A
                     AxShockwaveFlash2.SetVariable("Line10", xCapricorn_B)
                     AxShockwaveFlash2.SetVariable("Line11", xAquarius_B)
                     AxShockwaveFlash2.SetVariable("Line12", xPisces_B)
-                    AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                     AxShockwaveFlash2.Play()
                 End If
             Catch myerror As Exception
