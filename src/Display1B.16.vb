@@ -130,12 +130,8 @@ Partial Public Class Display1B
                     xAudio1 = xDataSet.Tables("daCampaignView").Rows(0)("Audio1")
                 End If
                 '// check if no audio ...
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
-
                 '// set the audio file ...
-                xAudio1 = xMapPath + "\Manager\Audio\" + xAudio1
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath + "\Manager\Audio\" + xAudio1
 
             End If
             xConnect.Close()
@@ -444,11 +440,8 @@ Partial Public Class Display1B
                 End If
                 '// check if no audio ...
                 If Len(xAudio2) > 3 Then
-                    xAudio1 = xAudio2
+                    xAudio2 = xMapPath + "\Manager\Audio\" + xAudio2
                 End If
-
-                '// set the audio file ...
-                xAudio2 = xMapPath + "\Manager\Audio\" + xAudio2
 
             End If
             xConnect.Close()
@@ -562,7 +555,7 @@ Partial Public Class Display1B
                     Me.AxShockwaveFlash2.SetVariable("StarSign", xStarSign_B)
                     Me.AxShockwaveFlash2.SetVariable("TodayDate", xTodayDate)
                     Me.AxShockwaveFlash2.SetVariable("Horoscope", xHoroscope)
-                    Me.AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    Me.AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                     Me.AxShockwaveFlash2.Play()
 
                 Else
@@ -594,7 +587,7 @@ Partial Public Class Display1B
                     Me.AxShockwaveFlash2.SetVariable("Line10", xCapricorn_B)
                     Me.AxShockwaveFlash2.SetVariable("Line11", xAquarius_B)
                     Me.AxShockwaveFlash2.SetVariable("Line12", xPisces_B)
-                    Me.AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    Me.AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                     Me.AxShockwaveFlash2.Play()
 
                 End If
