@@ -32,8 +32,8 @@ Partial Public Class Display1B
             ' The table name "daForecasts" must match the name given to Fill, or the lookup
             ' returns Nothing and Rows throws.
             Dim myCount1 As Integer = myDataSet1.Tables("daForecasts").Rows.Count
-            ' With no matching row every field keeps the value from the previous call, and nothing
-            ' is cleared or logged. Only row 0 is read, and the query has no ORDER BY, so if a zip
+            ' With no matching row every field is set to empty text, so no value from the previous
+            ' call remains. Only row 0 is read, and the query has no ORDER BY, so if a zip
             ' has several rows the one used is not defined.
             If myCount1 <> 0 Then
 
@@ -297,6 +297,14 @@ Partial Public Class Display1B
                     xTempC7_A = CType(myDataSet1.Tables("daForecasts").Rows(0)("TempC7"), String)
                 End If
 
+            Else
+                xDay1_A = "" : xWx1_A = "" : xTempF1_A = "" : xTempC1_A = "" : xTime1_A = "" : xIcon1_A = ""
+                xDay2_A = "" : xWx2_A = "" : xTempF2_A = "" : xTempC2_A = "" : xTime2_A = "" : xIcon2_A = ""
+                xDay3_A = "" : xWx3_A = "" : xTempF3_A = "" : xTempC3_A = "" : xTime3_A = "" : xIcon3_A = ""
+                xDay4_A = "" : xWx4_A = "" : xTempF4_A = "" : xTempC4_A = "" : xTime4_A = "" : xIcon4_A = ""
+                xDay5_A = "" : xWx5_A = "" : xTempF5_A = "" : xTempC5_A = "" : xTime5_A = "" : xIcon5_A = ""
+                xDay6_A = "" : xWx6_A = "" : xTempF6_A = "" : xTempC6_A = "" : xTime6_A = "" : xIcon6_A = ""
+                xDay7_A = "" : xWx7_A = "" : xTempF7_A = "" : xTempC7_A = "" : xTime7_A = "" : xIcon7_A = ""
             End If
 
             ' Closing a connection that is already closed does nothing, so this is only a guard in
