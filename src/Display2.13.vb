@@ -125,12 +125,7 @@ Partial Public Class Display2
                     xAudio1 = dataSetCampaignView.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
 
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
-                ' The audio path is built even when Audio1 is empty, which gives a value ending in
-                ' "\Manager\Audio\".
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
             End If
             MyConnection.Close()
@@ -243,58 +238,58 @@ Partial Public Class Display2
                 ' with a short label, e.g. 15:00 becomes "3PM" and 09:00 becomes "9AM".
                 xHTime = DatePart("h", xTime1_A)
                 If xHTime < 12 Then
-                    xTime1_A = xHTime & "AM"
+                    xTime1_A = If(xHTime = 0, 12, xHTime) & "AM"
                 End If
                 If xHTime >= 12 Then
-                    xTime1_A = xHTime - 12 & "PM"
+                    xTime1_A = If(xHTime = 12, 12, xHTime - 12) & "PM"
                 End If
 
                 xHTime = DatePart("h", xTime2_A)
                 If xHTime < 12 Then
-                    xTime2_A = xHTime & "AM"
+                    xTime2_A = If(xHTime = 0, 12, xHTime) & "AM"
                 End If
                 If xHTime >= 12 Then
-                    xTime2_A = xHTime - 12 & "PM"
+                    xTime2_A = If(xHTime = 12, 12, xHTime - 12) & "PM"
                 End If
 
                 xHTime = DatePart("h", xTime3_A)
                 If xHTime < 12 Then
-                    xTime3_A = xHTime & "AM"
+                    xTime3_A = If(xHTime = 0, 12, xHTime) & "AM"
                 End If
                 If xHTime >= 12 Then
-                    xTime3_A = xHTime - 12 & "PM"
+                    xTime3_A = If(xHTime = 12, 12, xHTime - 12) & "PM"
                 End If
 
                 xHTime = DatePart("h", xTime4_A)
                 If xHTime < 12 Then
-                    xTime4_A = xHTime & "AM"
+                    xTime4_A = If(xHTime = 0, 12, xHTime) & "AM"
                 End If
                 If xHTime >= 12 Then
-                    xTime4_A = xHTime - 12 & "PM"
+                    xTime4_A = If(xHTime = 12, 12, xHTime - 12) & "PM"
                 End If
 
                 xHTime = DatePart("h", xTime5_A)
                 If xHTime < 12 Then
-                    xTime5_A = xHTime & "AM"
+                    xTime5_A = If(xHTime = 0, 12, xHTime) & "AM"
                 End If
                 If xHTime >= 12 Then
-                    xTime5_A = xHTime - 12 & "PM"
+                    xTime5_A = If(xHTime = 12, 12, xHTime - 12) & "PM"
                 End If
 
                 xHTime = DatePart("h", xTime6_A)
                 If xHTime < 12 Then
-                    xTime6_A = xHTime & "AM"
+                    xTime6_A = If(xHTime = 0, 12, xHTime) & "AM"
                 End If
                 If xHTime >= 12 Then
-                    xTime6_A = xHTime - 12 & "PM"
+                    xTime6_A = If(xHTime = 12, 12, xHTime - 12) & "PM"
                 End If
 
                 xHTime = DatePart("h", xTime7_A)
                 If xHTime < 12 Then
-                    xTime7_A = xHTime & "AM"
+                    xTime7_A = If(xHTime = 0, 12, xHTime) & "AM"
                 End If
                 If xHTime >= 12 Then
-                    xTime7_A = xHTime - 12 & "PM"
+                    xTime7_A = If(xHTime = 12, 12, xHTime - 12) & "PM"
                 End If
 
                 If xWeatherType1 = "3HoursF" Then
@@ -493,10 +488,10 @@ Partial Public Class Display2
                         End If
 
                         AxShockwaveFlash1.SetVariable("GLine1", xForecastDay7_A)
-                        AxShockwaveFlash1.SetVariable("FLine2", xForecastWx6_A)
-                        AxShockwaveFlash1.SetVariable("FLine3", xForecastHiF6_A & Chr(176))
-                        AxShockwaveFlash1.SetVariable("FLine4", xForecastLoF6_A & Chr(176))
-                        AxShockwaveFlash1.SetVariable("Image6", xForecastIcon6_A)
+                        AxShockwaveFlash1.SetVariable("GLine2", xForecastWx7_A)
+                        AxShockwaveFlash1.SetVariable("GLine3", xForecastHiF7_A & Chr(176))
+                        AxShockwaveFlash1.SetVariable("GLine4", xForecastLoF7_A & Chr(176))
+                        AxShockwaveFlash1.SetVariable("Image7", xForecastIcon7_A)
                     Else
                         AxShockwaveFlash1.SetVariable("GLine1", xForecastDay7_A)
                         AxShockwaveFlash1.SetVariable("GLine2", xForecastWx7_A)
@@ -573,10 +568,10 @@ Partial Public Class Display2
                             xForecastDay7_A = "SAT"
                         End If
                         AxShockwaveFlash1.SetVariable("GLine1", xForecastDay7_A)
-                        AxShockwaveFlash1.SetVariable("FLine2", xForecastWx6_A)
-                        AxShockwaveFlash1.SetVariable("FLine3", xForecastHiC6_A & Chr(176))
-                        AxShockwaveFlash1.SetVariable("FLine4", xForecastLoC6_A & Chr(176))
-                        AxShockwaveFlash1.SetVariable("Image6", xForecastIcon6_A)
+                        AxShockwaveFlash1.SetVariable("GLine2", xForecastWx7_A)
+                        AxShockwaveFlash1.SetVariable("GLine3", xForecastHiC7_A & Chr(176))
+                        AxShockwaveFlash1.SetVariable("GLine4", xForecastLoC7_A & Chr(176))
+                        AxShockwaveFlash1.SetVariable("Image7", xForecastIcon7_A)
                     Else
                         AxShockwaveFlash1.SetVariable("GLine1", xForecastDay7_A)
                         AxShockwaveFlash1.SetVariable("GLine2", xForecastWx7_A)
