@@ -33,6 +33,8 @@ Partial Public Class Display2
         '------------------------
         Dim cnString1 As String = My.Settings.ixsaVexConnectionString
         Dim cn1 As New SqlConnection(cnString1)
+        ' Cleared first, so a campaign row that is not loaded below renders no weather.
+        xWeatherType2 = ""
         'The Execution of the SQL Query
         '------------------------------
         Try
@@ -50,8 +52,8 @@ Partial Public Class Display2
             ' The number of rows in the table
             '--------------------------------
             NRows1 = ds1.Tables("daCampaignView").Rows.Count
-            ' With no matching campaign row nothing below is assigned. Every field keeps its value
-            ' from the previous run, and the Flash part still renders with those values.
+            ' With no matching campaign row nothing below is assigned, and the weather type
+            ' cleared above stays empty.
             If NRows1 > 0 Then
                 '----- Get AdvertiserTitle
                 If IsDBNull(ds1.Tables("daCampaignView").Rows(0).Item("AdvertiserTitle")) Then
@@ -129,18 +131,13 @@ Partial Public Class Display2
                 Else
                     xAudio2 = ds1.Tables("daCampaignView").Rows(0).Item("Audio2")
                 End If
-                If Len(xAudio2) > 3 Then
-                    xAudio2 = xAudio2  'In the future we could enable mp3 sounds
-                End If
-                ' The audio folder is always prefixed, so an empty Audio2 gives a path ending in
-                ' "\Manager\Audio\".
-                xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
             End If
             'GET out from data table
             cn1.Close()
         Catch ex As Exception
-            ' A database failure is logged and swallowed. Rendering below continues with whatever
-            ' values the fields already hold.
+            ' A database failure is logged and swallowed. The weather type cleared above stays
+            ' empty, so nothing below renders.
             cn1.Close()
             Console.WriteLine(ex.Message)
             'UPDATE Status Log
@@ -506,16 +503,13 @@ Partial Public Class Display2
                         If xForecastDay6_B = "FRI" Then
                             xForecastDay7_B = "SAT"
                         End If
-                        ' In this branch only GLine1 is sent for the seventh column; GLine2 to
-                        ' GLine4 and Image7 are not set. The FLine and Image6 calls send the same
-                        ' day-6 values already sent above.
                         AxShockwaveFlash2.SetVariable("GLine1", xForecastDay7_B)
-                        AxShockwaveFlash2.SetVariable("FLine2", xForecastWx6_B)
-                        AxShockwaveFlash2.SetVariable("FLine3", xForecastHiF6_B & _
+                        AxShockwaveFlash2.SetVariable("GLine2", xForecastWx7_B)
+                        AxShockwaveFlash2.SetVariable("GLine3", xForecastHiF7_B & _
                            Chr(176))
-                        AxShockwaveFlash2.SetVariable("FLine4", xForecastLoF6_B & _
+                        AxShockwaveFlash2.SetVariable("GLine4", xForecastLoF7_B & _
                            Chr(176))
-                        AxShockwaveFlash2.SetVariable("Image6", xForecastIcon6_B)
+                        AxShockwaveFlash2.SetVariable("Image7", xForecastIcon7_B)
                     Else
                         AxShockwaveFlash2.SetVariable("GLine1", xForecastDay7_B)
                         AxShockwaveFlash2.SetVariable("GLine2", xForecastWx7_B)
@@ -575,8 +569,7 @@ Partial Public Class Display2
                      Chr(176))
                     AxShockwaveFlash2.SetVariable("Image6", xForecastIcon6_B)
                     ' Same day-7 rule as the Fahrenheit branch: fewer than two characters counts
-                    ' as missing, and the name is derived from day 6. Only GLine1 is sent for the
-                    ' seventh column.
+                    ' as missing, and the name is derived from day 6.
                     If Len(xForecastDay7_B) < 2 Then
                         If xForecastDay6_B = "SAT" Then
                             xForecastDay7_B = "SUN"
@@ -600,12 +593,12 @@ Partial Public Class Display2
                             xForecastDay7_B = "SAT"
                         End If
                         AxShockwaveFlash2.SetVariable("GLine1", xForecastDay7_B)
-                        AxShockwaveFlash2.SetVariable("FLine2", xForecastWx6_B)
-                        AxShockwaveFlash2.SetVariable("FLine3", xForecastHiC6_B & _
+                        AxShockwaveFlash2.SetVariable("GLine2", xForecastWx7_B)
+                        AxShockwaveFlash2.SetVariable("GLine3", xForecastHiC7_B & _
                         Chr(176))
-                        AxShockwaveFlash2.SetVariable("FLine4", xForecastLoC6_B & _
+                        AxShockwaveFlash2.SetVariable("GLine4", xForecastLoC7_B & _
                        Chr(176))
-                        AxShockwaveFlash2.SetVariable("Image6", xForecastIcon6_B)
+                        AxShockwaveFlash2.SetVariable("Image7", xForecastIcon7_B)
                     Else
                         AxShockwaveFlash2.SetVariable("GLine1", xForecastDay7_B)
                         AxShockwaveFlash2.SetVariable("GLine2", xForecastWx7_B)
