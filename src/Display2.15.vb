@@ -110,12 +110,7 @@ Partial Public Class Display2
                 Else
                     xAudio3 = CStr(dsCampaignView.Tables("daCampaignView").Rows(0).Item("Audio3"))
                 End If
-                If Len(xAudio3) > 3 Then
-                    xAudio3 = xAudio3
-                End If
-                ' The audio folder is always prefixed. An empty Audio3 therefore yields the folder
-                ' path itself, not a file.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
             End If
             ' The Catch also closes the connection, so it is released whether or not the read
@@ -228,58 +223,58 @@ Partial Public Class Display2
                 ' becomes "9AM" and hour 15 becomes "3PM".
                 iHour = DatePart("h", xTime1_C)
                 If iHour < 12 Then
-                    xTime1_C = iHour & "AM"
+                    xTime1_C = If(iHour = 0, 12, iHour) & "AM"
                 End If
                 If iHour >= 12 Then
-                    xTime1_C = iHour - 12 & "PM"
+                    xTime1_C = If(iHour = 12, 12, iHour - 12) & "PM"
                 End If
 
                 iHour = DatePart("h", xTime2_C)
                 If iHour < 12 Then
-                    xTime2_C = iHour & "AM"
+                    xTime2_C = If(iHour = 0, 12, iHour) & "AM"
                 End If
                 If iHour >= 12 Then
-                    xTime2_C = iHour - 12 & "PM"
+                    xTime2_C = If(iHour = 12, 12, iHour - 12) & "PM"
                 End If
 
                 iHour = DatePart("h", xTime3_C)
                 If iHour < 12 Then
-                    xTime3_C = iHour & "AM"
+                    xTime3_C = If(iHour = 0, 12, iHour) & "AM"
                 End If
                 If iHour >= 12 Then
-                    xTime3_C = iHour - 12 & "PM"
+                    xTime3_C = If(iHour = 12, 12, iHour - 12) & "PM"
                 End If
 
                 iHour = DatePart("h", xTime4_C)
                 If iHour < 12 Then
-                    xTime4_C = iHour & "AM"
+                    xTime4_C = If(iHour = 0, 12, iHour) & "AM"
                 End If
                 If iHour >= 12 Then
-                    xTime4_C = iHour - 12 & "PM"
+                    xTime4_C = If(iHour = 12, 12, iHour - 12) & "PM"
                 End If
 
                 iHour = DatePart("h", xTime5_C)
                 If iHour < 12 Then
-                    xTime5_C = iHour & "AM"
+                    xTime5_C = If(iHour = 0, 12, iHour) & "AM"
                 End If
                 If iHour >= 12 Then
-                    xTime5_C = iHour - 12 & "PM"
+                    xTime5_C = If(iHour = 12, 12, iHour - 12) & "PM"
                 End If
 
                 iHour = DatePart("h", xTime6_C)
                 If iHour < 12 Then
-                    xTime6_C = iHour & "AM"
+                    xTime6_C = If(iHour = 0, 12, iHour) & "AM"
                 End If
                 If iHour >= 12 Then
-                    xTime6_C = iHour - 12 & "PM"
+                    xTime6_C = If(iHour = 12, 12, iHour - 12) & "PM"
                 End If
 
                 iHour = DatePart("h", xTime7_C)
                 If iHour < 12 Then
-                    xTime7_C = iHour & "AM"
+                    xTime7_C = If(iHour = 0, 12, iHour) & "AM"
                 End If
                 If iHour >= 12 Then
-                    xTime7_C = iHour - 12 & "PM"
+                    xTime7_C = If(iHour = 12, 12, iHour - 12) & "PM"
                 End If
 
                 If xWeatherType3 = "3HoursF" Then
@@ -502,10 +497,10 @@ Partial Public Class Display2
                         End If
 
                         AxShockwaveFlash3.SetVariable("GLine1", xForecastDay7_C)
-                        AxShockwaveFlash3.SetVariable("FLine2", xForecastWx6_C)
-                        AxShockwaveFlash3.SetVariable("FLine3", xForecastHiF6_C & Chr(176))
-                        AxShockwaveFlash3.SetVariable("FLine4", xForecastLoF6_C & Chr(176))
-                        AxShockwaveFlash3.SetVariable("Image6", xForecastIcon6_C)
+                        AxShockwaveFlash3.SetVariable("GLine2", xForecastWx7_C)
+                        AxShockwaveFlash3.SetVariable("GLine3", xForecastHiF7_C & Chr(176))
+                        AxShockwaveFlash3.SetVariable("GLine4", xForecastLoF7_C & Chr(176))
+                        AxShockwaveFlash3.SetVariable("Image7", xForecastIcon7_C)
                     Else
 
                         AxShockwaveFlash3.SetVariable("GLine1", xForecastDay7_C)
@@ -585,10 +580,10 @@ Partial Public Class Display2
                         End If
 
                         AxShockwaveFlash3.SetVariable("GLine1", xForecastDay7_C)
-                        AxShockwaveFlash3.SetVariable("FLine2", xForecastWx6_C)
-                        AxShockwaveFlash3.SetVariable("FLine3", xForecastHiC6_C & Chr(176))
-                        AxShockwaveFlash3.SetVariable("FLine4", xForecastLoC6_C & Chr(176))
-                        AxShockwaveFlash3.SetVariable("Image6", xForecastIcon6_C)
+                        AxShockwaveFlash3.SetVariable("GLine2", xForecastWx7_C)
+                        AxShockwaveFlash3.SetVariable("GLine3", xForecastHiC7_C & Chr(176))
+                        AxShockwaveFlash3.SetVariable("GLine4", xForecastLoC7_C & Chr(176))
+                        AxShockwaveFlash3.SetVariable("Image7", xForecastIcon7_C)
                     Else
 
                         AxShockwaveFlash3.SetVariable("GLine1", xForecastDay7_C)
