@@ -121,13 +121,7 @@ Partial Public Class Display2
                 End If
 
 
-                If Len(xAudio4) > 3 Then
-                    xAudio4 = xAudio4
-                End If
-
-                ' The audio folder is always prefixed. When Audio4 is null or empty, xAudio4 ends
-                ' up as just the folder path.
-                xAudio4 = xMapPath + "\Manager\Audio\" + xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath + "\Manager\Audio\" + xAudio4
             End If
 
             ' Fill opens and closes the connection itself when it starts closed. Close is called
@@ -232,75 +226,75 @@ Partial Public Class Display2
                 ' and the page is not played.
                 ThisHour = DatePart("h", xTime1_D)
 
-                ' Hours 0 to 11 are tagged AM as they are. Hours 12 to 23 are shifted down by 12
-                ' and tagged PM, so 15 becomes "3PM". xTime1_D is overwritten with this label, so
+                ' Hours 0 to 11 are tagged AM and hours 12 to 23 PM, on a 12-hour clock where 0
+                ' and 12 show as 12, so 15 becomes "3PM". xTime1_D is overwritten with this label, so
                 ' the line can run only once per fetch.
                 If ThisHour < 12 Then
-                    xTime1_D = ThisHour & "AM"
+                    xTime1_D = If(ThisHour = 0, 12, ThisHour) & "AM"
                 End If
 
                 If ThisHour >= 12 Then
-                    xTime1_D = ThisHour - 12 & "PM"
+                    xTime1_D = If(ThisHour = 12, 12, ThisHour - 12) & "PM"
                 End If
 
                 ThisHour = DatePart("h", xTime2_D)
 
                 If ThisHour < 12 Then
-                    xTime2_D = ThisHour & "AM"
+                    xTime2_D = If(ThisHour = 0, 12, ThisHour) & "AM"
                 End If
 
                 If ThisHour >= 12 Then
-                    xTime2_D = ThisHour - 12 & "PM"
+                    xTime2_D = If(ThisHour = 12, 12, ThisHour - 12) & "PM"
                 End If
 
                 ThisHour = DatePart("h", xTime3_D)
 
                 If ThisHour < 12 Then
-                    xTime3_D = ThisHour & "AM"
+                    xTime3_D = If(ThisHour = 0, 12, ThisHour) & "AM"
                 End If
 
                 If ThisHour >= 12 Then
-                    xTime3_D = ThisHour - 12 & "PM"
+                    xTime3_D = If(ThisHour = 12, 12, ThisHour - 12) & "PM"
                 End If
 
                 ThisHour = DatePart("h", xTime4_D)
 
                 If ThisHour < 12 Then
-                    xTime4_D = ThisHour & "AM"
+                    xTime4_D = If(ThisHour = 0, 12, ThisHour) & "AM"
                 End If
 
                 If ThisHour >= 12 Then
-                    xTime4_D = ThisHour - 12 & "PM"
+                    xTime4_D = If(ThisHour = 12, 12, ThisHour - 12) & "PM"
                 End If
 
                 ThisHour = DatePart("h", xTime5_D)
 
                 If ThisHour < 12 Then
-                    xTime5_D = ThisHour & "AM"
+                    xTime5_D = If(ThisHour = 0, 12, ThisHour) & "AM"
                 End If
 
                 If ThisHour >= 12 Then
-                    xTime5_D = ThisHour - 12 & "PM"
+                    xTime5_D = If(ThisHour = 12, 12, ThisHour - 12) & "PM"
                 End If
 
                 ThisHour = DatePart("h", xTime6_D)
 
                 If ThisHour < 12 Then
-                    xTime6_D = ThisHour & "AM"
+                    xTime6_D = If(ThisHour = 0, 12, ThisHour) & "AM"
                 End If
 
                 If ThisHour >= 12 Then
-                    xTime6_D = ThisHour - 12 & "PM"
+                    xTime6_D = If(ThisHour = 12, 12, ThisHour - 12) & "PM"
                 End If
 
                 ThisHour = DatePart("h", xTime7_D)
 
                 If ThisHour < 12 Then
-                    xTime7_D = ThisHour & "AM"
+                    xTime7_D = If(ThisHour = 0, 12, ThisHour) & "AM"
                 End If
 
                 If ThisHour >= 12 Then
-                    xTime7_D = ThisHour - 12 & "PM"
+                    xTime7_D = If(ThisHour = 12, 12, ThisHour - 12) & "PM"
                 End If
 
                 If xWeatherType4 = "3HoursF" Then
@@ -481,10 +475,10 @@ Partial Public Class Display2
                         If xForecastDay6_D = "FRI" Then xForecastDay7_D = "SAT"
 
                         AxShockwaveFlash4.SetVariable("GLine1", xForecastDay7_D)
-                        AxShockwaveFlash4.SetVariable("FLine2", xForecastWx6_D)
-                        AxShockwaveFlash4.SetVariable("FLine3", xForecastHiF6_D & Chr(176))
-                        AxShockwaveFlash4.SetVariable("FLine4", xForecastLoF6_D & Chr(176))
-                        AxShockwaveFlash4.SetVariable("Image6", xForecastIcon6_D)
+                        AxShockwaveFlash4.SetVariable("GLine2", xForecastWx7_D)
+                        AxShockwaveFlash4.SetVariable("GLine3", xForecastHiF7_D & Chr(176))
+                        AxShockwaveFlash4.SetVariable("GLine4", xForecastLoF7_D & Chr(176))
+                        AxShockwaveFlash4.SetVariable("Image7", xForecastIcon7_D)
                     Else
                         AxShockwaveFlash4.SetVariable("GLine1", xForecastDay7_D)
                         AxShockwaveFlash4.SetVariable("GLine2", xForecastWx7_D)
@@ -541,10 +535,10 @@ Partial Public Class Display2
                         If xForecastDay6_D = "FRI" Then xForecastDay7_D = "SAT"
 
                         AxShockwaveFlash4.SetVariable("GLine1", xForecastDay7_D)
-                        AxShockwaveFlash4.SetVariable("FLine2", xForecastWx6_D)
-                        AxShockwaveFlash4.SetVariable("FLine3", xForecastHiC6_D & Chr(176))
-                        AxShockwaveFlash4.SetVariable("FLine4", xForecastLoC6_D & Chr(176))
-                        AxShockwaveFlash4.SetVariable("Image6", xForecastIcon6_D)
+                        AxShockwaveFlash4.SetVariable("GLine2", xForecastWx7_D)
+                        AxShockwaveFlash4.SetVariable("GLine3", xForecastHiC7_D & Chr(176))
+                        AxShockwaveFlash4.SetVariable("GLine4", xForecastLoC7_D & Chr(176))
+                        AxShockwaveFlash4.SetVariable("Image7", xForecastIcon7_D)
                     Else
                         AxShockwaveFlash4.SetVariable("GLine1", xForecastDay7_D)
                         AxShockwaveFlash4.SetVariable("GLine2", xForecastWx7_D)
