@@ -97,12 +97,7 @@ Partial Public Class Display2
                 Else
                     xAudio1 = CType(ds.Tables("daCampaignView").Rows(0)("Audio1"), String)
                 End If
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
-                ' The folder prefix is added even when the column is empty or NULL, so Audio1 then
-                ' becomes the bare folder path ending in "\Manager\Audio\".
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
             End If
 
             ' Fill opens and closes the connection by itself, so Close here and in the Catch is
@@ -374,12 +369,7 @@ Partial Public Class Display2
                 Else
                     xAudio2 = CType(ds.Tables("daCampaignView").Rows(0)("Audio2"), String)
                 End If
-                If Len(xAudio2) > 3 Then
-                    xAudio1 = xAudio2
-                End If
-                ' The same prefixing applies here. An empty Audio2 becomes the bare folder path
-                ' ending in "\Manager\Audio\".
-                xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
 
             End If
             MyConnection.Close()
@@ -484,7 +474,7 @@ Partial Public Class Display2
                     AxShockwaveFlash2.SetVariable("StarSign", xStarSign_B)
                     AxShockwaveFlash2.SetVariable("TodayDate", xToday)
                     AxShockwaveFlash2.SetVariable("Horoscope", xHoroscope)
-                    AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                     AxShockwaveFlash2.Play()
                 Else
                     ' Panel B also always uses the fixed all-signs movie in this layout.
@@ -514,7 +504,7 @@ Partial Public Class Display2
                     AxShockwaveFlash2.SetVariable("Line10", xCapricorn_B)
                     AxShockwaveFlash2.SetVariable("Line11", xAquarius_B)
                     AxShockwaveFlash2.SetVariable("Line12", xPisces_B)
-                    AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                     AxShockwaveFlash2.Play()
                 End If
 
