@@ -19,7 +19,7 @@ Partial Public Class Display2
     ''' Switching to the "W" entry point would need the Unicode modifier as well.
     ''' </summary>
     Declare Function DeleteUrlCacheEntry Lib "wininet.dll" _
-        Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Long
+        Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Integer
 
     ''' <summary>
     ''' These are Windows Forms timers, so every tick runs on the UI thread. Their handlers can
