@@ -43,8 +43,8 @@ Partial Public Class Display2A
             ' The table name must match the name given to Fill just above.
             iCntForecasts = dsForecasts.Tables("daForecasts").Rows.Count
             ' An Integer used as a condition is true for any nonzero count. When no row matches,
-            ' nothing is assigned, so every forecast field keeps the value from the previous call
-            ' rather than being blanked. Only the first row is ever read, even if several rows
+            ' every forecast field is set to empty text, so no value from the previous call
+            ' remains. Only the first row is ever read, even if several rows
             ' share the zip code.
             If (iCntForecasts) Then
                 If IsDBNull(dsForecasts.Tables("daForecasts").Rows(0).Item("Day1")) Then
@@ -271,6 +271,14 @@ Partial Public Class Display2A
                 Else
                     xTempC7_B = dsForecasts.Tables("daForecasts").Rows(0).Item("TempC7")
                 End If
+            Else
+                xDay1_B = "" : xWx1_B = "" : xTempF1_B = "" : xTempC1_B = "" : xTime1_B = "" : xIcon1_B = ""
+                xDay2_B = "" : xWx2_B = "" : xTempF2_B = "" : xTempC2_B = "" : xTime2_B = "" : xIcon2_B = ""
+                xDay3_B = "" : xWx3_B = "" : xTempF3_B = "" : xTempC3_B = "" : xTime3_B = "" : xIcon3_B = ""
+                xDay4_B = "" : xWx4_B = "" : xTempF4_B = "" : xTempC4_B = "" : xTime4_B = "" : xIcon4_B = ""
+                xDay5_B = "" : xWx5_B = "" : xTempF5_B = "" : xTempC5_B = "" : xTime5_B = "" : xIcon5_B = ""
+                xDay6_B = "" : xWx6_B = "" : xTempF6_B = "" : xTempC6_B = "" : xTime6_B = "" : xIcon6_B = ""
+                xDay7_B = "" : xWx7_B = "" : xTempF7_B = "" : xTempC7_B = "" : xTime7_B = "" : xIcon7_B = ""
             End If
             xConnection.Close()
 
