@@ -99,15 +99,10 @@ Partial Public Class Display2A
                 Else
                     xAudio1 = sdsAdd.Tables("daCampaignView").Rows(0)("Audio1")
                 End If
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
-
-
-                ' The folder prefix is added even when Audio1 was NULL or empty. With xMapPath
-                ' "C:\Sign" and Audio1 "a.mp3" this gives "C:\Sign\Manager\Audio\a.mp3". With an
-                ' empty Audio1 it gives the bare folder path.
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                ' The folder prefix is added only to a name longer than three characters. With
+                ' xMapPath "C:\Sign" and Audio1 "a.mp3" this gives "C:\Sign\Manager\Audio\a.mp3";
+                ' an empty Audio1 stays empty.
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
             End If
             ' Fill opens and closes the connection itself when it starts closed. Close is called
@@ -410,11 +405,7 @@ Partial Public Class Display2A
                 Else
                     xAudio2 = sdsAdd.Tables("daCampaignView").Rows(0)("Audio2")
                 End If
-                If Len(xAudio2) > 3 Then
-                    xAudio1 = xAudio2
-                End If
-
-                xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
 
 
             End If
@@ -540,7 +531,7 @@ Partial Public Class Display2A
                     AxShockwaveFlash2.SetVariable("TodayDate", xForDate)
                     AxShockwaveFlash2.SetVariable("Horoscope", xStarSignText)
 
-                    AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
 
                     AxShockwaveFlash2.Play()
 
@@ -577,7 +568,7 @@ Partial Public Class Display2A
                     AxShockwaveFlash2.SetVariable("Line11", xAquarius_B)
                     AxShockwaveFlash2.SetVariable("Line12", xPisces_B)
 
-                    AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
 
                     AxShockwaveFlash2.Play()
 
