@@ -166,9 +166,12 @@ Partial Public Class Display2A
             xUpdate.Parameters.AddWithValue("@LocUniqueID", xLocUniqueID)
             xUpdate.Connection = xConnection
             xConnection.Open()
-            xUpdate.ExecuteNonQuery()
-            xUpdate.Connection.Close()
-            xConnection.Close()
+            Try
+                xUpdate.ExecuteNonQuery()
+                xUpdate.Connection.Close()
+            Finally
+                xConnection.Close()
+            End Try
         Catch ex As Exception
             Console.WriteLine(ex.Message)
             xFunctionName = "DSP2A_Display_U"
@@ -185,7 +188,7 @@ Partial Public Class Display2A
         Dim nNumberScreens As Integer = aScreens.GetUpperBound(0)
 
         'If only 1 display, then change xDisplayScreen to Primary Screen = 0
-        If nNumberScreens = 0 Then
+        If nNumberScreens = 0 OrElse xDisplayScreen > nNumberScreens Then
             xDisplayScreen = 0
         End If
 
@@ -268,9 +271,12 @@ Partial Public Class Display2A
             Dim xUpdate As New SqlClient.SqlCommand(xUpdateString)
             xUpdate.Connection = axConnection
             axConnection.Open()
-            xUpdate.ExecuteNonQuery()
-            xUpdate.Connection.Close()
-            axConnection.Close()
+            Try
+                xUpdate.ExecuteNonQuery()
+                xUpdate.Connection.Close()
+            Finally
+                axConnection.Close()
+            End Try
 
             ' From here Main's on/off timer drives the screen, its screen check is stopped, and
             ' the cursor is hidden after 1 s.
