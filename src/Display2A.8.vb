@@ -53,12 +53,11 @@ Partial Public Class Display2A
                 If IsDBNull(myDataSet.Tables("daCampaignView").Rows(0).Item("NewsCategory3")) Then xNewsCategory3 = "Top Stories" Else xNewsCategory3 = myDataSet.Tables("daCampaignView").Rows(0).Item("NewsCategory3")
                 If IsDBNull(myDataSet.Tables("daCampaignView").Rows(0).Item("NewsWithImage3")) Then xNewsWithImage3 = False Else xNewsWithImage3 = myDataSet.Tables("daCampaignView").Rows(0).Item("NewsWithImage3")
                 If IsDBNull(myDataSet.Tables("daCampaignView").Rows(0).Item("Audio3")) Then xAudio3 = "" Else xAudio3 = myDataSet.Tables("daCampaignView").Rows(0).Item("Audio3")
-                If Len(xAudio3) > 3 Then xAudio3 = xAudio3
 
-                ' The audio folder is always prepended, so an empty Audio3 column still yields a
-                ' folder path ending in a backslash. This happens only when the campaign row
+                ' The audio folder is prepended only to a name longer than 3 characters, so an
+                ' empty Audio3 column stays empty. This happens only when the campaign row
                 ' exists.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
             End If
             ' Close runs on both paths. Fill opens and closes a closed connection itself, so this
             ' call has no effect when the connection is already closed.
@@ -176,9 +175,8 @@ Partial Public Class Display2A
                 If IsDBNull(myDataSet.Tables("daCampaignView").Rows(0).Item("NewsCategory4")) Then xNewsCategory4 = "Top Stories" Else xNewsCategory4 = myDataSet.Tables("daCampaignView").Rows(0).Item("NewsCategory4")
                 If IsDBNull(myDataSet.Tables("daCampaignView").Rows(0).Item("NewsWithImage4")) Then xNewsWithImage4 = False Else xNewsWithImage4 = myDataSet.Tables("daCampaignView").Rows(0).Item("NewsWithImage4")
                 If IsDBNull(myDataSet.Tables("daCampaignView").Rows(0).Item("Audio4")) Then xAudio4 = "" Else xAudio4 = myDataSet.Tables("daCampaignView").Rows(0).Item("Audio4")
-                If Len(xAudio4) > 3 Then xAudio4 = xAudio4
 
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
             End If
             myConnection.Close()
         Catch ex As Exception
