@@ -117,15 +117,10 @@ Partial Public Class Display2B
                 Else
                     xAudio1 = dsCampaign.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
-                Dim xAudioLen As Integer = Len(xAudio1)
-                If xAudioLen > 3 Then
-                    xAudio1 = xAudio1
-                End If
-
-                ' The folder prefix is added even when Audio1 is empty. For example, xMapPath
-                ' "C:\Ads" with Audio1 "chime.mp3" gives "C:\Ads\Manager\Audio\chime.mp3", and an
-                ' empty Audio1 gives "C:\Ads\Manager\Audio\".
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                ' The folder prefix is added only to a name longer than three characters. For
+                ' example, xMapPath "C:\Ads" with Audio1 "chime.mp3" gives
+                ' "C:\Ads\Manager\Audio\chime.mp3", and an empty Audio1 stays empty.
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
                 '----------------------------------------------------------------------
             End If
@@ -398,15 +393,7 @@ Partial Public Class Display2B
                 Else
                     xAudio2 = dsCampaign.Tables("daCampaignView").Rows(0).Item("Audio2")
                 End If
-                Dim xAudioLen As Integer = Len(xAudio2)
-
-
-                If xAudioLen > 3 Then
-                    xAudio1 = xAudio2
-                End If
-
-                ' The folder prefix is added even when Audio2 is empty.
-                xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
 
                 '----------------------------------------------------------------------
             End If
@@ -505,7 +492,7 @@ Partial Public Class Display2B
                         AxShockwaveFlash2.SetVariable("StarSign", xStarSign_B)
                         AxShockwaveFlash2.SetVariable("TodayDate", xForDate)
                         AxShockwaveFlash2.SetVariable("Horoscope", xHoroscope)
-                        AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                        AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                         AxShockwaveFlash2.Play()
 
                     Else
@@ -535,7 +522,7 @@ Partial Public Class Display2B
                         AxShockwaveFlash2.SetVariable("Line10", xCapricorn_B)
                         AxShockwaveFlash2.SetVariable("Line11", xAquarius_B)
                         AxShockwaveFlash2.SetVariable("Line12", xPisces_B)
-                        AxShockwaveFlash2.SetVariable("Audio1", xAudio1)
+                        AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                         AxShockwaveFlash2.Play() 'play flash
                     End If
                 Catch ex As Exception
