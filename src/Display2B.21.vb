@@ -101,16 +101,9 @@ Partial Public Class Display2B
                 Else
                     xAudio3 = CType(TheDataSet.Tables("daCampaignView").Rows(0)("Audio3"), String)
                 End If
-                ' Only an audio name longer than three characters replaces xAudio1. A shorter or
-                ' null Audio3 leaves the value from an earlier call, and that value may have come
-                ' from Panel D, since both methods write this one field.
-                If Len(xAudio3) > 3 Then
-                    xAudio1 = xAudio3
-                End If
-                ' This runs after the copy above, so xAudio1 holds the bare file name while
-                ' xAudio3 gets the full path. For example, "chime.mp3" becomes xMapPath &
-                ' "\Manager\Audio\chime.mp3".
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                ' An audio name longer than three characters gets the full path. For example,
+                ' "chime.mp3" becomes xMapPath & "\Manager\Audio\chime.mp3"; an empty one stays empty.
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
             End If
             TheConnection.Close()
@@ -220,7 +213,7 @@ Partial Public Class Display2B
                     AxShockwaveFlash3.SetVariable("StarSign", xStarSign_C)
                     AxShockwaveFlash3.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash3.SetVariable("Horoscope", xHoroscope)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
                     AxShockwaveFlash3.Play()
                 Else
                     ' Any HoroscopeType3 other than the exact text "Random" takes this all-signs
@@ -250,7 +243,7 @@ Partial Public Class Display2B
                     AxShockwaveFlash3.SetVariable("Line10", xCapricorn_C)
                     AxShockwaveFlash3.SetVariable("Line11", xAquarius_C)
                     AxShockwaveFlash3.SetVariable("Line12", xPisces_C)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
                     AxShockwaveFlash3.Play()
                 End If
             Catch ex As Exception
@@ -270,7 +263,7 @@ Partial Public Class Display2B
 
     ''' <summary>
     ''' Panel D counterpart of ShowHoroscope3. It uses the _D fields, PanelD_BGColor, Language4,
-    ''' HoroscopeType4, Audio4 and its own error tags, and it shares xAudio1, xPageTitle and
+    ''' HoroscopeType4, Audio4 and its own error tags, and it shares xPageTitle and
     ''' xCampaignName with Panel C.
     ''' </summary>
     Private Sub ShowHoroscope4()
@@ -355,12 +348,8 @@ Partial Public Class Display2B
                 Else
                     xAudio4 = CType(TheDataSet.Tables("daCampaignView").Rows(0)("Audio4"), String)
                 End If
-                ' Same rule as Panel C. Whichever panel last ran with an audio name longer than
-                ' three characters decides xAudio1 for both.
-                If Len(xAudio4) > 3 Then
-                    xAudio1 = xAudio4
-                End If
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                ' Same rule as Panel C.
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
             End If
             TheConnection.Close()
@@ -461,7 +450,7 @@ Partial Public Class Display2B
                     AxShockwaveFlash4.SetVariable("StarSign", xStarSign_D)
                     AxShockwaveFlash4.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash4.SetVariable("Horoscope", xHoroscope)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
                     AxShockwaveFlash4.Play()
                 Else
                     ' As in Panel C, a mode other than "Random" switches to the all-signs file,
@@ -488,7 +477,7 @@ Partial Public Class Display2B
                     AxShockwaveFlash4.SetVariable("Line10", xCapricorn_D)
                     AxShockwaveFlash4.SetVariable("Line11", xAquarius_D)
                     AxShockwaveFlash4.SetVariable("Line12", xPisces_D)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
                     AxShockwaveFlash4.Play()
                 End If
             Catch ex As Exception
