@@ -147,9 +147,12 @@ Partial Public Class Display2B
             cm_CheckAdSpread.Parameters.AddWithValue("@LocUniqueID", If(xLocUniqueID, ""))
             cm_CheckAdSpread.Connection = CheckAdSpreadcn
             CheckAdSpreadcn.Open()
-            cm_CheckAdSpread.ExecuteNonQuery()
-            cm_CheckAdSpread.Connection.Close()
-            CheckAdSpreadcn.Close()
+            Try
+                cm_CheckAdSpread.ExecuteNonQuery()
+                cm_CheckAdSpread.Connection.Close()
+            Finally
+                CheckAdSpreadcn.Close()
+            End Try
         Catch ex As Exception
             Console.WriteLine(ex.Message)
             xFunctionName = "DSP2B_Display_U"
@@ -160,8 +163,9 @@ Partial Public Class Display2B
         Dim allScreens As Screen() = Screen.AllScreens
         Dim upperBound As Integer = allScreens.GetUpperBound(0)
         ' An upper bound of 0 means one monitor, so the stored screen number is ignored. With two
-        ' or more monitors the stored index is used as is and must be below the monitor count.
-        If upperBound = 0 Then
+        ' or more monitors the stored index is used when it is below the monitor count; otherwise
+        ' the first monitor is used.
+        If upperBound = 0 OrElse xDisplayScreen > upperBound Then
             xDisplayScreen = 0
         End If
 
@@ -241,9 +245,12 @@ Partial Public Class Display2B
             cm_ScreenState = New SqlCommand(SQL_ScreenState)
             cm_ScreenState.Connection = ScreenStatecn
             ScreenStatecn.Open()
-            cm_ScreenState.ExecuteNonQuery()
-            cm_ScreenState.Connection.Close()
-            ScreenStatecn.Close()
+            Try
+                cm_ScreenState.ExecuteNonQuery()
+                cm_ScreenState.Connection.Close()
+            Finally
+                ScreenStatecn.Close()
+            End Try
 
             Main.ScreenOnOffTimer.Enabled = True
             Main.ScreenCheckTimer.Enabled = False
