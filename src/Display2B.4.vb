@@ -85,9 +85,12 @@ Partial Public Class Display2B
             cmdUpdate.Parameters.AddWithValue("@AdSpreadID", CStr(xAdSpreadID))
             cmdUpdate.Connection = cnUpdateConnection
             cnUpdateConnection.Open()
-            cmdUpdate.ExecuteNonQuery()
-            cmdUpdate.Connection.Close()
-            cnUpdateConnection.Close()
+            Try
+                cmdUpdate.ExecuteNonQuery()
+                cmdUpdate.Connection.Close()
+            Finally
+                cnUpdateConnection.Close()
+            End Try
         Catch ex As Exception
             Console.WriteLine(ex.Message)
             xFunctionName = "DSP2B_RAS_T_1"
@@ -161,9 +164,12 @@ Partial Public Class Display2B
                     cmdUpdate.Parameters.AddWithValue("@LocUniqueID", If(xLocUniqueID, ""))
                     cmdUpdate.Connection = cnUpdateConnection
                     cnUpdateConnection.Open()
-                    cmdUpdate.ExecuteNonQuery()
-                    cmdUpdate.Connection.Close()
-                    cnUpdateConnection.Close()
+                    Try
+                        cmdUpdate.ExecuteNonQuery()
+                        cmdUpdate.Connection.Close()
+                    Finally
+                        cnUpdateConnection.Close()
+                    End Try
 
                 Catch ex As Exception
                     Console.WriteLine(ex.Message)
