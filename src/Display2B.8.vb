@@ -112,10 +112,9 @@ Partial Public Class Display2B
                     xAudio1 = dsCampaignView.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
 
-                If Len(xAudio1) > 3 Then xAudio1 = xAudio1
-                ' The folder prefix is added even when Audio1 is empty, so the template then
-                ' receives a path ending in \Manager\Audio\.
-                xAudio1 = xMapPath + "\Manager\Audio\" + xAudio1
+                ' The folder prefix is added only when Audio1 names a file, so an empty Audio1
+                ' reaches the template as an empty string.
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath + "\Manager\Audio\" + xAudio1
 
             End If
 
@@ -308,9 +307,7 @@ Partial Public Class Display2B
                     xAudio2 = dsCampaignView.Tables("daCampaignView").Rows(0).Item("Audio2")
                 End If
 
-                If Len(xAudio2) > 3 Then xAudio2 = xAudio2
-                ' As on panel A, an empty Audio2 still becomes the bare audio folder path.
-                xAudio2 = xMapPath + "\Manager\Audio\" + xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath + "\Manager\Audio\" + xAudio2
 
             End If
 
