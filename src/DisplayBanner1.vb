@@ -44,6 +44,7 @@ Public Class DisplayBanner1
     Dim xBannerWidth As Integer = 0
     Dim xBannerHeight As Integer = 0
     Dim xBannerTime As Integer = 0
+    Dim xScreenLeft, xScreenTop As Integer
 
     Public Const MOUSEEVENTF_LEFTDOWN As Integer = &H2
     Public Const MOUSEEVENTF_LEFTUP As Integer = &H4
@@ -60,7 +61,7 @@ Public Class DisplayBanner1
     <DllImport("User32.dll", EntryPoint:="GetCursorPos", CharSet:=CharSet.Auto, setLastError:=True)> _
     Public Shared Function GetCursorPos(ByRef lpPoint As System.Drawing.Point) As Long
     End Function
-    Public Declare Sub mouse_event Lib "user32" (ByVal dwFlags As Long, ByVal dx As Long, ByVal dy As Long, ByVal cButtons As Long, ByVal dwExtraInfo As Long)
+    Public Declare Sub mouse_event Lib "user32" (ByVal dwFlags As Integer, ByVal dx As Integer, ByVal dy As Integer, ByVal cButtons As Integer, ByVal dwExtraInfo As IntPtr)
 
     Private Sub DisplayBanner1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing the ticker re-enables Main's cursor timer and closes the rest of the display
@@ -118,8 +119,8 @@ Public Class DisplayBanner1
 
         xScreens = Screen.AllScreens()
         Dim xUBound As Integer = xScreens.GetUpperBound(0)
-        ' With a single monitor the stored screen index is ignored and screen 0 is used.
-        If xUBound = 0 Then
+        ' With a single monitor, or a stored index beyond the attached monitors, screen 0 is used.
+        If xUBound = 0 Or xDisplayScreen > xUBound Then
             xDisplayScreen = 0
         End If
         xScreen = Screen.AllScreens(xDisplayScreen)
@@ -127,10 +128,10 @@ Public Class DisplayBanner1
         xScreeny = xScreen.Bounds.Y
         xScreenWidth = xScreen.Bounds.Width
         xScreenHeight = xScreen.Bounds.Height
-        ' The width and height used for all sizing below come from the primary screen, not the
-        ' chosen one. The chosen screen supplies only Bounds.
-        xScreenWidth = Screen.PrimaryScreen.Bounds.Width
-        xScreenHeight = Screen.PrimaryScreen.Bounds.Height
+        ' The width, height and offset used for all sizing and placing below come from the
+        ' chosen screen.
+        xScreenLeft = xScreenx
+        xScreenTop = xScreeny
         Me.TopMost = True
         Me.Bounds = xScreen.Bounds
         Try
@@ -247,20 +248,19 @@ Public Class DisplayBanner1
             If ShowBannerNow = True And xShowBanner = True Then
                 xBannerPanelW = xScreenWidth
                 ' The Double result is rounded to Integer. For example, a 1080-pixel-high screen
-                ' gives a 108-pixel banner at y = 972.
+                ' gives a 108-pixel banner 972 pixels below the screen's top.
                 xBannerPanelH = xScreenHeight * 0.1
                 Me.Size = New Size(xScreenWidth, xScreenHeight * 0.1)
-                Me.Location = New Point(0, xScreenHeight * 0.9)
+                Me.Location = New Point(xScreenLeft, xScreenTop + xScreenHeight * 0.9)
                 Me.BannerPanel.Size = New Size(xBannerPanelW, xBannerPanelH)
                 Me.BannerPanel.Dock = DockStyle.Fill
                 Me.BannerPanel.BackColor = ColorTranslator.FromHtml(xFeedBGColor)
-                ' Screen indexes other than 0 and 1 keep the previous label position.
                 If xDisplayScreen = 0 Then
                     xlblTextXpos = xBannerPanelW
                     ' Centres the text vertically. For example, (108 - 40) / 2 = 34.
                     xlblTextYpos = (xBannerPanelH - xBannerHeight) / 2
                 End If
-                If xDisplayScreen = 1 Then
+                If xDisplayScreen >= 1 Then
                     xlblTextXpos = xBannerPanelW
                     xlblTextYpos = (xBannerPanelH - xBannerHeight) / 2
                 End If
@@ -472,6 +472,8 @@ Public Class DisplayBanner1
             ' to Arial Narrow.
             Dim TextTypeface As Font = New Font(xFeedFontType, xScreenHeight * 0.1 * 0.5, xFeedFontStyleInt, GraphicsUnit.Point)
             xTextFamilyOK = StrComp(xFeedFontType, TextTypeface.Name, CompareMethod.Text) = 0
+            TextTypeface.Dispose()
+            Dim xOldFont As Font = xFont
             If xTextFamilyOK = False Then
                 xFeedFontType = "Arial Narrow"
             End If
@@ -483,13 +485,15 @@ Public Class DisplayBanner1
             If xFeedFontSize = "L" Then xFont = New Font(xFeedFontType, xScreenHeight * 0.1 * 0.55, xFeedFontStyleInt, GraphicsUnit.Point)
             lblText.Text = xBannerDisplay
             lblText.Font = xFont
+            If xOldFont IsNot Nothing AndAlso xOldFont IsNot xFont Then xOldFont.Dispose()
             lblText.ForeColor = ColorTranslator.FromHtml(xFeedTextColor)
-            Dim g5 As Graphics = Me.lblText.CreateGraphics()
-            ' The measured width sets the wrap-around point in the timer, and the height sets the
-            ' vertical centring in DisplayBanner.
-            Me.xBannerSize = g5.MeasureString(Me.xBannerDisplay, Me.xFont)
-            xBannerWidth = xBannerSize.Width
-            xBannerHeight = xBannerSize.Height
+            Using g5 As Graphics = Me.lblText.CreateGraphics()
+                ' The measured width sets the wrap-around point in the timer, and the height sets the
+                ' vertical centring in DisplayBanner.
+                Me.xBannerSize = g5.MeasureString(Me.xBannerDisplay, Me.xFont)
+                xBannerWidth = xBannerSize.Width
+                xBannerHeight = xBannerSize.Height
+            End Using
         Catch ex As Exception
             xFunctionName = "Banner1 - Build"
             xValue = "Error: " & ex.Message
