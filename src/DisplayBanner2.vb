@@ -55,11 +55,11 @@ Class DisplayBanner2
     ByRef lpPoint As Point) As Long
 
     Public Declare Sub mouse_event Lib "user32" ( _
-    ByVal dwFlags As Long, _
-    ByVal dx As Long, _
-    ByVal dy As Long, _
-    ByVal cButtons As Long, _
-    ByVal dwExtraInfo As Long)
+    ByVal dwFlags As Integer, _
+    ByVal dx As Integer, _
+    ByVal dy As Integer, _
+    ByVal cButtons As Integer, _
+    ByVal dwExtraInfo As IntPtr)
 
     Public Const MOUSEEVENTF_LEFTDOWN As Integer = &H2
     Public Const MOUSEEVENTF_LEFTUP As Integer = &H4
@@ -135,8 +135,8 @@ Class DisplayBanner2
         Dim availableScreens As Screen() = Screen.AllScreens
 
         ' An upper bound of 0 means only one monitor exists, so any stored screen number is
-        ' replaced by 0.
-        If availableScreens.GetUpperBound(0) = 0 Then
+        ' replaced by 0. A stored number beyond the last monitor is also replaced by 0.
+        If availableScreens.GetUpperBound(0) = 0 Or xDisplayScreen > availableScreens.GetUpperBound(0) Then
             xDisplayScreen = 0
         End If
 
@@ -321,7 +321,7 @@ Class DisplayBanner2
                     ' 34. xBannerHeight comes from the ShowBanner call just above.
                     xlblTextYpos = (xBannerPanelH - xBannerHeight) / 2
                 End If
-                If xDisplayScreen = 1 Then
+                If xDisplayScreen >= 1 Then
                     xlblTextXpos = xBannerPanelW
                     xlblTextYpos = (xBannerPanelH - xBannerHeight) / 2
                 End If
@@ -576,6 +576,7 @@ Class DisplayBanner2
 
                 fontValid = (StrComp(xFeedFontType, .Name, _
                     CompareMethod.Text) = 0)
+                .Dispose()
             End With
             If fontValid = False Then
                 xFeedFontType = "Arial Narrow"
@@ -584,6 +585,7 @@ Class DisplayBanner2
             ' Point sizes scale with screen height. On a 1080-pixel screen the banner is 108
             ' pixels high, and S, M and L give 32.4, 48.6 and 59.4 points. A size code other than
             ' S, M or L leaves xFont as it was.
+            Dim oldFont As Font = xFont
             If xFeedFontSize = "S" Then
                 xFont = New Font(xFeedFontType, xScreenHeight * 0.1 * 0.3, xFeedFontStyleInt, GraphicsUnit.Point)
             End If
@@ -596,6 +598,9 @@ Class DisplayBanner2
             '-- Determine Footprint of Banner
             lblText.Text = xBannerDisplay
             lblText.Font = xFont
+            If oldFont IsNot Nothing AndAlso oldFont IsNot xFont Then
+                oldFont.Dispose()
+            End If
             lblText.ForeColor = System.Drawing.ColorTranslator.FromHtml(xFeedTextColor)
 
             Dim i As Graphics
@@ -606,6 +611,7 @@ Class DisplayBanner2
             xBannerSize = i.MeasureString(xBannerDisplay, xFont)
             xBannerWidth = xBannerSize.Width
             xBannerHeight = xBannerSize.Height
+            i.Dispose()
 
         Catch ex As Exception
             xFunctionName = "Banner2 - Build"
