@@ -115,8 +115,11 @@ Public Class EditBanner
                         Command.Parameters.AddWithValue("@BannerID", xBannerID)
                         Command.Connection = Connection
                         Connection.Open()
-                        Command.ExecuteNonQuery()
-                        Command.Connection.Close()
+                        Try
+                            Command.ExecuteNonQuery()
+                        Finally
+                            Command.Connection.Close()
+                        End Try
 
                         xFunctionName = "EditBanner"
                         xValue = "Deleted: " & xTitle
@@ -166,8 +169,11 @@ Public Class EditBanner
             Command.Parameters.AddWithValue("@BannerID", xBannerID.ToString)
             Command.Connection = Connection
             Connection.Open()
-            Command.ExecuteNonQuery()
-            Command.Connection.Close()
+            Try
+                Command.ExecuteNonQuery()
+            Finally
+                Command.Connection.Close()
+            End Try
         Catch ex As Exception
             xFunctionName = "Error: EditBannerDelCM"
             xValue = "Exception: " & ex.Message
@@ -190,8 +196,11 @@ Public Class EditBanner
             Command.Parameters.AddWithValue("@BannerID", xBannerID.ToString)
             Command.Connection = Connection
             Connection.Open()
-            Command.ExecuteNonQuery()
-            Command.Connection.Close()
+            Try
+                Command.ExecuteNonQuery()
+            Finally
+                Command.Connection.Close()
+            End Try
             Connection.Close()
         Catch ex As Exception
             xFunctionName = "Error: EditBannerDelRSS"
@@ -210,8 +219,11 @@ Public Class EditBanner
             Dim Command As New SqlClient.SqlCommand(SQLQuery)
             Command.Connection = Connection
             Connection.Open()
-            Command.ExecuteNonQuery()
-            Command.Connection.Close()
+            Try
+                Command.ExecuteNonQuery()
+            Finally
+                Command.Connection.Close()
+            End Try
             Connection.Close()
         Catch ex As Exception
             xFunctionName = "Error: DeleteRSS"
