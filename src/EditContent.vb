@@ -71,9 +71,12 @@ Public Class EditContent
             DSCmd.Parameters.AddWithValue("@FunctionName", If(xFunctionName, ""))
             DSCmd.Parameters.AddWithValue("@Value", If(xValue, ""))
             DSCmd.Connection = DSConn
-            DSConn.Open()
-            DSCmd.ExecuteNonQuery()
-            DSCmd.Connection.Close()
+            Try
+                DSConn.Open()
+                DSCmd.ExecuteNonQuery()
+            Finally
+                DSCmd.Connection.Close()
+            End Try
         Catch ex As Exception
             ' Logging errors go only to the console and never reach the caller.
             Console.WriteLine(ex.Message)
@@ -168,9 +171,12 @@ Public Class EditContent
                         Dim DSCmd As New SqlClient.SqlCommand(daDeleteCampaignName)
                         DSCmd.Parameters.AddWithValue("@CampaignID", xCampaignID)
                         DSCmd.Connection = DSConn
-                        DSConn.Open()
-                        DSCmd.ExecuteNonQuery()
-                        DSCmd.Connection.Close()
+                        Try
+                            DSConn.Open()
+                            DSCmd.ExecuteNonQuery()
+                        Finally
+                            DSCmd.Connection.Close()
+                        End Try
                         ' DELETE FROM AD SPREAD DATABASE
                         Dim DSconnectionAdSpread As String = My.Settings.ixsaVexConnectionString
                         Dim DSConnAdSpread As New SqlClient.SqlConnection(DSconnectionAdSpread)
@@ -179,9 +185,12 @@ Public Class EditContent
                         Dim DSCmdAdSpread As New SqlClient.SqlCommand(daDeleteCampaignNameAdSpread)
                         DSCmdAdSpread.Parameters.AddWithValue("@CampaignID", xCampaignID)
                         DSCmdAdSpread.Connection = DSConnAdSpread
-                        DSConnAdSpread.Open()
-                        DSCmdAdSpread.ExecuteNonQuery()
-                        DSCmdAdSpread.Connection.Close()
+                        Try
+                            DSConnAdSpread.Open()
+                            DSCmdAdSpread.ExecuteNonQuery()
+                        Finally
+                            DSCmdAdSpread.Connection.Close()
+                        End Try
                         xFunctionName = "EC_DeleteContent"
                         xValue = "Deleted: " + xCampaignName
                         Main.UpdateStatusLog(xFunctionName, xValue)
