@@ -113,13 +113,15 @@ Partial Public Class EditContentEdit
 
             Dim intResults As Integer = daDS.Tables("daCampaign").Rows.Count
 
-            ' When no campaign matches, only a console message is written and nothing reaches the
-            ' status log. Exit Try skips every assignment below, so all x* fields keep the values
-            ' they had before, e.g. those of the campaign opened last. SetLayoutParameters still
-            ' runs on those values.
+            ' When no campaign matches, a console message is written and the status log gets an
+            ' entry under EC_GetContent. Exit Sub skips every assignment below and the layout and
+            ' title steps, so the values of the campaign opened last are not applied to this one.
             If intResults = 0 Then
                 Console.WriteLine("No Content Found")
-                Exit Try
+                xFunctionName = "EC_GetContent"
+                xValue = "Error: No Content Found"
+                Main.UpdateStatusLog(xFunctionName, xValue)
+                Exit Sub
             Else
 
 
@@ -1787,7 +1789,7 @@ Partial Public Class EditContentEdit
         End Try
         Try
 
-            ' This runs even when the campaign load failed or found no row, so the layout is
+            ' This runs even when the campaign load failed, so the layout is
             ' applied from whatever the shared fields hold at this point.
             Call SetLayoutParameters()
 
