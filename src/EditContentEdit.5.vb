@@ -48,6 +48,9 @@ Partial Public Class EditContentEdit
         If Len(xTitle) < 1 Or Len(xLayout) < 1 Then
             ' This path only writes to the console; the user sees no message.
             Console.WriteLine("Content was not edited, due to insufficient information.")
+            If curCulture.ToString <> "en-US" Then
+                System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
+            End If
             Exit Sub
         Else
 
@@ -606,12 +609,20 @@ Partial Public Class EditContentEdit
             ' The connection is attached and opened only after every parameter is in place, so it
             ' stays open just for this single statement.
             oCommand.Connection = oConnection
-            oConnection.Open()
-            ' The number of affected rows is not checked, so an ID that matches no row gives no
-            ' error. If this call throws, the log entry below is not written.
-            oCommand.ExecuteNonQuery()
-            ' call Close method
-            oCommand.Connection.Close()
+            Try
+                oConnection.Open()
+                ' The number of affected rows is not checked, so an ID that matches no row gives no
+                ' error. If this call throws, the log entry below is not written.
+                oCommand.ExecuteNonQuery()
+            Catch
+                If curCulture.ToString <> "en-US" Then
+                    System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
+                End If
+                Throw
+            Finally
+                ' call Close method
+                oCommand.Connection.Close()
+            End Try
 
             ' The log entry is recorded under this fixed function name, whatever page layout was
             ' edited.
