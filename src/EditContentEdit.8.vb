@@ -562,6 +562,7 @@ Partial Public Class EditContentEdit
 		If Len(xUploadCustomContentn) > 3 Then
 			ImagesForUploadNN2 = xUploadCustomContent
 			ImagesForUploadPath = xMapPath & "\Manager\CustomAds\" & xUploadCustomContentn
+			ImagesForUploadNN = xUploadCustomContentn
 			' The test is case-insensitive because the tail of the path is upper-cased. A path
 			' ends in only one extension, so at most one of these independent Ifs runs a copy.
 			If UCase(Microsoft.VisualBasic.Right(ImagesForUploadPath, 4)) = ".SWF" Then
@@ -617,6 +618,7 @@ Partial Public Class EditContentEdit
 		If Len(xUploadCustomContentn_2) > 3 Then
 			ImagesForUploadNN2 = xUploadCustomContent_2
 			ImagesForUploadPath = xMapPath & "\Manager\CustomAds\" & xUploadCustomContentn_2
+			ImagesForUploadNN = xUploadCustomContentn_2
 			If UCase(Microsoft.VisualBasic.Right(ImagesForUploadPath, 4)) = ".SWF" Then
 				CopyNonImage(ImagesForUploadNN2, ImagesForUploadPath, ImagesForUploadNN)
 			End If
@@ -657,6 +659,7 @@ Partial Public Class EditContentEdit
 		If Len(xUploadCustomContentn_3) > 3 Then
 			ImagesForUploadNN2 = xUploadCustomContent_3
 			ImagesForUploadPath = xMapPath & "\Manager\CustomAds\" & xUploadCustomContentn_3
+			ImagesForUploadNN = xUploadCustomContentn_3
 			If UCase(Microsoft.VisualBasic.Right(ImagesForUploadPath, 4)) = ".SWF" Then
 				CopyNonImage(ImagesForUploadNN2, ImagesForUploadPath, ImagesForUploadNN)
 			End If
@@ -697,6 +700,7 @@ Partial Public Class EditContentEdit
 		If Len(xUploadCustomContentn_4) > 3 Then
 			ImagesForUploadNN2 = xUploadCustomContent_4
 			ImagesForUploadPath = xMapPath & "\Manager\CustomAds\" & xUploadCustomContentn_4
+			ImagesForUploadNN = xUploadCustomContentn_4
 			If UCase(Microsoft.VisualBasic.Right(ImagesForUploadPath, 4)) = ".SWF" Then
 				CopyNonImage(ImagesForUploadNN2, ImagesForUploadPath, ImagesForUploadNN)
 			End If
