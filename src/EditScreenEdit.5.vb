@@ -12,6 +12,8 @@ Partial Public Class EditScreenEdit
 
     Private Sub EditScreenNow()
 
+        Dim xSaveFailed As Boolean = False
+
         Try
 
             ' Len returns 0 for an empty string and for Nothing, so either case exits here before
@@ -39,8 +41,8 @@ Partial Public Class EditScreenEdit
                 xConnection.Open()
 
                 ' Errors from building or running the location 1 command are caught by this
-                ' block's handler and only written to the console. Location 2 is still tried and
-                ' the status log entry is still written after a failed write here.
+                ' block's handler and only written to the console. Location 2 is still tried, but
+                ' no status log entry is written after a failed write here.
                 Try
 
                     Dim xCmd As SqlCommand = New SqlCommand("UpdateEditScreen", xConnection)
@@ -469,6 +471,7 @@ Partial Public Class EditScreenEdit
                 Catch xException As Exception
                     ' // debug
                     Console.WriteLine(xException.Message)
+                    xSaveFailed = True
                 Finally
                     ' Close runs in Finally, so the connection is closed, and returned to the pool
                     ' since pooling is on by default, whether the call succeeded or threw.
@@ -489,8 +492,8 @@ Partial Public Class EditScreenEdit
                 ' status log entry through the outer Catch.
                 xConnection.Open()
 
-                ' Errors from the location 2 command are caught here and only printed, so the
-                ' status log step below still runs.
+                ' Errors from the location 2 command are caught here and only printed; the
+                ' status log step below is then skipped.
                 Try
 
                     Dim xCmd As SqlCommand = New SqlCommand("UpdateEditScreen", xConnection)
@@ -888,6 +891,7 @@ Partial Public Class EditScreenEdit
                 Catch xException As Exception
                     ' // debug
                     Console.WriteLine(xException.Message)
+                    xSaveFailed = True
                 Finally
                     ' Closed in Finally here as well, so a failed location 2 call does not leave
                     ' the connection open before the status log step.
@@ -896,11 +900,11 @@ Partial Public Class EditScreenEdit
 
             End If
 
-            ' This entry is written whenever the name check passed. That includes when neither
-            ' location flag was set and when either database call failed, because the inner
-            ' handlers do not rethrow. For a name of "Lobby" it logs "Edited Screen: Lobby" under
-            ' "ES_EditScreen". xFunctionName and xValue are class fields and keep these values
-            ' after the call.
+            ' This entry is written whenever the name check passed and neither database call
+            ' failed. That includes when neither location flag was set. For a name of "Lobby" it
+            ' logs "Edited Screen: Lobby" under "ES_EditScreen". xFunctionName and xValue are
+            ' class fields and keep these values after the call.
+            If xSaveFailed Then Exit Sub
             xFunctionName = "ES_EditScreen"
             ' Plain concatenation; a name with trailing spaces is logged with them, since only its
             ' length was checked.
