@@ -51,9 +51,11 @@ Partial Public Class EditScreenEdit
             oCommand.Parameters.AddWithValue("@Value", If(xValue, String.Empty))
             oCommand.Connection = oConnection
             oConnection.Open()
-            oCommand.ExecuteNonQuery()
-
-            oCommand.Connection.Close()
+            Try
+                oCommand.ExecuteNonQuery()
+            Finally
+                oCommand.Connection.Close()
+            End Try
 
         Catch ex As Exception
             Console.WriteLine(ex.Message)
