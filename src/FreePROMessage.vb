@@ -81,15 +81,20 @@ Public Class FreePROMessage
 
         ' Fill the DataSet.  If the value is null, no home page has been chosen yet.
         ds = New DataSet
-        ' Rows(0) needs the Location row with LocationID 1 to exist. There is no Try here, unlike
-        ' Load.
-        sqlCmd.Fill(ds, "daHomePage")
-        If IsDBNull(ds.Tables("daHomePage").Rows(0).Item("HomePage")) Then
-            ' A null value falls back to the same default as the initial value.
+        ' Rows(0) needs the Location row with LocationID 1 to exist. As in Load, the Catch below
+        ' handles that and keeps the initial value.
+        Try
+            sqlCmd.Fill(ds, "daHomePage")
+            If IsDBNull(ds.Tables("daHomePage").Rows(0).Item("HomePage")) Then
+                ' A null value falls back to the same default as the initial value.
+                HomePageName = "HomePage.vb"
+            Else
+                HomePageName = CStr(ds.Tables("daHomePage").Rows(0).Item("HomePage"))
+            End If
+        Catch ex As Exception
+            Console.WriteLine(ex.Message)
             HomePageName = "HomePage.vb"
-        Else
-            HomePageName = CStr(ds.Tables("daHomePage").Rows(0).Item("HomePage"))
-        End If
+        End Try
 
         ' HomePage holds a form file name. A name matching none of these branches opens nothing.
         If HomePageName = "HomePage.vb" Then
