@@ -125,11 +125,14 @@ Partial Public Class Main
 					myCommand2.Parameters.AddWithValue("@CampaignID", CStr(xCampaignID))
 					myCommand2.Connection = myConnection
 					myConnection.Open()
-					myCommand2.ExecuteNonQuery()
-					' Both Close calls act on the same connection. It must be closed here because
-					' the next row calls Open on it again.
-					myCommand2.Connection.Close()
-					myConnection.Close()
+					Try
+						myCommand2.ExecuteNonQuery()
+					Finally
+						' Both Close calls act on the same connection. It must be closed here because
+						' the next row calls Open on it again.
+						myCommand2.Connection.Close()
+						myConnection.Close()
+					End Try
 					incRows = incRows + 1
 					Console.WriteLine("incRows2: " & incRows)
 
@@ -207,9 +210,12 @@ Partial Public Class Main
 					myCommand2.Parameters.AddWithValue("@CampaignID", CStr(xCampaignID))
 					myCommand2.Connection = myConnection
 					myConnection.Open()
-					myCommand2.ExecuteNonQuery()
-					myCommand2.Connection.Close()
-					myConnection.Close()
+					Try
+						myCommand2.ExecuteNonQuery()
+					Finally
+						myCommand2.Connection.Close()
+						myConnection.Close()
+					End Try
 					incRows = incRows + 1
 					Console.WriteLine("incRows2: " & incRows)
 
@@ -282,9 +288,12 @@ Partial Public Class Main
 					myCommand2.Parameters.AddWithValue("@CampaignID", CStr(xCampaignID))
 					myCommand2.Connection = myConnection
 					myConnection.Open()
-					myCommand2.ExecuteNonQuery()
-					myCommand2.Connection.Close()
-					myConnection.Close()
+					Try
+						myCommand2.ExecuteNonQuery()
+					Finally
+						myCommand2.Connection.Close()
+						myConnection.Close()
+					End Try
 					incRows = incRows + 1
 					Console.WriteLine("incRows2: " & incRows)
 
@@ -358,9 +367,12 @@ Partial Public Class Main
 					myCommand2.Parameters.AddWithValue("@CampaignID", CStr(xCampaignID))
 					myCommand2.Connection = myConnection
 					myConnection.Open()
-					myCommand2.ExecuteNonQuery()
-					myCommand2.Connection.Close()
-					myConnection.Close()
+					Try
+						myCommand2.ExecuteNonQuery()
+					Finally
+						myCommand2.Connection.Close()
+						myConnection.Close()
+					End Try
 					incRows = incRows + 1
 					Console.WriteLine("incRows2: " & incRows)
 
@@ -433,9 +445,12 @@ Partial Public Class Main
 					myCommand2.Parameters.AddWithValue("@CampaignID", CStr(xCampaignID))
 					myCommand2.Connection = myConnection
 					myConnection.Open()
-					myCommand2.ExecuteNonQuery()
-					myCommand2.Connection.Close()
-					myConnection.Close()
+					Try
+						myCommand2.ExecuteNonQuery()
+					Finally
+						myCommand2.Connection.Close()
+						myConnection.Close()
+					End Try
 					incRows = incRows + 1
 					Console.WriteLine("incRows2: " & incRows)
 
@@ -508,9 +523,12 @@ Partial Public Class Main
 					myCommand2.Parameters.AddWithValue("@CampaignID", CStr(xCampaignID))
 					myCommand2.Connection = myConnection
 					myConnection.Open()
-					myCommand2.ExecuteNonQuery()
-					myCommand2.Connection.Close()
-					myConnection.Close()
+					Try
+						myCommand2.ExecuteNonQuery()
+					Finally
+						myCommand2.Connection.Close()
+						myConnection.Close()
+					End Try
 					incRows = incRows + 1
 					Console.WriteLine("incRows2: " & incRows)
 
@@ -583,9 +601,12 @@ Partial Public Class Main
 					myCommand2.Parameters.AddWithValue("@CampaignID", CStr(xCampaignID))
 					myCommand2.Connection = myConnection
 					myConnection.Open()
-					myCommand2.ExecuteNonQuery()
-					myCommand2.Connection.Close()
-					myConnection.Close()
+					Try
+						myCommand2.ExecuteNonQuery()
+					Finally
+						myCommand2.Connection.Close()
+						myConnection.Close()
+					End Try
 					incRows = incRows + 1
 					Console.WriteLine("incRows2: " & incRows)
 
