@@ -124,8 +124,11 @@ Partial Public Class Main
                 ' Open throws if the connection is already open, which is why it is closed again
                 ' before the next row.
                 connection.Open()
-                xcmd.ExecuteNonQuery()
-                xcmd.Connection.Close()
+                Try
+                    xcmd.ExecuteNonQuery()
+                Finally
+                    xcmd.Connection.Close()
+                End Try
 
                 ' xcmd.Connection is this same object, so this Close acts on a connection that is
                 ' already closed, which SqlConnection allows.
@@ -223,8 +226,11 @@ Partial Public Class Main
                 xcmd.Parameters.AddWithValue("@CampaignID", xCampaignID)
                 xcmd.Connection = connection
                 connection.Open()
-                xcmd.ExecuteNonQuery()
-                xcmd.Connection.Close()
+                Try
+                    xcmd.ExecuteNonQuery()
+                Finally
+                    xcmd.Connection.Close()
+                End Try
 
                 connection.Close()
 
@@ -313,8 +319,11 @@ Partial Public Class Main
                 xcmd.Parameters.AddWithValue("@CampaignID", xCampaignID)
                 xcmd.Connection = connection
                 connection.Open()
-                xcmd.ExecuteNonQuery()
-                xcmd.Connection.Close()
+                Try
+                    xcmd.ExecuteNonQuery()
+                Finally
+                    xcmd.Connection.Close()
+                End Try
 
                 connection.Close()
 
@@ -403,8 +412,11 @@ Partial Public Class Main
                 xcmd.Parameters.AddWithValue("@CampaignID", xCampaignID)
                 xcmd.Connection = connection
                 connection.Open()
-                xcmd.ExecuteNonQuery()
-                xcmd.Connection.Close()
+                Try
+                    xcmd.ExecuteNonQuery()
+                Finally
+                    xcmd.Connection.Close()
+                End Try
 
                 connection.Close()
 
@@ -493,8 +505,11 @@ Partial Public Class Main
                 xcmd.Parameters.AddWithValue("@CampaignID", xCampaignID)
                 xcmd.Connection = connection
                 connection.Open()
-                xcmd.ExecuteNonQuery()
-                xcmd.Connection.Close()
+                Try
+                    xcmd.ExecuteNonQuery()
+                Finally
+                    xcmd.Connection.Close()
+                End Try
 
                 connection.Close()
 
@@ -583,8 +598,11 @@ Partial Public Class Main
                 xcmd.Parameters.AddWithValue("@CampaignID", xCampaignID)
                 xcmd.Connection = connection
                 connection.Open()
-                xcmd.ExecuteNonQuery()
-                xcmd.Connection.Close()
+                Try
+                    xcmd.ExecuteNonQuery()
+                Finally
+                    xcmd.Connection.Close()
+                End Try
 
                 connection.Close()
 
@@ -673,8 +691,11 @@ Partial Public Class Main
                 xcmd.Parameters.AddWithValue("@CampaignID", xCampaignID)
                 xcmd.Connection = connection
                 connection.Open()
-                xcmd.ExecuteNonQuery()
-                xcmd.Connection.Close()
+                Try
+                    xcmd.ExecuteNonQuery()
+                Finally
+                    xcmd.Connection.Close()
+                End Try
 
                 connection.Close()
 
