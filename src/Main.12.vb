@@ -124,9 +124,12 @@ Partial Public Class Main
                     ' The UPDATE runs for every selected row, even when the value stays "No". Each
                     ' row commits on its own, so rows written before an error keep their new
                     ' value.
-                    cmdA.ExecuteNonQuery()
-                    cmdA.Connection.Close()
-                    cnnA.Close()
+                    Try
+                        cmdA.ExecuteNonQuery()
+                    Finally
+                        cmdA.Connection.Close()
+                        cnnA.Close()
+                    End Try
 
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
@@ -228,9 +231,12 @@ Partial Public Class Main
                     ' of each row; opening it while open throws.
                     cnnA.Open()
 
-                    cmdA.ExecuteNonQuery()
-                    cmdA.Connection.Close()
-                    cnnA.Close()
+                    Try
+                        cmdA.ExecuteNonQuery()
+                    Finally
+                        cmdA.Connection.Close()
+                        cnnA.Close()
+                    End Try
 
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
@@ -321,9 +327,12 @@ Partial Public Class Main
                     cmdA.Connection = cnnA
                     cnnA.Open()
 
-                    cmdA.ExecuteNonQuery()
-                    cmdA.Connection.Close()
-                    cnnA.Close()
+                    Try
+                        cmdA.ExecuteNonQuery()
+                    Finally
+                        cmdA.Connection.Close()
+                        cnnA.Close()
+                    End Try
 
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
@@ -414,9 +423,12 @@ Partial Public Class Main
                     cmdA.Connection = cnnA
                     cnnA.Open()
 
-                    cmdA.ExecuteNonQuery()
-                    cmdA.Connection.Close()
-                    cnnA.Close()
+                    Try
+                        cmdA.ExecuteNonQuery()
+                    Finally
+                        cmdA.Connection.Close()
+                        cnnA.Close()
+                    End Try
 
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
@@ -507,9 +519,12 @@ Partial Public Class Main
                     cmdA.Connection = cnnA
                     cnnA.Open()
 
-                    cmdA.ExecuteNonQuery()
-                    cmdA.Connection.Close()
-                    cnnA.Close()
+                    Try
+                        cmdA.ExecuteNonQuery()
+                    Finally
+                        cmdA.Connection.Close()
+                        cnnA.Close()
+                    End Try
 
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
@@ -600,9 +615,12 @@ Partial Public Class Main
                     cmdA.Connection = cnnA
                     cnnA.Open()
 
-                    cmdA.ExecuteNonQuery()
-                    cmdA.Connection.Close()
-                    cnnA.Close()
+                    Try
+                        cmdA.ExecuteNonQuery()
+                    Finally
+                        cmdA.Connection.Close()
+                        cnnA.Close()
+                    End Try
 
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
@@ -693,9 +711,12 @@ Partial Public Class Main
                     cmdA.Connection = cnnA
                     cnnA.Open()
 
-                    cmdA.ExecuteNonQuery()
-                    cmdA.Connection.Close()
-                    cnnA.Close()
+                    Try
+                        cmdA.ExecuteNonQuery()
+                    Finally
+                        cmdA.Connection.Close()
+                        cnnA.Close()
+                    End Try
 
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
