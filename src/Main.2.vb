@@ -288,13 +288,16 @@ Partial Public Class Main
             myCommand7.Parameters.AddWithValue("@Value", If(xValue, ""))
 
             myCommand7.Connection = myConnection7
-            myConnection7.Open()
-            myCommand7.ExecuteNonQuery()
-            myCommand7.Connection.Close()
-
-            If curCulture.ToString <> "en-US" Then
-                System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
-            End If
+            Try
+                myConnection7.Open()
+                myCommand7.ExecuteNonQuery()
+                myCommand7.Connection.Close()
+            Finally
+                myConnection7.Dispose()
+                If curCulture.ToString <> "en-US" Then
+                    System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
+                End If
+            End Try
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try
@@ -334,13 +337,16 @@ Partial Public Class Main
             myCommand7.Parameters.AddWithValue("@Value", If(xValue, ""))
 
             myCommand7.Connection = myConnection7
-            myConnection7.Open()
-            myCommand7.ExecuteNonQuery()
-            myCommand7.Connection.Close()
-
-            If curCulture.ToString <> "en-US" Then
-                System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
-            End If
+            Try
+                myConnection7.Open()
+                myCommand7.ExecuteNonQuery()
+                myCommand7.Connection.Close()
+            Finally
+                myConnection7.Dispose()
+                If curCulture.ToString <> "en-US" Then
+                    System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
+                End If
+            End Try
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try
