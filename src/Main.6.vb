@@ -33,8 +33,7 @@ Partial Public Class Main
     ''' </summary>
     Private Sub Get_AdSpreadDetails()
         Dim xUpdateRef As Integer
-        ' If the first query fails this stays 0, and the second stage still runs, tagging every
-        ' fetch with 0.
+        ' If the first query fails, the error is logged and the second stage does not run.
         Dim xNewUpdateRef As Integer
 
         'SQL Commands - Get Latest UpdateRef
@@ -69,6 +68,7 @@ Partial Public Class Main
             xValue = "Exception: " + ex.Message
             Console.WriteLine(xValue)
             UpdateStatusLog(xFunctionName, xValue)
+            Exit Sub
         End Try
 
         Try
