@@ -38,7 +38,7 @@ Partial Public Class Main
         ' the cleanup.
         If xIsActive = False Then GoTo EndThisFunction
         ' With horoscopes turned off, nothing is fetched or deleted.
-        If xShowHoroscope = False Then Exit Sub
+        If xShowHoroscope = False Then GoTo EndThisFunction
         Dim dbHoroscopedata As SqlConnection
         Dim ConStrHoroscopedata As String
         Dim myCommandHoroscopedata As SqlCommand
@@ -222,6 +222,7 @@ Partial Public Class Main
                 dtHoroscopeDataDetails.Dispose()
             End If
         Catch ex As Exception
+            condbixsaVex.Close()
             xFunctionName = "Error: Get_HoroscopeData-All"
             xValue = "Exception: " & ex.Message.ToString()
             Console.WriteLine(xValue)
@@ -302,6 +303,8 @@ EndThisFunction:
                 xValue = "Exception: " & ex.Message.ToString()
                 Console.WriteLine(xValue)
                 UpdateStatusLog(xFunctionName, xValue)
+                StatusLabel.Text = ""
+                Exit Sub
             End Try
 
             Try
@@ -318,9 +321,12 @@ EndThisFunction:
                 myCommandDMS0002 = New SqlCommand(MyConstrDMS0002)
                 myCommandDMS0002.Connection = dbDMS0002
                 dbDMS0002.Open()
-                myCommandDMS0002.ExecuteNonQuery()
-                myCommandDMS0002.Connection.Close()
-                dbDMS0002.Dispose()
+                Try
+                    myCommandDMS0002.ExecuteNonQuery()
+                    myCommandDMS0002.Connection.Close()
+                Finally
+                    dbDMS0002.Dispose()
+                End Try
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
                 xFunctionName = "Error: Main_DOHD-3"
@@ -411,9 +417,12 @@ EndThisFunction:
                     ' The connection is opened and closed for each row. An exception stops the
                     ' remaining rows, but rows already updated keep their new value.
                     dbixsaVex.Open()
-                    myCommandixsaVex.ExecuteNonQuery()
-                    myCommandixsaVex.Connection.Close()
-                    dbixsaVex.Close()
+                    Try
+                        myCommandixsaVex.ExecuteNonQuery()
+                        myCommandixsaVex.Connection.Close()
+                    Finally
+                        dbixsaVex.Close()
+                    End Try
 
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
@@ -506,9 +515,12 @@ EndThisFunction:
                     myCommandixsaVex = New SqlCommand(StrCommand)
                     myCommandixsaVex.Connection = dbixsaVex
                     dbixsaVex.Open()
-                    myCommandixsaVex.ExecuteNonQuery()
-                    myCommandixsaVex.Connection.Close()
-                    dbixsaVex.Close()
+                    Try
+                        myCommandixsaVex.ExecuteNonQuery()
+                        myCommandixsaVex.Connection.Close()
+                    Finally
+                        dbixsaVex.Close()
+                    End Try
 
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
