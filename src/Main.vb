@@ -50,18 +50,19 @@ Partial Public Class Main
 
 
     Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' If CloseAll or the dialog throws, the question is skipped and e.Cancel stays False, so
+        ' If the dialog or CloseAll throws, e.Cancel stays False, so
         ' the form closes anyway.
         Try
             ' When not licensed, or when xShutdownNow is True, the form closes with no question
             ' and CloseAll is not called here.
             If xLicensed And Not xShutdownNow Then
-                ' CloseAll runs before the user is asked, so it has already run even when the
-                ' answer is No and the form stays open.
-                CloseAll()
+                ' CloseAll runs only after the user answers Yes, so a No leaves
+                ' everything running and the form stays open.
                 If (MessageBox.Show("Close ixsaVex Digital Signage Manager?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = System.Windows.Forms.DialogResult.No) Then
                     ' Keeps the form open; FormClosed does not fire for this attempt.
                     e.Cancel = True
+                Else
+                    CloseAll()
                 End If
             End If
         Catch ex As Exception
