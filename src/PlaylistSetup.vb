@@ -180,8 +180,11 @@ Public Class PlaylistSetup
 
                         'Open the connection, execute the command, and close the connection.
                         cnConnection.Open()
-                        record = myCommand.ExecuteNonQuery()
-                        myCommand.Connection.Close()
+                        Try
+                            record = myCommand.ExecuteNonQuery()
+                        Finally
+                            myCommand.Connection.Close()
+                        End Try
 
 
                         xFunctionName = "PS_DeletePlaylist"
@@ -270,8 +273,11 @@ Public Class PlaylistSetup
             cmd.Parameters.AddWithValue("@Value", If(xValue, String.Empty))
             cmd.Connection = connection
             connection.Open()
-            cmd.ExecuteNonQuery()
-            cmd.Connection.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                cmd.Connection.Close()
+            End Try
 
         Catch ex As Exception
 
