@@ -56,8 +56,8 @@ Public Class PlaylistShowSWFVideo
                 End If
             End If
 
-            If IsDBNull(myDataSet.Tables("daPlaylistView").Rows(0).Item("PanelA_BGColor")) Then
-                ' A null colour falls back to black, matching the form's own background.
+            If xRows = 0 OrElse IsDBNull(myDataSet.Tables("daPlaylistView").Rows(0).Item("PanelA_BGColor")) Then
+                ' A missing row or null colour falls back to black, matching the form's own background.
                 xPanelA_BGColor = "#000000"
             Else
                 xPanelA_BGColor = myDataSet.Tables("daPlaylistView").Rows(0).Item("PanelA_BGColor")
