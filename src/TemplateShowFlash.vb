@@ -84,8 +84,8 @@ Public Class TemplateShowFlash
             sqlDataAdapter1.Fill(daTemplateView, "daTemplateView")
             Dim drCount1 As Integer = daTemplateView.Tables("daTemplateView").Rows.Count
             ' With no matching row the path below is longer than 3 characters, so the block at the
-            ' size check still runs. Its read of Rows(0) then throws, and the error is logged
-            ' under TSF_ShowSample.
+            ' size check still runs. It keeps this placeholder path and skips the listed size
+            ' comparison.
             If drCount1 = 0 Then
                 xTemplateName = xMapPath & "\Manager\Flash\NoImage.jpg"
             Else
@@ -114,8 +114,10 @@ Public Class TemplateShowFlash
 
                 ' Rebuilt from the row's bare file name so the result is always under
                 ' Manager\Flash.
-                xTemplateName = daTemplateView.Tables("daTemplateView").Rows(0).Item("TemplateName")
-                xTemplateName = xMapPath & "\Manager\Flash\" & xTemplateName
+                If daTemplateView.Tables("daTemplateView").Rows.Count > 0 Then
+                    xTemplateName = daTemplateView.Tables("daTemplateView").Rows(0).Item("TemplateName")
+                    xTemplateName = xMapPath & "\Manager\Flash\" & xTemplateName
+                End If
                 ' FileInfo.Length throws when the file is absent, so a missing template is logged
                 ' under TSF_ShowSample instead of played.
                 Dim xRealFileSize As Long = _
@@ -127,7 +129,7 @@ Public Class TemplateShowFlash
                 ' matches a 20480-byte file. A mismatch shows the message and returns before any
                 ' movie is loaded, and nothing is logged. Listed text that is not a number throws
                 ' and is logged under TSF_ShowSample.
-                If xListedFileSize <> xRealFileSize Then
+                If daTemplateView.Tables("daTemplateView").Rows.Count > 0 AndAlso xListedFileSize <> xRealFileSize Then
                     MessageBox.Show("Error displaying this Template")
                     Exit Sub
                 Else
@@ -399,8 +401,11 @@ Public Class TemplateShowFlash
             updateCommand.Parameters.AddWithValue("@Value", If(xValue, String.Empty))
             updateCommand.Connection = connection
             connection.Open()
-            updateCommand.ExecuteNonQuery()
-            updateCommand.Connection.Close()
+            Try
+                updateCommand.ExecuteNonQuery()
+            Finally
+                updateCommand.Connection.Close()
+            End Try
 
         Catch ex As Exception
             ' Logging failures go only to the console and never reach the caller.
