@@ -120,7 +120,7 @@ Public Class Time2
         ' GetUpperBound is the screen count minus one, so 0 means a single monitor and the stored
         ' screen is ignored.
         Dim ScreenCount As Integer = Screens.GetUpperBound(0)
-        If ScreenCount = 0 Then
+        If ScreenCount = 0 OrElse xDisplayScreen > ScreenCount Then
             xDisplayScreen = 0
         End If
 
@@ -141,6 +141,7 @@ Public Class Time2
             ShowTime()
         Else
             Me.Visible = False
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
         End If
     End Sub
 
