@@ -21,8 +21,8 @@ Partial Public Class DemoDisplay
 
     ''' <summary>
     ''' Copies the first row stored for xWeatherZipCode1 into the 49 form fields (seven days of day
-    ''' name, condition, high and low in F and C, and icon). If no row matches, every field keeps
-    ''' whatever it held before, so the screen goes on showing the last forecast that loaded.
+    ''' name, condition, high and low in F and C, and icon). If no row matches, every field is
+    ''' set to empty text, so the screen does not go on showing an older forecast.
     ''' </summary>
     Private Sub Get7DaysForecasts_A()
         Dim strSQL As String
@@ -307,6 +307,14 @@ Partial Public Class DemoDisplay
                 Else
                     xForecastLoC7_A = objDataSet.Tables("daForecasts").Rows(0)("ForecastLoC7")
                 End If
+            Else
+                xForecastDay1_A = "" : xForecastWx1_A = "" : xForecastHiF1_A = "" : xForecastLoF1_A = "" : xForecastHiC1_A = "" : xForecastLoC1_A = "" : xForecastIcon1_A = ""
+                xForecastDay2_A = "" : xForecastWx2_A = "" : xForecastHiF2_A = "" : xForecastLoF2_A = "" : xForecastHiC2_A = "" : xForecastLoC2_A = "" : xForecastIcon2_A = ""
+                xForecastDay3_A = "" : xForecastWx3_A = "" : xForecastHiF3_A = "" : xForecastLoF3_A = "" : xForecastHiC3_A = "" : xForecastLoC3_A = "" : xForecastIcon3_A = ""
+                xForecastDay4_A = "" : xForecastWx4_A = "" : xForecastHiF4_A = "" : xForecastLoF4_A = "" : xForecastHiC4_A = "" : xForecastLoC4_A = "" : xForecastIcon4_A = ""
+                xForecastDay5_A = "" : xForecastWx5_A = "" : xForecastHiF5_A = "" : xForecastLoF5_A = "" : xForecastHiC5_A = "" : xForecastLoC5_A = "" : xForecastIcon5_A = ""
+                xForecastDay6_A = "" : xForecastWx6_A = "" : xForecastHiF6_A = "" : xForecastLoF6_A = "" : xForecastHiC6_A = "" : xForecastLoC6_A = "" : xForecastIcon6_A = ""
+                xForecastDay7_A = "" : xForecastWx7_A = "" : xForecastHiF7_A = "" : xForecastLoF7_A = "" : xForecastHiC7_A = "" : xForecastLoC7_A = "" : xForecastIcon7_A = ""
             End If
 
             ' Closing a connection that is already closed does nothing, so this call and the one

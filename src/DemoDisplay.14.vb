@@ -38,8 +38,8 @@ Partial Public Class DemoDisplay
             da.Fill(ds, "daForecasts")
             ' Counts rows for the zip code; zero means nothing is updated.
             Dim c = ds.Tables("daForecasts").Rows.Count
-            ' With no matching row, every forecast field keeps whatever it held before. Nothing is
-            ' cleared, so the screen keeps showing the last forecast it read.
+            ' With no matching row, every forecast field is set to empty text, so the screen does
+            ' not keep showing the last forecast it read.
             If c <> 0 Then
 
                 ' Only the first row is read. There is no ORDER BY, so if the zip code has
@@ -309,6 +309,14 @@ Partial Public Class DemoDisplay
                     xForecastLoC7_C = ds.Tables("daForecasts").Rows(0)("ForecastLoC7")
                 End If
 
+            Else
+                xForecastDay1_C = "" : xForecastWx1_C = "" : xForecastHiF1_C = "" : xForecastLoF1_C = "" : xForecastHiC1_C = "" : xForecastLoC1_C = "" : xForecastIcon1_C = ""
+                xForecastDay2_C = "" : xForecastWx2_C = "" : xForecastHiF2_C = "" : xForecastLoF2_C = "" : xForecastHiC2_C = "" : xForecastLoC2_C = "" : xForecastIcon2_C = ""
+                xForecastDay3_C = "" : xForecastWx3_C = "" : xForecastHiF3_C = "" : xForecastLoF3_C = "" : xForecastHiC3_C = "" : xForecastLoC3_C = "" : xForecastIcon3_C = ""
+                xForecastDay4_C = "" : xForecastWx4_C = "" : xForecastHiF4_C = "" : xForecastLoF4_C = "" : xForecastHiC4_C = "" : xForecastLoC4_C = "" : xForecastIcon4_C = ""
+                xForecastDay5_C = "" : xForecastWx5_C = "" : xForecastHiF5_C = "" : xForecastLoF5_C = "" : xForecastHiC5_C = "" : xForecastLoC5_C = "" : xForecastIcon5_C = ""
+                xForecastDay6_C = "" : xForecastWx6_C = "" : xForecastHiF6_C = "" : xForecastLoF6_C = "" : xForecastHiC6_C = "" : xForecastLoC6_C = "" : xForecastIcon6_C = ""
+                xForecastDay7_C = "" : xForecastWx7_C = "" : xForecastHiF7_C = "" : xForecastLoF7_C = "" : xForecastHiC7_C = "" : xForecastLoC7_C = "" : xForecastIcon7_C = ""
             End If
             objDatabaseConnection.Close()
 

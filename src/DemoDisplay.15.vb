@@ -3,8 +3,8 @@ Partial Public Class DemoDisplay
 
     ''' <summary>
     ''' Loads the seven-day forecast for xWeatherZipCode4 into the xForecast…_D fields. Only the
-    ''' first matching row is read. If no row matches, every field keeps the value it held before
-    ''' the call. Errors are caught here and logged, never thrown to the caller.
+    ''' first matching row is read. If no row matches, every field is set to empty text. Errors
+    ''' are caught here and logged, never thrown to the caller.
     ''' </summary>
     Private Sub Get7DaysForecasts_D()
         Dim sConnStr As String = My.Settings.ixsaVexConnectionString
@@ -39,9 +39,8 @@ Partial Public Class DemoDisplay
 
             'Read first row into fields
             Dim xCount As Integer = dataSet.Tables("daForecasts").Rows.Count
-            ' With no matching row, nothing below runs, so the forecast from an earlier call stays
-            ' in the fields. Without an ORDER BY, which row counts as first among duplicate Zip
-            ' rows is not fixed.
+            ' With no matching row, every field is set to empty text (the Else below). Without an
+            ' ORDER BY, which row counts as first among duplicate Zip rows is not fixed.
             If xCount <> 0 Then
                 ' Each column is copied as text. A database NULL becomes an empty string, so the
                 ' fields never hold DBNull. Numeric columns become their string form, for example
@@ -314,6 +313,14 @@ Partial Public Class DemoDisplay
                     xForecastLoC7_D = CType(dataSet.Tables("daForecasts").Rows(0)("ForecastLoC7"), String)
                 End If
 
+            Else
+                xForecastDay1_D = "" : xForecastWx1_D = "" : xForecastHiF1_D = "" : xForecastLoF1_D = "" : xForecastHiC1_D = "" : xForecastLoC1_D = "" : xForecastIcon1_D = ""
+                xForecastDay2_D = "" : xForecastWx2_D = "" : xForecastHiF2_D = "" : xForecastLoF2_D = "" : xForecastHiC2_D = "" : xForecastLoC2_D = "" : xForecastIcon2_D = ""
+                xForecastDay3_D = "" : xForecastWx3_D = "" : xForecastHiF3_D = "" : xForecastLoF3_D = "" : xForecastHiC3_D = "" : xForecastLoC3_D = "" : xForecastIcon3_D = ""
+                xForecastDay4_D = "" : xForecastWx4_D = "" : xForecastHiF4_D = "" : xForecastLoF4_D = "" : xForecastHiC4_D = "" : xForecastLoC4_D = "" : xForecastIcon4_D = ""
+                xForecastDay5_D = "" : xForecastWx5_D = "" : xForecastHiF5_D = "" : xForecastLoF5_D = "" : xForecastHiC5_D = "" : xForecastLoC5_D = "" : xForecastIcon5_D = ""
+                xForecastDay6_D = "" : xForecastWx6_D = "" : xForecastHiF6_D = "" : xForecastLoF6_D = "" : xForecastHiC6_D = "" : xForecastLoC6_D = "" : xForecastIcon6_D = ""
+                xForecastDay7_D = "" : xForecastWx7_D = "" : xForecastHiF7_D = "" : xForecastLoF7_D = "" : xForecastHiC7_D = "" : xForecastLoC7_D = "" : xForecastIcon7_D = ""
             End If
 
             ' Fill has already closed the connection. Calling Close on a closed connection has no

@@ -7,8 +7,7 @@ Partial Public Class DemoDisplay
     ''' <summary>
     ''' Loads the stored forecast for xWeatherZipCode2 into the *_B fields. It never throws: any
     ''' failure is logged and the fields keep whatever they held before. When no row matches,
-    ''' nothing is assigned at all, so the caller cannot tell "no data" from "unchanged" by looking
-    ''' at the fields.
+    ''' every field is set to empty text.
     ''' </summary>
     Private Sub Get7DaysForecasts_B()
         Dim SQLConn As SqlConnection
@@ -34,10 +33,16 @@ Partial Public Class DemoDisplay
             ' Rows.Count is the only gate before Rows(0) is read; indexing a row without this
             ' check would throw on an empty result.
             Dim iCount As Integer = SQLDS.Tables("daForecasts").Rows.Count
-            ' With zero rows the fields are not cleared; values from an earlier call, or Nothing
-            ' if none succeeded yet, stay on screen. With several matching rows only the first one
-            ' is read.
+            ' With zero rows every field is set to empty text. With several matching rows only the
+            ' first one is read.
             If iCount = 0 Then
+                xForecastDay1_B = "" : xForecastWx1_B = "" : xForecastHiF1_B = "" : xForecastLoF1_B = "" : xForecastHiC1_B = "" : xForecastLoC1_B = "" : xForecastIcon1_B = ""
+                xForecastDay2_B = "" : xForecastWx2_B = "" : xForecastHiF2_B = "" : xForecastLoF2_B = "" : xForecastHiC2_B = "" : xForecastLoC2_B = "" : xForecastIcon2_B = ""
+                xForecastDay3_B = "" : xForecastWx3_B = "" : xForecastHiF3_B = "" : xForecastLoF3_B = "" : xForecastHiC3_B = "" : xForecastLoC3_B = "" : xForecastIcon3_B = ""
+                xForecastDay4_B = "" : xForecastWx4_B = "" : xForecastHiF4_B = "" : xForecastLoF4_B = "" : xForecastHiC4_B = "" : xForecastLoC4_B = "" : xForecastIcon4_B = ""
+                xForecastDay5_B = "" : xForecastWx5_B = "" : xForecastHiF5_B = "" : xForecastLoF5_B = "" : xForecastHiC5_B = "" : xForecastLoC5_B = "" : xForecastIcon5_B = ""
+                xForecastDay6_B = "" : xForecastWx6_B = "" : xForecastHiF6_B = "" : xForecastLoF6_B = "" : xForecastHiC6_B = "" : xForecastLoC6_B = "" : xForecastIcon6_B = ""
+                xForecastDay7_B = "" : xForecastWx7_B = "" : xForecastHiF7_B = "" : xForecastLoF7_B = "" : xForecastHiC7_B = "" : xForecastLoC7_B = "" : xForecastIcon7_B = ""
             Else
 
                 ' Every column name in these Item lookups must also appear in the SELECT list. A

@@ -14,7 +14,7 @@ Partial Public Class Display
 
     ''' <summary>
     ''' Loads one zip code's seven-day forecast into the _B fields. If no row matches, every field
-    ''' keeps its previous value. If an error occurs partway, fields copied before the failure hold
+    ''' is set to empty text. If an error occurs partway, fields copied before the failure hold
     ''' new values and the rest keep old ones, so a partial update is possible.
     ''' </summary>
     Private Sub Get7DaysForecasts_B()
@@ -348,6 +348,14 @@ Partial Public Class Display
                     xForecastLoC7_B = ds7.Tables("daForecasts").Rows(0).Item("ForecastLoC7")
                 End If
 
+            Else
+                xForecastDay1_B = "" : xForecastWx1_B = "" : xForecastHiF1_B = "" : xForecastLoF1_B = "" : xForecastHiC1_B = "" : xForecastLoC1_B = "" : xForecastIcon1_B = ""
+                xForecastDay2_B = "" : xForecastWx2_B = "" : xForecastHiF2_B = "" : xForecastLoF2_B = "" : xForecastHiC2_B = "" : xForecastLoC2_B = "" : xForecastIcon2_B = ""
+                xForecastDay3_B = "" : xForecastWx3_B = "" : xForecastHiF3_B = "" : xForecastLoF3_B = "" : xForecastHiC3_B = "" : xForecastLoC3_B = "" : xForecastIcon3_B = ""
+                xForecastDay4_B = "" : xForecastWx4_B = "" : xForecastHiF4_B = "" : xForecastLoF4_B = "" : xForecastHiC4_B = "" : xForecastLoC4_B = "" : xForecastIcon4_B = ""
+                xForecastDay5_B = "" : xForecastWx5_B = "" : xForecastHiF5_B = "" : xForecastLoF5_B = "" : xForecastHiC5_B = "" : xForecastLoC5_B = "" : xForecastIcon5_B = ""
+                xForecastDay6_B = "" : xForecastWx6_B = "" : xForecastHiF6_B = "" : xForecastLoF6_B = "" : xForecastHiC6_B = "" : xForecastLoC6_B = "" : xForecastIcon6_B = ""
+                xForecastDay7_B = "" : xForecastWx7_B = "" : xForecastHiF7_B = "" : xForecastLoF7_B = "" : xForecastHiC7_B = "" : xForecastLoC7_B = "" : xForecastIcon7_B = ""
             End If
             ' Closing a connection that Fill already closed does nothing, so this is safe whether
             ' or not Fill left it open.

@@ -59,10 +59,15 @@ Partial Public Class Display
             ' Row count of the filled table. Zero means no WeatherData row has this Zip.
             i = xDataSet.Tables("daForecasts").Rows.Count
 
-            ' No matching row leaves all forecast fields untouched. They keep the previous call's
-            ' values, or Nothing if no row was ever read, rather than becoming "".
+            ' No matching row sets every forecast field to "", so no older forecast stays.
             If i = 0 Then
-
+                xForecastDay1_C = "" : xForecastWx1_C = "" : xForecastHiF1_C = "" : xForecastLoF1_C = "" : xForecastHiC1_C = "" : xForecastLoC1_C = "" : xForecastIcon1_C = ""
+                xForecastDay2_C = "" : xForecastWx2_C = "" : xForecastHiF2_C = "" : xForecastLoF2_C = "" : xForecastHiC2_C = "" : xForecastLoC2_C = "" : xForecastIcon2_C = ""
+                xForecastDay3_C = "" : xForecastWx3_C = "" : xForecastHiF3_C = "" : xForecastLoF3_C = "" : xForecastHiC3_C = "" : xForecastLoC3_C = "" : xForecastIcon3_C = ""
+                xForecastDay4_C = "" : xForecastWx4_C = "" : xForecastHiF4_C = "" : xForecastLoF4_C = "" : xForecastHiC4_C = "" : xForecastLoC4_C = "" : xForecastIcon4_C = ""
+                xForecastDay5_C = "" : xForecastWx5_C = "" : xForecastHiF5_C = "" : xForecastLoF5_C = "" : xForecastHiC5_C = "" : xForecastLoC5_C = "" : xForecastIcon5_C = ""
+                xForecastDay6_C = "" : xForecastWx6_C = "" : xForecastHiF6_C = "" : xForecastLoF6_C = "" : xForecastHiC6_C = "" : xForecastLoC6_C = "" : xForecastIcon6_C = ""
+                xForecastDay7_C = "" : xForecastWx7_C = "" : xForecastHiF7_C = "" : xForecastLoF7_C = "" : xForecastHiC7_C = "" : xForecastLoC7_C = "" : xForecastIcon7_C = ""
             Else
 
                 '99999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999

@@ -54,8 +54,8 @@ Partial Public Class Display
             ' This holds the number of rows that matched the postal code.
             nFieldCount = dsWeather.Tables("daForecasts").Rows.Count
 
-            ' When no row matches, every forecast field keeps whatever value it held before this
-            ' call. Nothing is cleared, so stale values can stay on screen.
+            ' When no row matches, every forecast field is set to empty text, so no older forecast
+            ' stays on screen.
             If nFieldCount <> 0 Then
 
                 ' Assigning DBNull to a String throws InvalidCastException, so each column is
@@ -375,6 +375,14 @@ Partial Public Class Display
                     xForecastLoC7_D = dsWeather.Tables("daForecasts").Rows(0).Item("ForecastLoC7")
                 End If
 
+            Else
+                xForecastDay1_D = "" : xForecastWx1_D = "" : xForecastHiF1_D = "" : xForecastLoF1_D = "" : xForecastHiC1_D = "" : xForecastLoC1_D = "" : xForecastIcon1_D = ""
+                xForecastDay2_D = "" : xForecastWx2_D = "" : xForecastHiF2_D = "" : xForecastLoF2_D = "" : xForecastHiC2_D = "" : xForecastLoC2_D = "" : xForecastIcon2_D = ""
+                xForecastDay3_D = "" : xForecastWx3_D = "" : xForecastHiF3_D = "" : xForecastLoF3_D = "" : xForecastHiC3_D = "" : xForecastLoC3_D = "" : xForecastIcon3_D = ""
+                xForecastDay4_D = "" : xForecastWx4_D = "" : xForecastHiF4_D = "" : xForecastLoF4_D = "" : xForecastHiC4_D = "" : xForecastLoC4_D = "" : xForecastIcon4_D = ""
+                xForecastDay5_D = "" : xForecastWx5_D = "" : xForecastHiF5_D = "" : xForecastLoF5_D = "" : xForecastHiC5_D = "" : xForecastLoC5_D = "" : xForecastIcon5_D = ""
+                xForecastDay6_D = "" : xForecastWx6_D = "" : xForecastHiF6_D = "" : xForecastLoF6_D = "" : xForecastHiC6_D = "" : xForecastLoC6_D = "" : xForecastIcon6_D = ""
+                xForecastDay7_D = "" : xForecastWx7_D = "" : xForecastHiF7_D = "" : xForecastLoF7_D = "" : xForecastHiC7_D = "" : xForecastLoC7_D = "" : xForecastIcon7_D = ""
             End If
 
             ' Close on a connection that is already closed does nothing, so this call and the one

@@ -43,8 +43,8 @@ Partial Public Class Display1A
             myCommand.Fill(objDataSet, "daForecasts")
             Dim intTableCount = objDataSet.Tables("daForecasts").Rows.Count
 
-            ' With no matching row nothing below runs, so every field keeps whatever an earlier
-            ' call stored rather than being blanked.
+            ' With no matching row every field is set to empty text, so nothing an earlier call
+            ' stored remains.
             If intTableCount <> 0 Then
 
                 ' Each column is checked for DBNull first because assigning DBNull to a String
@@ -275,6 +275,14 @@ Partial Public Class Display1A
                     xTempC7_A = objDataSet.Tables("daForecasts").Rows(0).Item("TempC7")
                 End If
 
+            Else
+                xDay1_A = "" : xWx1_A = "" : xTempF1_A = "" : xTempC1_A = "" : xTime1_A = "" : xIcon1_A = ""
+                xDay2_A = "" : xWx2_A = "" : xTempF2_A = "" : xTempC2_A = "" : xTime2_A = "" : xIcon2_A = ""
+                xDay3_A = "" : xWx3_A = "" : xTempF3_A = "" : xTempC3_A = "" : xTime3_A = "" : xIcon3_A = ""
+                xDay4_A = "" : xWx4_A = "" : xTempF4_A = "" : xTempC4_A = "" : xTime4_A = "" : xIcon4_A = ""
+                xDay5_A = "" : xWx5_A = "" : xTempF5_A = "" : xTempC5_A = "" : xTime5_A = "" : xIcon5_A = ""
+                xDay6_A = "" : xWx6_A = "" : xTempF6_A = "" : xTempC6_A = "" : xTime6_A = "" : xIcon6_A = ""
+                xDay7_A = "" : xWx7_A = "" : xTempF7_A = "" : xTempC7_A = "" : xTime7_A = "" : xIcon7_A = ""
             End If
 
             myConnection.Close()
