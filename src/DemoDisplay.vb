@@ -1330,6 +1330,6 @@ Partial Public Class DemoDisplay
     ''' Declare's default Ansi marshalling, passes the URL as an ANSI string, so characters outside
     ''' the system code page do not reach the cache lookup intact.
     ''' </summary>
-    Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Long
+    Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Integer
 
 End Class
