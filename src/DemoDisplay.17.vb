@@ -127,18 +127,7 @@ Partial Public Class DemoDisplay
                     xAudio3 = dataSet4.Tables("daCampaignView").Rows(0).Item("Audio3")
                 End If
 
-                ' Only audio names longer than three characters replace xAudio1. For example,
-                ' "a.mp3" (five characters) is used, but "abc" or an empty value leaves xAudio1 as
-                ' it was. That may be a value set by panel D, because both panels share xAudio1.
-                If Len(xAudio3) > 3 Then
-                    ' xAudio1 gets the bare file name, because the folder is added to xAudio3 only
-                    ' on the next step. The movie receives xAudio1, not xAudio3.
-                    xAudio1 = xAudio3
-                End If
-
-                ' The path is built even when Audio3 is empty, giving just the folder ending in
-                ' "\Manager\Audio\".
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
             End If
 
@@ -262,7 +251,7 @@ Partial Public Class DemoDisplay
                     AxShockwaveFlash3.SetVariable("StarSign", xStarSign_C)
                     AxShockwaveFlash3.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash3.SetVariable("Horoscope", xAllHoroscope)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
 
                     AxShockwaveFlash3.Play()
 
@@ -302,7 +291,7 @@ Partial Public Class DemoDisplay
                     AxShockwaveFlash3.SetVariable("Line10", xCapricorn_C)
                     AxShockwaveFlash3.SetVariable("Line11", xAquarius_C)
                     AxShockwaveFlash3.SetVariable("Line12", xPisces_C)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
 
                     AxShockwaveFlash3.Play()
 
@@ -324,7 +313,7 @@ Partial Public Class DemoDisplay
 #Region "Horoscope 4"
     ''' <summary>
     ''' This mirrors ShowHoroscope3 for panel D, using the D fields, Language4, HoroscopeType4 and
-    ''' Audio4. The panels share xPageTitle, xAudio1 and the campaign fields, so whichever panel
+    ''' Audio4. The panels share xPageTitle and the campaign fields, so whichever panel
     ''' runs last sets them.
     ''' </summary>
     Private Sub ShowHoroscope4()
@@ -422,13 +411,7 @@ Partial Public Class DemoDisplay
                     xAudio4 = dataSet4.Tables("daCampaignView").Rows(0).Item("Audio4")
                 End If
 
-                ' Only names longer than three characters replace the shared xAudio1, so a short
-                ' or empty Audio4 keeps panel C's choice.
-                If Len(xAudio4) > 3 Then
-                    xAudio1 = xAudio4
-                End If
-
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
             End If
 
@@ -539,7 +522,7 @@ Partial Public Class DemoDisplay
                     AxShockwaveFlash4.SetVariable("StarSign", xStarSign_D)
                     AxShockwaveFlash4.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash4.SetVariable("Horoscope", xAllHoroscope)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
 
                     AxShockwaveFlash4.Play()
 
@@ -575,7 +558,7 @@ Partial Public Class DemoDisplay
                     AxShockwaveFlash4.SetVariable("Line10", xCapricorn_D)
                     AxShockwaveFlash4.SetVariable("Line11", xAquarius_D)
                     AxShockwaveFlash4.SetVariable("Line12", xPisces_D)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
 
                     AxShockwaveFlash4.Play()
 

@@ -124,15 +124,7 @@ Partial Public Class Display
                     xAudio3 = MyDataSet.Tables("daCampaignView").Rows(0).Item("Audio3")
                 End If
 
-                ' Only names longer than 3 characters replace xAudio1, so an empty Audio3 leaves
-                ' the last panel's audio in place. For example, "a.mp3" (5 characters) is taken,
-                ' and "" is not.
-                If Len(xAudio3) > 3 Then
-                    xAudio1 = xAudio3
-                End If
-                ' This runs after the copy above, so xAudio1 keeps the bare file name while
-                ' xAudio3 becomes the full path.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
             End If
 
@@ -260,7 +252,7 @@ Partial Public Class Display
                     AxShockwaveFlash3.SetVariable("StarSign", xStarSign_C)
                     AxShockwaveFlash3.SetVariable("TodayDate", xToday)
                     AxShockwaveFlash3.SetVariable("Horoscope", xHoroscope1)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
 
 
                     ' Play comes last, once every variable the template reads has been set.
@@ -300,7 +292,7 @@ Partial Public Class Display
                     AxShockwaveFlash3.SetVariable("Line11", xAquarius_C)
                     AxShockwaveFlash3.SetVariable("Line12", xPisces_C)
 
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
 
                     AxShockwaveFlash3.Play()
                 End If
@@ -326,7 +318,7 @@ Partial Public Class Display
 
     ''' <summary>
     ''' Shows panel D. It mirrors ShowHoroscope3 but uses the D fields, PanelD_BGColor, Language4,
-    ''' HoroscopeType4 and Audio4. Both methods write xAudio1 and xPageTitle.
+    ''' HoroscopeType4 and Audio4. Both methods write xPageTitle.
     ''' </summary>
     Private Sub ShowHoroscope4()
 
@@ -432,12 +424,7 @@ Partial Public Class Display
                     xAudio4 = MyDataSet.Tables("daCampaignView").Rows(0).Item("Audio4")
                 End If
 
-                ' An Audio4 name of 3 characters or fewer leaves xAudio1 as panel C or an earlier
-                ' showing set it.
-                If Len(xAudio4) > 3 Then
-                    xAudio1 = xAudio4
-                End If
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
             End If
 
             xConnection.Close()
@@ -555,7 +542,7 @@ Partial Public Class Display
                     AxShockwaveFlash4.SetVariable("StarSign", xStarSign_D)
                     AxShockwaveFlash4.SetVariable("TodayDate", xToday)
                     AxShockwaveFlash4.SetVariable("Horoscope", xHoroscope1)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
                     AxShockwaveFlash4.Play()
 
                 Else
@@ -587,7 +574,7 @@ Partial Public Class Display
                     AxShockwaveFlash4.SetVariable("Line10", xCapricorn_D)
                     AxShockwaveFlash4.SetVariable("Line11", xAquarius_D)
                     AxShockwaveFlash4.SetVariable("Line12", xPisces_D)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
                     AxShockwaveFlash4.Play()
 
                 End If

@@ -154,17 +154,7 @@ Partial Public Class Display1A
                     xAudio3 = SQLDataSet3.Tables("daCampaignView").Rows(0)("Audio3")
                 End If
 
-                ' Only an audio name longer than three characters replaces xAudio1. An empty or
-                ' very short value leaves xAudio1 as an earlier call left it, which may be panel
-                ' D's. xAudio1 gets the bare file name, because the folder prefix is added to
-                ' xAudio3 only after this copy. For example, "tune.mp3" (8 characters) is copied
-                ' as "tune.mp3".
-                If Len(xAudio3) > 3 Then
-                    xAudio1 = xAudio3
-                End If
-                ' This runs even when Audio3 is empty, leaving just the folder path. In this
-                ' method only xAudio1 is handed to the movie, never xAudio3.
-                xAudio3 = xMapPath + "\Manager\Audio\" + xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath + "\Manager\Audio\" + xAudio3
 
             End If
 
@@ -294,7 +284,7 @@ Partial Public Class Display1A
                     Me.AxShockwaveFlash3.SetVariable("StarSign", xStarSign_C)
                     Me.AxShockwaveFlash3.SetVariable("TodayDate", MyTodayDate)
                     Me.AxShockwaveFlash3.SetVariable("Horoscope", MyHoroscope)
-                    Me.AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    Me.AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
 
                     Me.AxShockwaveFlash3.Play()
                     'If the horoscopetype is 'THIS WEEK's PREDICTION', then we should load all 12 star signs with the same data
@@ -332,7 +322,7 @@ Partial Public Class Display1A
                     Me.AxShockwaveFlash3.SetVariable("Line10", xCapricorn_C)
                     Me.AxShockwaveFlash3.SetVariable("Line11", xAquarius_C)
                     Me.AxShockwaveFlash3.SetVariable("Line12", xPisces_C)
-                    Me.AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    Me.AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
 
                     Me.AxShockwaveFlash3.Play()
 
@@ -356,7 +346,7 @@ Partial Public Class Display1A
 
     ''' <summary>
     ''' Panel D counterpart of ShowHoroscope3, using the _D sign fields, PanelD_BGColor, Language4,
-    ''' HoroscopeType4 and Audio4. It writes to the same shared xAudio1, xPageTitle and campaign
+    ''' HoroscopeType4 and Audio4. It writes to the same shared xPageTitle and campaign
     ''' fields.
     ''' </summary>
     Private Sub ShowHoroscope4()
@@ -486,12 +476,7 @@ Partial Public Class Display1A
                     xAudio4 = SQLDataSet4.Tables("daCampaignView").Rows(0)("Audio4")
                 End If
 
-                ' As on panel C, only names longer than three characters replace the shared
-                ' xAudio1, and the bare file name is what gets copied.
-                If Len(xAudio4) > 3 Then
-                    xAudio1 = xAudio4
-                End If
-                xAudio4 = xMapPath + "\Manager\Audio\" + xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath + "\Manager\Audio\" + xAudio4
 
             End If
 
@@ -612,7 +597,7 @@ Partial Public Class Display1A
                     Me.AxShockwaveFlash4.SetVariable("StarSign", xStarSign_D)
                     Me.AxShockwaveFlash4.SetVariable("TodayDate", MyTodayDate)
                     Me.AxShockwaveFlash4.SetVariable("Horoscope", MyHoroscope)
-                    Me.AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    Me.AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
 
                     Me.AxShockwaveFlash4.Play()
                     'If the horoscopetype is 'THIS WEEK's PREDICTION', then we should load all 12 star signs with the same data
@@ -648,7 +633,7 @@ Partial Public Class Display1A
                     Me.AxShockwaveFlash4.SetVariable("Line11", xAquarius_D)
                     Me.AxShockwaveFlash4.SetVariable("Line12", xPisces_D)
 
-                    Me.AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    Me.AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
 
                     Me.AxShockwaveFlash4.Play()
                 End If

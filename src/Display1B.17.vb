@@ -107,15 +107,7 @@ Partial Public Class Display1B
                 Else
                     xAudio3 = dsH.Tables("daCampaignView").Rows(0).Item("Audio3")
                 End If
-                ' Only a name longer than three characters replaces xAudio1. For example, "a.mp3"
-                ' (5) does, while "" or "mp3" does not, and then xAudio1 keeps what an earlier
-                ' call or panel D set. xAudio1 holds the bare file name, not a path.
-                If Len(xAudio3) > 3 Then
-                    xAudio1 = xAudio3
-                End If
-                ' xAudio3 becomes a full path, or just the Audio folder when the column was empty.
-                ' The Flash movie is given xAudio1, not this.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
             End If
 
             sqlConnH.Close()
@@ -233,7 +225,7 @@ Partial Public Class Display1B
                     ' movie reads it as ForDate.
                     AxShockwaveFlash3.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash3.SetVariable("Horoscope", xHoroscope)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
                     AxShockwaveFlash3.Play()
 
                 Else
@@ -266,7 +258,7 @@ Partial Public Class Display1B
                     AxShockwaveFlash3.SetVariable("Line10", xCapricorn_C)
                     AxShockwaveFlash3.SetVariable("Line11", xAquarius_C)
                     AxShockwaveFlash3.SetVariable("Line12", xPisces_C)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
                     AxShockwaveFlash3.Play()
 
                 End If
@@ -291,7 +283,7 @@ Partial Public Class Display1B
 
     ''' <summary>
     ''' This is the panel D counterpart of ShowHoroscope3, using the _D sign fields, PanelD_BGColor,
-    ''' Language4, HoroscopeType4 and Audio4. It shares xAudio1, xPageTitle and xCampaignName with
+    ''' Language4, HoroscopeType4 and Audio4. It shares xPageTitle and xCampaignName with
     ''' panel C, so whichever panel runs last leaves its values in them.
     ''' </summary>
     Private Sub ShowHoroscope4()
@@ -383,12 +375,7 @@ Partial Public Class Display1B
                 Else
                     xAudio4 = dsH.Tables("daCampaignView").Rows(0).Item("Audio4")
                 End If
-                ' If panel C ran first, this replaces its xAudio1 only when Audio4 is longer than
-                ' three characters.
-                If Len(xAudio4) > 3 Then
-                    xAudio1 = xAudio4
-                End If
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
             End If
 
             sqlConnH.Close()
@@ -499,7 +486,7 @@ Partial Public Class Display1B
                     AxShockwaveFlash4.SetVariable("StarSign", xStarSign_D)
                     AxShockwaveFlash4.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash4.SetVariable("Horoscope", xHoroscope)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
                     AxShockwaveFlash4.Play()
 
                 Else
@@ -529,7 +516,7 @@ Partial Public Class Display1B
                     AxShockwaveFlash4.SetVariable("Line10", xCapricorn_D)
                     AxShockwaveFlash4.SetVariable("Line11", xAquarius_D)
                     AxShockwaveFlash4.SetVariable("Line12", xPisces_D)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
                     AxShockwaveFlash4.Play()
 
                 End If

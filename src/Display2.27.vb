@@ -93,17 +93,7 @@ Partial Public Class Display2
                 Else
                     xAudio3 = CStr(xDataSet.Tables("daCampaignView").Rows(0).Item("Audio3"))
                 End If
-                ' xAudio1 is shared with ShowHoroscope4 and only changes when Audio3 has more than
-                ' three characters. A shorter or empty value leaves whatever the other panel or an
-                ' earlier call set.
-                If Len(xAudio3) > 3 Then
-                    ' xAudio1 gets the bare file name here, before the folder is prefixed below.
-                    ' The Flash panels are given this bare name.
-                    xAudio1 = xAudio3
-                End If
-                ' The folder is prefixed even when the name is empty, which leaves just the folder
-                ' path.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
             End If
             ' Fill opens and closes the connection itself when it starts closed. Closing in both
             ' paths leaves it closed either way.
@@ -213,7 +203,7 @@ Partial Public Class Display2
                     AxShockwaveFlash3.SetVariable("StarSign", xStarSign_C)
                     AxShockwaveFlash3.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash3.SetVariable("Horoscope", xHoroscope)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
                     AxShockwaveFlash3.Play()
                 Else
                     ' This branch ignores the AdFileName3 setting and loads a fixed twelve-sign
@@ -257,7 +247,7 @@ Partial Public Class Display2
                     'Line 12
                     AxShockwaveFlash3.SetVariable("Line12", xPisces_C)
 
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
 
                     AxShockwaveFlash3.Play()
                 End If
@@ -360,12 +350,7 @@ Partial Public Class Display2
                 Else
                     xAudio4 = CStr(xDataSet.Tables("daCampaignView").Rows(0).Item("Audio4"))
                 End If
-                ' Shares xAudio1 with ShowHoroscope3, so the panel shown last decides the audio
-                ' name both pass to Flash.
-                If Len(xAudio4) > 3 Then
-                    xAudio1 = xAudio4
-                End If
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
             End If
             xConnCampView.Close()
         Catch myerror As System.Exception
@@ -460,7 +445,7 @@ Partial Public Class Display2
                     AxShockwaveFlash4.SetVariable("StarSign", xStarSign_D)
                     AxShockwaveFlash4.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash4.SetVariable("Horoscope", xHoroscope)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
                     AxShockwaveFlash4.Play()
                 Else
                     ' Replaces xAdFileName4 for the rest of this form's life, as in
@@ -500,7 +485,7 @@ Partial Public Class Display2
                     'Line 12
                     AxShockwaveFlash4.SetVariable("Line12", xPisces_D)
 
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
 
                     AxShockwaveFlash4.Play()
                 End If

@@ -125,16 +125,9 @@ Partial Public Class Display2A
                     xAudio3 = ds.Tables("daCampaignView").Rows(0).Item("Audio3")
                 End If
 
-                ' Audio1 is only replaced when Audio3 is longer than three characters, so a short
-                ' or empty value leaves xAudio1 as the last call, for either panel, set it. The
-                ' raw file name, not the path built below, is what reaches the movie.
-                If Len(xAudio3) > 3 Then
-                    xAudio1 = xAudio3
-                End If
-
-                ' Audio3 is turned into a full path under Manager\Audio even when it was empty,
-                ' which gives just the folder path.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                ' Audio3 is turned into a full path under Manager\Audio when it names a file; an
+                ' empty value stays empty.
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
             End If
 
@@ -204,7 +197,7 @@ Partial Public Class Display2A
                     AxShockwaveFlash3.SetVariable("StarSign", xStarSign_C)
                     AxShockwaveFlash3.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash3.SetVariable("Horoscope", xHoroscope_Rnd)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
 
 
                     AxShockwaveFlash3.Play()
@@ -241,7 +234,7 @@ Partial Public Class Display2A
                     AxShockwaveFlash3.SetVariable("Line10", xCapricorn_C)
                     AxShockwaveFlash3.SetVariable("Line11", xAquarius_C)
                     AxShockwaveFlash3.SetVariable("Line12", xPisces_C)
-                    AxShockwaveFlash3.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash3.SetVariable("Audio1", xAudio3)
 
 
                     AxShockwaveFlash3.Play()
@@ -362,13 +355,7 @@ Partial Public Class Display2A
                     xAudio4 = ds.Tables("daCampaignView").Rows(0).Item("Audio4")
                 End If
 
-                ' Shares xAudio1 with panel C. Whichever panel last read an audio name longer than
-                ' three characters decides what both movies get.
-                If Len(xAudio4) > 3 Then
-                    xAudio1 = xAudio4
-                End If
-
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
             End If
 
@@ -424,7 +411,7 @@ Partial Public Class Display2A
                     AxShockwaveFlash4.SetVariable("StarSign", xStarSign_D)
                     AxShockwaveFlash4.SetVariable("TodayDate", xTodayDate)
                     AxShockwaveFlash4.SetVariable("Horoscope", xHoroscope_Rnd)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
 
                     AxShockwaveFlash4.Play()
 
@@ -456,7 +443,7 @@ Partial Public Class Display2A
                     AxShockwaveFlash4.SetVariable("Line10", xCapricorn_D)
                     AxShockwaveFlash4.SetVariable("Line11", xAquarius_D)
                     AxShockwaveFlash4.SetVariable("Line12", xPisces_D)
-                    AxShockwaveFlash4.SetVariable("Audio1", xAudio1)
+                    AxShockwaveFlash4.SetVariable("Audio1", xAudio4)
 
 
                     AxShockwaveFlash4.Play()
