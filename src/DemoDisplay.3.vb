@@ -129,9 +129,6 @@ Partial Public Class DemoDisplay
 				If IsDBNull(xDS.Tables("daCampaignView").Rows(0).Item("Image9")) = True Then xImage9 = "" Else xImage9 = xDS.Tables("daCampaignView").Rows(0).Item("Image9")
 				If IsDBNull(xDS.Tables("daCampaignView").Rows(0).Item("Image10")) = True Then xImage10 = "" Else xImage10 = xDS.Tables("daCampaignView").Rows(0).Item("Image10")
 				If IsDBNull(xDS.Tables("daCampaignView").Rows(0).Item("Audio1")) = True Then xAudio1 = "" Else xAudio1 = xDS.Tables("daCampaignView").Rows(0).Item("Audio1")
-				If Len(xAudio1) > 3 Then
-					xAudio1 = xAudio1
-				End If
 
 				'Update Managing Images
 				xLogo = xMapPath & "\Manager\Images\" & xLogo
@@ -152,7 +149,7 @@ Partial Public Class DemoDisplay
 				xImage9 = xMapPath & "\Manager\Images\" & xImage9
 				xImage10 = xMapPath & "\Manager\Images\" & xImage10
 				' Audio files live under Manager\Audio, not Manager\Images.
-				xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+				If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
 				Try
 					Dim file As String

@@ -266,7 +266,7 @@ Partial Public Class DemoDisplay
                 xImage3_9 = xMapPath & "\Manager\Images\" & xImage3_9
                 xImage3_10 = xMapPath & "\Manager\Images\" & xImage3_10
                 ' Audio comes from its own Audio folder, not from Images.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
                 ' This inner handler catches only Flash loading errors and logs them as
                 ' Demo_Template3_1. Database and mapping errors reach the outer handler as

@@ -468,9 +468,9 @@ Partial Public Class DemoDisplay
                 xImage4_8 = (xMapPath & "\Manager\Images\" & xImage4_8)
                 xImage4_9 = (xMapPath & "\Manager\Images\" & xImage4_9)
                 xImage4_10 = (xMapPath & "\Manager\Images\" & xImage4_10)
-                ' Audio lives in its own folder, unlike the images; the same empty-column rule
-                ' gives a folder path here.
-                xAudio4 = (xMapPath & "\Manager\Audio\" & xAudio4)
+                ' Audio lives in its own folder, unlike the images; an empty column stays empty
+                ' here.
+                If Len(xAudio4) > 3 Then xAudio4 = (xMapPath & "\Manager\Audio\" & xAudio4)
 
                 Try
                     ' An empty AdFileName4 gives the bare Flash folder path, so the failure shows

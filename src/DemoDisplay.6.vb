@@ -103,12 +103,7 @@ Partial Public Class DemoDisplay
                 Else
                     xAudio2 = myDataSet.Tables("daCampaignView").Rows(0).Item("Audio2")
                 End If
-                If Len(xAudio2) > 3 Then
-                    xAudio2 = xAudio2
-                End If
-                ' The prefix is added even when Audio2 is empty, so the Flash movie then gets the
-                ' audio folder path ending in a backslash.
-                xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
             End If
             myConnection.Close()
         Catch ex As Exception
@@ -287,11 +282,7 @@ Partial Public Class DemoDisplay
                 Else
                     xAudio3 = myDataSet.Tables("daCampaignView").Rows(0).Item("Audio3")
                 End If
-                If Len(xAudio3) > 3 Then
-                    xAudio3 = xAudio3
-                End If
-                ' The prefix is added even to an empty name, giving the folder path itself.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
             End If
             myConnection.Close()
         Catch ex As Exception

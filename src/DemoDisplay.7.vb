@@ -50,12 +50,7 @@ Partial Public Class DemoDisplay
                 If IsDBNull(xDS.Tables("daCampaignView").Rows(0).Item("NewsWithImage4")) Then xNewsWithImage4 = False Else xNewsWithImage4 = CType(xDS.Tables("daCampaignView").Rows(0).Item("NewsWithImage4"), Boolean)
                 'News Audio
                 If IsDBNull(xDS.Tables("daCampaignView").Rows(0).Item("Audio4")) Then xAudio4 = "" Else xAudio4 = CType(xDS.Tables("daCampaignView").Rows(0).Item("Audio4"), String)
-                If Len(xAudio4) > 3 Then
-                    xAudio4 = xAudio4 'Don't change this...
-                End If
-                ' The folder prefix is always added, so an empty Audio4 still yields the audio
-                ' folder path ending in a backslash.
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
             End If
             xConn.Close()
         Catch objException As System.Exception

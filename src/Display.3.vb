@@ -404,7 +404,7 @@ Partial Public Class Display
                 xImage3_9 = xMapPath & "\Manager\Images\" & xImage3_9
                 xImage3_10 = xMapPath & "\Manager\Images\" & xImage3_10
                 ' Audio files come from a separate folder from the images.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
                 Try
                     ' Failures from here on are caught separately, after all fields have already
                     ' been updated from the row.

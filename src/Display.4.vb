@@ -426,9 +426,8 @@ Partial Public Class Display
                 xImage4_8 = xMapPath & "\Manager\Images\" & xImage4_8
                 xImage4_9 = xMapPath & "\Manager\Images\" & xImage4_9
                 xImage4_10 = xMapPath & "\Manager\Images\" & xImage4_10
-                ' Audio uses the Audio folder, not the Images folder. The same empty-name rule
-                ' applies, giving a path that ends in "\Manager\Audio\".
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                ' Audio uses the Audio folder, not the Images folder. An empty name stays empty.
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
                 ' This inner Try keeps load and playback errors apart from query errors. They are
                 ' logged as DSP_Template4_1, while failures above are logged as DSP_Template4_2.

@@ -109,12 +109,7 @@ Partial Public Class Display
                 Else
                     xAudio3 = CStr(dsCampaignView.Tables("daCampaignView").Rows(0)("Audio3"))
                 End If
-                If Len(xAudio3) > 3 Then
-                    xAudio3 = xAudio3
-                End If
-                ' The folder prefix is added even when Audio3 is empty. The movie then receives
-                ' the bare audio folder path.
-                xAudio3 = xMapPath + "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath + "\Manager\Audio\" & xAudio3
             End If
             ' Fill opens and closes a closed connection itself. Close on both paths just ensures
             ' it is released.
@@ -292,11 +287,7 @@ Partial Public Class Display
                 Else
                     xAudio4 = CStr(dsCampaignView.Tables("daCampaignView").Rows(0)("Audio4"))
                 End If
-                If Len(xAudio4) > 3 Then
-                    xAudio4 = xAudio4
-                End If
-                ' As on panel C, an empty Audio4 still becomes the bare audio folder path.
-                xAudio4 = xMapPath + "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath + "\Manager\Audio\" & xAudio4
             End If
             objConnection.Close()
         Catch exError As Exception

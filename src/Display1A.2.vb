@@ -390,10 +390,6 @@ Partial Public Class Display1A
                     xAudio1 = ds1.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
 
-                If Len(xAudio1) > 3 Then : xAudio1 = xAudio1
-                End If
-
-
                 ' The folder prefix is added even when the column was NULL or blank. For example,
                 ' with xMapPath "C:\Site" and no logo, xLogo becomes "C:\Site\Manager\Images\".
                 ' The movie then receives a folder path, never an empty string.
@@ -411,8 +407,8 @@ Partial Public Class Display1A
                 xImage10 = xMapPath & "\Manager\Images\" & xImage10
 
                 ' Audio files resolve under the Audio folder rather than Images. An empty Audio1
-                ' also yields a bare folder path here.
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                ' stays empty here.
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
                 ' Flash failures are caught here so that the showing is still logged. The distinct
                 ' function name below separates them from query failures in the status log.
                 Try

@@ -412,9 +412,9 @@ Partial Public Class Display1A
                 xImage3_9 = xMapPath & "\Manager\Images\" & xImage3_9
                 xImage3_10 = xMapPath & "\Manager\Images\" & xImage3_10
 
-                ' Audio comes from Manager\Audio, not Manager\Images. As with the images, a NULL
-                ' Audio3 leaves the bare folder path.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                ' Audio comes from Manager\Audio, not Manager\Images. Unlike the images, a NULL
+                ' Audio3 stays empty.
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
                 Try
                     Dim xFlashPath3 As String

@@ -147,9 +147,9 @@ Partial Public Class Display1A
                 xImage4_8 = xMapPath & "\Manager\Images\" & xImage4_8
                 xImage4_9 = xMapPath & "\Manager\Images\" & xImage4_9
                 xImage4_10 = xMapPath & "\Manager\Images\" & xImage4_10
-                ' Audio files resolve under the Audio folder, not Images. An empty Audio4 likewise
-                ' yields the bare folder path.
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                ' Audio files resolve under the Audio folder, not Images. An empty Audio4 stays
+                ' empty.
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
                 Try
                     ' xAdFileName4 is joined under the Flash folder. An empty value points Movie

@@ -107,12 +107,7 @@ Partial Public Class Display1A
                 Else
                     xAudio1 = salesDataSet.Tables("daCampaignView").Rows(0)("Audio1")
                 End If
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
-                ' The folder prefix is always added, so an empty Audio1 yields the folder path
-                ' itself, "…\Manager\Audio\".
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
             End If
 
@@ -289,11 +284,7 @@ Partial Public Class Display1A
                 Else
                     xAudio2 = salesDataSet.Tables("daCampaignView").Rows(0)("Audio2")
                 End If
-                If Len(xAudio2) > 3 Then
-                    xAudio2 = xAudio2
-                End If
-                ' As with panel A, the audio folder is always prefixed, even to an empty value.
-                xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath & "\Manager\Audio\" & xAudio2
             End If
 
             'Close connection

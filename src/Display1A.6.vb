@@ -121,12 +121,7 @@ Partial Public Class Display1A
                 Else
                     xAudio3 = daCampaignViewData.Tables("daCampaignView").Rows(0)("Audio3")
                 End If
-                If Len(xAudio3) > 3 Then
-                    xAudio3 = xAudio3
-                End If
-                ' The audio folder prefix is added even when Audio3 is empty. The result is then a
-                ' path that ends at the folder itself.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
             End If
             daCampaignViewConnection.Close()
@@ -328,11 +323,7 @@ Partial Public Class Display1A
                 Else
                     xAudio4 = daCampaignViewData.Tables("daCampaignView").Rows(0)("Audio4")
                 End If
-                If Len(xAudio4) > 3 Then
-                    xAudio4 = xAudio4
-                End If
-                ' The audio folder prefix is added even when Audio4 is empty.
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
             End If
             daCampaignViewConnection.Close()

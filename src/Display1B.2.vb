@@ -399,9 +399,6 @@ Partial Public Class Display1B
                 Else
                     xAudio1 = MyDataSet.Tables("daCampaignView").Rows(0)("Audio1")
                 End If
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
 
                 ' The folder is prefixed even when the column was NULL or empty. For those the
                 ' movie receives the bare folder path rather than "". For example, with xMapPath
@@ -420,9 +417,8 @@ Partial Public Class Display1B
                 xImage9 = xMapPath & "\Manager\Images\" & xImage9
                 xImage10 = xMapPath & "\Manager\Images\" & xImage10
 
-                ' Audio follows the same rule, under the Audio folder. An empty Audio1 still
-                ' becomes a folder path.
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                ' Audio comes from the Audio folder. An empty Audio1 stays empty.
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
                 Try
                     Dim xFilePath As String

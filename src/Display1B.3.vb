@@ -480,7 +480,7 @@ Partial Public Class Display1B
                 xImage3_10 = xMapPath & "\Manager\Images\" & xImage3_10
 
                 ' Audio files come from the Audio folder, not Images.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
                 ' This inner Try keeps movie and variable errors apart from database errors, and
                 ' logs them under their own function name.

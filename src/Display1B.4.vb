@@ -429,7 +429,7 @@ Partial Public Class Display1B
 
                 ' Audio is taken from the Audio folder, not the Images folder, and is also
                 ' overwritten in place.
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
                 ' Failures from here on are logged as DSP1B_Template4_1 and do not reach the outer
                 ' handler.

@@ -131,14 +131,10 @@ Partial Public Class Display1B
                     xAudio3 = dsCampaignView.Tables("daCampaignView").Rows(0).Item("Audio3")
                 End If
 
-                If Len(xAudio3) > 3 Then
-                    xAudio3 = xAudio3
-                End If
-
-                ' The prefix is always added, even when Audio3 is empty. Example: xMapPath
-                ' "C:\Site" with Audio3 "a.mp3" gives "C:\Site\Manager\Audio\a.mp3". An empty
-                ' value gives "C:\Site\Manager\Audio\".
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                ' The prefix is added only to a name longer than three characters. Example:
+                ' xMapPath "C:\Site" with Audio3 "a.mp3" gives "C:\Site\Manager\Audio\a.mp3". An
+                ' empty value stays empty.
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
             End If
 
@@ -363,11 +359,8 @@ Partial Public Class Display1B
                 End If
 
                 ' The file-name rules match ShowNews3 and are keyed on xImage_D and xImageType_D.
-                If Len(xAudio4) > 3 Then
-                    xAudio4 = xAudio4
-                End If
 
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
             End If
 

@@ -109,12 +109,7 @@ Partial Public Class Display2
                 Else
                     xAudio3 = myDataSet.Tables("daCampaignView").Rows(0).Item("Audio3")
                 End If
-                If Len(xAudio3) > 3 Then
-                    xAudio3 = xAudio3
-                End If
-                ' The folder prefix is added even when Audio3 is empty, so the template then
-                ' receives a path ending in "\Manager\Audio\".
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
             End If
             ' Fill opens and closes the connection itself when it starts closed, so this Close
@@ -301,10 +296,7 @@ Partial Public Class Display2
                 Else
                     xAudio4 = myDataSet.Tables("daCampaignView").Rows(0).Item("Audio4")
                 End If
-                If Len(xAudio4) > 3 Then
-                    xAudio4 = xAudio4
-                End If
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
             End If
             myConn.Close()
 

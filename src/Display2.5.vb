@@ -474,11 +474,6 @@ Partial Public Class Display2
                     xAudio1 = dsCampaignView.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
 
-                ' Only an audio value longer than three characters passes this check.
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
-
                 ' The folder prefix is added even when the column was empty. For example, xMapPath
                 ' "C:\Ads" and an empty Logo give "C:\Ads\Manager\Images\", and that value reaches
                 ' the movie as it stands. Each call rereads the raw names from the row first, so
@@ -499,7 +494,7 @@ Partial Public Class Display2
                 xImage10 = xMapPath & "\Manager\Images\" & xImage10
 
                 ' Audio files live in their own folder, separate from the images above.
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
                 ' This inner handler keeps a playback failure from skipping the display log below.
                 ' Errors here are tagged "DSP_Template_1" and errors from the outer block

@@ -468,7 +468,7 @@ Partial Public Class Display2
                 xImage2_9 = (xMapPath & "\Manager\Images\" & xImage2_9)
                 xImage2_10 = (xMapPath & "\Manager\Images\" & xImage2_10)
 
-                xAudio2 = (xMapPath & "\Manager\Audio\" & xAudio2)
+                If Len(xAudio2) > 3 Then xAudio2 = (xMapPath & "\Manager\Audio\" & xAudio2)
 
                 ' This inner handler catches player errors on their own. The data loaded above
                 ' stays in the x fields even if the template fails to load or play.
@@ -549,7 +549,7 @@ Partial Public Class Display2
                     AxShockwaveFlash2.SetVariable("Image9", xImage2_9)
                     AxShockwaveFlash2.SetVariable("Image10", xImage2_10)
                     ' The audio path is built the same way as the image paths but under
-                    ' Manager\Audio. A NULL Audio2 sends the bare folder path.
+                    ' Manager\Audio. A NULL Audio2 sends an empty value.
                     AxShockwaveFlash2.SetVariable("Audio1", xAudio2)
                     ' Play is the last call, so the template starts only after every variable has
                     ' been set.

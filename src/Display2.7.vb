@@ -420,8 +420,8 @@ Partial Public Class Display2
                 xImage3_10 = xMapPath & "\Manager\Images\" & xImage3_10
 
                 ' Audio is read from the Audio folder, not the Images folder. A null Audio3
-                ' likewise leaves just the folder path.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                ' stays empty.
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
                 ' This inner handler separates Flash loading failures, logged as
                 ' "DSP_Template3_1", from display and database failures, which the outer handler

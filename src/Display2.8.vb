@@ -410,7 +410,7 @@ Partial Public Class Display2
                 xImage4_10 = xMapPath & "\Manager\Images\" & xImage4_10
                 ' Audio comes from the Audio folder, not Images, and xAudio4 is also overwritten
                 ' with its full path.
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
                 ' This inner handler separates failures in the Flash control from database
                 ' failures, so the log shows which stage broke.

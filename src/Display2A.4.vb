@@ -380,9 +380,6 @@ Partial Public Class Display2A
                 Else
                     xAudio1 = ds.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
                 ' Relative file names from the row become full paths under the player folder. For
                 ' example, xMapPath "C:\Player" and Logo "logo.png" give
                 ' "C:\Player\Manager\Images\logo.png". An empty or null column gives just the
@@ -401,7 +398,7 @@ Partial Public Class Display2A
                 xImage9 = xMapPath & "\Manager\Images\" & xImage9
                 xImage10 = xMapPath & "\Manager\Images\" & xImage10
                 ' Audio comes from its own folder, not from Images.
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
                 Try
                     ' AdFileName is a file name relative to the Flash folder. An empty value
                     ' leaves only the folder path as the movie.

@@ -482,8 +482,8 @@ Partial Public Class Display2A
 
 
                 ' Audio files live in their own folder, separate from the images. An empty Audio3
-                ' gives the folder path itself, exactly as with the images.
-                xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
+                ' stays empty, unlike the images.
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath & "\Manager\Audio\" & xAudio3
 
                 ' This inner handler keeps player failures apart from database failures. Both are
                 ' logged, but under different function tags, so the log shows which stage failed.

@@ -482,7 +482,7 @@ Partial Public Class Display2A
 
                 ' Audio files come from the Audio folder, not Images. xAudio4 is also overwritten
                 ' in place with the full path.
-                xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath & "\Manager\Audio\" & xAudio4
 
                 ' Errors in loading or feeding the movie are logged as DSP2A_Template4_1, apart
                 ' from data errors, which are logged as DSP2A_Template4_2. Fields already filled

@@ -108,13 +108,7 @@ Partial Public Class Display2A
                 End If
 
 
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
-
-                ' The audio folder prefix is added even when Audio1 is empty, giving the bare
-                ' folder path.
-                xAudio1 = xMapPath + "\Manager\Audio\" & xAudio1
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath + "\Manager\Audio\" & xAudio1
 
             End If
             con.Close()
@@ -311,12 +305,7 @@ Partial Public Class Display2A
                 End If
 
 
-                If Len(xAudio2) > 3 Then
-                    xAudio2 = xAudio2
-                End If
-
-                ' As for panel A, an empty Audio2 still yields the audio folder path.
-                xAudio2 = xMapPath + "\Manager\Audio\" & xAudio2
+                If Len(xAudio2) > 3 Then xAudio2 = xMapPath + "\Manager\Audio\" & xAudio2
             End If
             con.Close()
 

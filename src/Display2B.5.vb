@@ -386,9 +386,6 @@ Partial Public Class Display2B
                 Else
                     xAudio1 = myDataset.Tables("daCampaignView").Rows(0).Item("Audio1")
                 End If
-                If Len(xAudio1) > 3 Then
-                    xAudio1 = xAudio1
-                End If
 
                 ' Every path gets the folder prefix, even when its column was null or empty. With
                 ' xMapPath "C:\Player" and an empty Image3, the movie receives
@@ -407,9 +404,9 @@ Partial Public Class Display2B
                 xImage9 = xMapPath & "\Manager\Images\" & xImage9
                 xImage10 = xMapPath & "\Manager\Images\" & xImage10
 
-                ' The audio path follows the same rule as the images: an empty Audio1 becomes the
-                ' bare "\Manager\Audio\" folder path under xMapPath.
-                xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
+                ' The audio path goes under "\Manager\Audio\" in xMapPath; unlike the images, an
+                ' empty Audio1 stays empty.
+                If Len(xAudio1) > 3 Then xAudio1 = xMapPath & "\Manager\Audio\" & xAudio1
 
                 Try
                     Dim xMovieFile As String

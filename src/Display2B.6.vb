@@ -482,7 +482,7 @@ Partial Public Class Display2B
                 xImage3_8 = xMapPath + "\Manager\Images\" + xImage3_8
                 xImage3_9 = xMapPath + "\Manager\Images\" + xImage3_9
                 xImage3_10 = xMapPath + "\Manager\Images\" + xImage3_10
-                xAudio3 = xMapPath + "\Manager\Audio\" + xAudio3
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath + "\Manager\Audio\" + xAudio3
 
                 ' Failures while loading the movie or setting its variables are logged as
                 ' DSP2B_Template3_1. The fields read above keep their new values even when this

@@ -480,7 +480,7 @@ Partial Public Class Display2B
 
                 ' The audio file is looked up in its own folder, next to Images and Flash under
                 ' Manager.
-                xAudio4 = xMapPath + "\Manager\Audio\" + xAudio4
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath + "\Manager\Audio\" + xAudio4
 
 
                 ' This inner handler keeps movie and variable errors apart from query errors under

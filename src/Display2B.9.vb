@@ -112,13 +112,10 @@ Partial Public Class Display2B
                     xAudio3 = dataSet3.Tables("daCampaignView").Rows(0).Item("Audio3")
                 End If
 
-                If Len(xAudio3) > 3 Then
-                    xAudio3 = xAudio3
-                End If
-                ' The audio folder is always prefixed, even to an empty name. For example,
-                ' "C:\Sign" and "a.mp3" give "C:\Sign\Manager\Audio\a.mp3", while an empty name
-                ' gives just the folder path ending in a backslash.
-                xAudio3 = xMapPath + "\Manager\Audio\" & xAudio3
+                ' The audio folder is prefixed only to a name longer than three characters. For
+                ' example, "C:\Sign" and "a.mp3" give "C:\Sign\Manager\Audio\a.mp3", while an empty
+                ' name stays empty.
+                If Len(xAudio3) > 3 Then xAudio3 = xMapPath + "\Manager\Audio\" & xAudio3
 
             End If
             connection3.Close()
@@ -313,11 +310,8 @@ Partial Public Class Display2B
                     xAudio4 = dataSet4.Tables("daCampaignView").Rows(0).Item("Audio4")
                 End If
 
-                If Len(xAudio4) > 3 Then
-                    xAudio4 = xAudio4
-                End If
-                ' As with panel C, the folder is prefixed even when the name is empty.
-                xAudio4 = xMapPath + "\Manager\Audio\" & xAudio4
+                ' As with panel C, an empty name stays empty.
+                If Len(xAudio4) > 3 Then xAudio4 = xMapPath + "\Manager\Audio\" & xAudio4
 
 
             End If

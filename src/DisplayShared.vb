@@ -459,6 +459,12 @@ Friend Module DisplayShared
         flash.Movie = movie
     End Sub
 
+    ''' <summary>The panel's audio file under Manager\Audio, or "" when the item has none.</summary>
+    Private Function AudioFile(ByVal row As DataRow, ByVal n As Integer, ByVal mapPath As String) As String
+        Dim name As String = CStr(Field(row, "Audio" & n))
+        Return If(Len(name) > 3, mapPath & "\Manager\Audio\" & name, "")
+    End Function
+
     ''' <summary>Display2's ShowFlash2 for any panel: the template's variables from the panel's columns
     ''' (BusinessName2, Add2_1, Desc2_1 … for panel B).</summary>
     Private Sub ShowTemplate(ByVal flash As AxShockwaveFlash, ByVal row As DataRow, ByVal n As Integer, ByVal bg As String, ByVal mapPath As String)
@@ -482,7 +488,7 @@ Friend Module DisplayShared
             flash.SetVariable("Product" & i, CStr(Field(row, "Product" & k & i)))
             flash.SetVariable("Image" & i, images & CStr(Field(row, "Image" & k & i)))
         Next
-        flash.SetVariable("Audio1", mapPath & "\Manager\Audio\" & CStr(Field(row, "Audio" & n)))
+        flash.SetVariable("Audio1", AudioFile(row, n, mapPath))
         flash.Play()
     End Sub
 
@@ -517,7 +523,7 @@ Friend Module DisplayShared
         flash.SetVariable("PageTitle", CStr(Field(story, "Title")))
         flash.SetVariable("NewsBody", CStr(Field(story, "Description")))
         flash.SetVariable("Image1", image)
-        flash.SetVariable("Audio1", mapPath & "\Manager\Audio\" & CStr(Field(row, "Audio" & n)))
+        flash.SetVariable("Audio1", AudioFile(row, n, mapPath))
         flash.Play()
     End Sub
 
@@ -560,7 +566,7 @@ Friend Module DisplayShared
                 End If
             Next
         End If
-        flash.SetVariable("Audio1", mapPath & "\Manager\Audio\" & CStr(Field(row, "Audio" & n)))
+        flash.SetVariable("Audio1", AudioFile(row, n, mapPath))
         flash.Play()
     End Sub
 #End Region
