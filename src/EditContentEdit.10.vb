@@ -361,7 +361,7 @@ Partial Public Class EditContentEdit
         Dim Ratio As Double
         Dim Ratiow As Double
         Dim Ratioh As Double
-        Dim bmpSrc As System.Drawing.Bitmap
+        Dim bmpSrc As System.Drawing.Bitmap = Nothing
         Dim bmpDest As System.Drawing.Bitmap
         Dim Graph As Graphics
         Try
@@ -378,12 +378,12 @@ Partial Public Class EditContentEdit
                     Else
                         Ratio = Ratioh
                     End If
-                    bmpDest = New Bitmap(CInt(bmpSrc.Width / Ratio), CInt(bmpSrc.Height / Ratio))
+                    bmpDest = New Bitmap(Math.Max(1, CInt(bmpSrc.Width / Ratio)), Math.Max(1, CInt(bmpSrc.Height / Ratio)))
                     ' Carries the source's DPI over to the copy.
                     bmpDest.SetResolution(bmpSrc.HorizontalResolution, bmpSrc.VerticalResolution)
                     Graph = Graphics.FromImage(bmpDest)
                     Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
-                    Graph.DrawImage(bmpSrc, New Rectangle(0, 0, CInt(bmpSrc.Width / Ratio), CInt(bmpSrc.Height / Ratio)), 0, 0, bmpSrc.Width, bmpSrc.Height, GraphicsUnit.Pixel)
+                    Graph.DrawImage(bmpSrc, New Rectangle(0, 0, bmpDest.Width, bmpDest.Height), 0, 0, bmpSrc.Width, bmpSrc.Height, GraphicsUnit.Pixel)
                     Graph.Dispose()
                 Else
                     ' Smaller images are still redrawn into a new bitmap so that bmpSrc can be
@@ -401,6 +401,7 @@ Partial Public Class EditContentEdit
                 picBox.Image = Nothing
             End If
         Catch ex As Exception
+            If bmpSrc IsNot Nothing Then bmpSrc.Dispose()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -412,7 +413,7 @@ Partial Public Class EditContentEdit
         Dim Ratio As Double
         Dim Ratiow As Double
         Dim Ratioh As Double
-        Dim bmpSrc As System.Drawing.Bitmap
+        Dim bmpSrc As System.Drawing.Bitmap = Nothing
         Dim bmpDest As System.Drawing.Bitmap
         Dim Graph As Graphics
         Try
@@ -428,11 +429,11 @@ Partial Public Class EditContentEdit
                     Else
                         Ratio = Ratioh
                     End If
-                    bmpDest = New Bitmap(CInt(bmpSrc.Width / Ratio), CInt(bmpSrc.Height / Ratio))
+                    bmpDest = New Bitmap(Math.Max(1, CInt(bmpSrc.Width / Ratio)), Math.Max(1, CInt(bmpSrc.Height / Ratio)))
                     bmpDest.SetResolution(bmpSrc.HorizontalResolution, bmpSrc.VerticalResolution)
                     Graph = Graphics.FromImage(bmpDest)
                     Graph.InterpolationMode = InterpolationMode.HighQualityBicubic
-                    Graph.DrawImage(bmpSrc, New Rectangle(0, 0, CInt(bmpSrc.Width / Ratio), CInt(bmpSrc.Height / Ratio)), 0, 0, bmpSrc.Width, bmpSrc.Height, GraphicsUnit.Pixel)
+                    Graph.DrawImage(bmpSrc, New Rectangle(0, 0, bmpDest.Width, bmpDest.Height), 0, 0, bmpSrc.Width, bmpSrc.Height, GraphicsUnit.Pixel)
                     Graph.Dispose()
                 Else
                     bmpDest = New Bitmap(bmpSrc.Width, bmpSrc.Height)
@@ -448,6 +449,7 @@ Partial Public Class EditContentEdit
                 picBox.Image = Nothing
             End If
         Catch ex As Exception
+            If bmpSrc IsNot Nothing Then bmpSrc.Dispose()
             Console.WriteLine(ex.Message)
         End Try
     End Sub
