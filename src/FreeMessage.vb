@@ -36,18 +36,23 @@ Public Class FreeMessage
         Dim sConString As String = My.Settings.ixsaVexConnectionString
 
         Dim oConnection As SqlConnection = New SqlConnection(sConString)
-        ' Expects a Location row with LocationID '1'. If there is no row, Rows(0) throws, and
-        ' nothing here catches it.
+        ' Expects a Location row with LocationID '1'. If there is no row, Rows(0) throws; the
+        ' Catch below then keeps the home page.
         Dim sCommand As String = "SELECT HomePage FROM Location WHERE LocationID = '1'"
         Dim myDataAdapterHomePage As New SqlDataAdapter(sCommand, oConnection)
         Dim DS As New DataSet()
-        myDataAdapterHomePage.Fill(DS, "daHomePage")
-        ' A null HomePage value falls back to the home page.
-        If IsDBNull(DS.Tables("daHomePage").Rows(0)("HomePage")) Then
+        Try
+            myDataAdapterHomePage.Fill(DS, "daHomePage")
+            ' A null HomePage value falls back to the home page.
+            If IsDBNull(DS.Tables("daHomePage").Rows(0)("HomePage")) Then
+                xDisplayName = "HomePage.vb"
+            Else
+                xDisplayName = CType(DS.Tables("daHomePage").Rows(0)("HomePage"), String)
+            End If
+        Catch ex As Exception
+            Console.WriteLine(ex.Message)
             xDisplayName = "HomePage.vb"
-        Else
-            xDisplayName = CType(DS.Tables("daHomePage").Rows(0)("HomePage"), String)
-        End If
+        End Try
 
         ' Each known form name opens that form inside Main and sets its toolbar button text to
         ' black. A name that matches none of these opens nothing.
