@@ -578,8 +578,11 @@ Public Class TemplateAddNew
             sqlCmdAddLog.Parameters.AddWithValue("@Value", If(xValue, ""))
             sqlCmdAddLog.Connection = sqlConnAddLog
             sqlConnAddLog.Open()
-            sqlCmdAddLog.ExecuteNonQuery()
-            sqlCmdAddLog.Connection.Close()
+            Try
+                sqlCmdAddLog.ExecuteNonQuery()
+            Finally
+                sqlCmdAddLog.Connection.Close()
+            End Try
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try
