@@ -145,7 +145,7 @@ Public Class Time1
         ' stored screen index is forced to 0.
         Dim scnum As Integer = myScreens.GetUpperBound(0)
 
-        If scnum = 0 Then
+        If scnum = 0 OrElse xDisplayScreen > scnum Then
             xDisplayScreen = 0
         End If
 
@@ -155,9 +155,6 @@ Public Class Time1
         xScreenWidth = Screens.Bounds.Width
         xScreenHeight = Screens.Bounds.Height
 
-        xScreenWidth = Screen.PrimaryScreen.Bounds.Width
-        xScreenHeight = Screen.PrimaryScreen.Bounds.Height
-
         ' The timer is enabled in the designer, so it keeps ticking even while the form is hidden.
         If xShowTime = True Then
             Me.Visible = True
@@ -166,6 +163,7 @@ Public Class Time1
             ShowTime()
         Else
             Me.Visible = False
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
         End If
 
     End Sub
