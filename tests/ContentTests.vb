@@ -115,6 +115,47 @@ Public Class ContentTests
         Assert.Equal({"URL", "URL", "https://example.com/menu"}, {row("AdType2"), row("MediaType2"), row("AdFileName2")})
     End Sub
 
+    ' Panel B's custom file has an extension the wizard copies under no list: its name is stored, not
+    ' the name of the picture copied for panel A just before.
+    <Fact>
+    Public Sub Add_custom_file_of_unlisted_type_after_a_custom_picture()
+        SeedTemplates(ImageSize:=0)
+        Dim pic = Picture("poster.png", 400, 300)
+        Dim clip = IO.Path.Combine(IO.Path.GetTempPath(), "ct_clip.mp4")
+        IO.File.WriteAllBytes(clip, {1, 2, 3})
+        OnUi(Sub()
+                 Dim ac = OpenAddContent()
+                 Dim w = ac.WizAddContent
+                 ac.tbTitle.Text = "Two clips"
+                 NextPage(w)
+                 ac.rbLayout2AH.Checked = True
+                 NextPage(w)
+                 NextPage(w)
+                 ac.rbSetupSectionA.Checked = True
+                 NextPage(w)
+                 ac.rbCustom.Checked = True
+                 NextPage(w)
+                 Files.Enqueue(pic)
+                 ac.btnUploadCustomContent.PerformClick()
+                 NextPage(w)
+                 ac.rbNextPanelB.Checked = True
+                 NextPage(w)
+                 ac.rbCustom.Checked = True
+                 NextPage(w)
+                 Files.Enqueue(clip)
+                 ac.btnUploadCustomContent.PerformClick()
+                 NextPage(w)
+                 ac.rbDONE.Checked = True
+                 NextPage(w)
+                 PressWizard(w, "&Finish")
+                 Assert.Equal({"Content was successfully created"}, Messages)
+                 CloseForms()
+             End Sub)
+        Dim row = Rows(LocalDb, "SELECT * FROM Campaign WHERE AdName = 'Two clips'").Rows(0)
+        Assert.True(IO.File.Exists(ManagerFile("CustomAds", row("AdFileName"))))
+        Assert.Equal({"Custom", "MP4", "ct_clip.mp4"}, {row("AdType2"), row("MediaType2"), row("AdFileName2")})
+    End Sub
+
     ' Finish is on every page: pressed before a layout is chosen, it creates nothing and says so.
     <Fact>
     Public Sub Finish_before_a_layout_is_chosen_creates_nothing()

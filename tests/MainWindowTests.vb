@@ -122,7 +122,7 @@ Public Class MainWindowTests
              End Sub)
     End Sub
 
-    ' Licensed: Close asks, No keeps the window; Exit with Yes ends it. Unlicensed (free demo): Exit ends it without a question.
+    ' Licensed: Close asks, No keeps the window and its open screen; Exit with Yes ends it. Unlicensed (free demo): Exit ends it without a question.
     <Fact>
     Public Sub Close_asks_when_licensed_and_Exit_ends_the_program()
         SetLocation("Licensed = 1, AccountType = 'R3'")
@@ -130,6 +130,7 @@ Public Class MainWindowTests
                  Dim main = StartMain()
                  Assert.Single(Answering(DialogResult.No, Sub() main.Close()))
                  Assert.False(main.IsDisposed)
+                 Assert.True(IsOpen(Of HomePage)())
                  Assert.Single(Answering(DialogResult.Yes, Sub() main.ExitToolStripMenuItem.PerformClick()))
                  Assert.True(main.IsDisposed)
              End Sub)

@@ -93,6 +93,12 @@ Public Class PlayerTests
         main.Dispose()
     End Sub
 
+    ' What a movie was given as Audio1: the Flash stand-in keeps each SetVariable call.
+    Private Shared Function Audio1(flash As Control) As String
+        Dim vars = CType(flash.GetType().GetField("_variables", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(flash), List(Of String))
+        Return vars.LastOrDefault(Function(v) v.StartsWith("Audio1 = "))
+    End Function
+
     Private Shared Sub Tick(form As Form, handler As String, timer As Timer)
         CallPrivate(form, handler, timer, EventArgs.Empty)
     End Sub
@@ -190,6 +196,29 @@ Public Class PlayerTests
              End Sub)
     End Sub
 
+    ' A two-panel item with a horoscope in panel B, in each form of the fade pair: panel B plays the item's AdFileName2 with
+    ' its own Audio2 under the Audio folder.
+    <Fact>
+    Public Sub Fade_pair_panel_B_horoscope_plays_its_own_file_and_audio()
+        ClearSchedule()
+        SetLocation(1, Loc1, True, False, "R3", transition:=1)
+        ScheduleTwo(Loc1)
+        Exec(LocalDb, "UPDATE Campaign SET Layout = '2AH', AdType2 = 'Horoscope', HoroscopeType2 = 'Random', AdFileName2 = 'Stars.swf', Audio2 = 'chime.mp3'")
+        OnUi(Sub()
+                 Dim main = ShowManager()
+                 RunDisplay(main)
+                 Dim a = Open(Of Display1A)()
+                 Tick(a, "DisplayTimer2_Tick", a.DisplayTimer2)
+                 Tick(a, "DisplayTimer2_Tick", a.DisplayTimer2)
+                 Dim b = Open(Of Display1B)()
+                 For Each flash In {a.AxShockwaveFlash2, b.AxShockwaveFlash2}
+                     Assert.EndsWith("Stars.swf", flash.Movie)
+                     Assert.Equal("Audio1 = " & Application.StartupPath & "\Manager\Audio\chime.mp3", Audio1(flash))
+                 Next
+                 CloseAll(main)
+             End Sub)
+    End Sub
+
     ' Screen 2 with TransitionType 2 (dissolve): Display2A and Display2B take turns, with DisplayBanner2 and Time2.
     <Fact>
     Public Sub Screen_2_with_dissolve_plays_in_its_A_B_pair()
@@ -213,6 +242,31 @@ Public Class PlayerTests
                  Assert.Equal(1.0, b.Opacity)
                  Assert.Equal({"Bakery Template", "Poster"}, LoggedNames("2"))
                  a.Close()
+                 CloseAll(main)
+             End Sub)
+    End Sub
+
+    ' Screen 2 pair, an item with a horoscope and its own audio on panel B: each form hands panel B's movie the audio
+    ' file under Manager\Audio.
+    <Fact>
+    Public Sub Screen_2_pair_plays_panel_B_horoscope_with_its_own_audio()
+        ClearSchedule()
+        SetLocation(1, Loc1, True, False, "R3")
+        SetLocation(2, Loc2, True, False, "R3", transition:=2)
+        Schedule(9104, "Stars", "Template", "Bakery_Template.swf", 1, 5, Loc2)
+        Exec(LocalDb, "UPDATE Campaign SET Layout = '2AH', AdType2 = 'Horoscope', HoroscopeType2 = 'Random', AdFileName2 = 'Stars.swf', " &
+             "Audio2 = 'chime.mp3' WHERE CampaignID = 9104")
+        OnUi(Sub()
+                 Dim main = ShowManager()
+                 RunDisplay(main)
+                 Dim a = Open(Of Display2A)()
+                 Tick(a, "DisplayTimer2_Tick", a.DisplayTimer2)
+                 Dim b = Open(Of Display2B)()
+                 Tick(a, "DisplayTimer2_Tick", a.DisplayTimer2)
+                 For Each flash In {a.AxShockwaveFlash2, b.AxShockwaveFlash2}
+                     Assert.EndsWith("Stars.swf", flash.Movie)
+                     Assert.Equal("Audio1 = " & Application.StartupPath & "\Manager\Audio\chime.mp3", Audio1(flash))
+                 Next
                  CloseAll(main)
              End Sub)
     End Sub
@@ -288,6 +342,26 @@ Public Class PlayerTests
              End Sub)
     End Sub
 
+    ' Screen 2, a horoscope on panel B: its movie gets panel B's own audio file from the Audio folder.
+    <Fact>
+    Public Sub Screen_2_horoscope_on_panel_B_plays_its_own_audio()
+        ClearSchedule()
+        SetLocation(1, Loc1, True, False, "R3")
+        SetLocation(2, Loc2, True, False, "R3")
+        ScheduleTwo(Loc2)
+        Exec(LocalDb, "DELETE FROM AdSpread WHERE CampaignID = 9102")
+        Exec(LocalDb, "UPDATE Campaign SET Layout = '2AH', AdType2 = 'Horoscope', HoroscopeType2 = 'Random', AdFileName2 = 'Stars.swf', " &
+             "Audio2 = 'chime.mp3' WHERE CampaignID = 9101")
+        OnUi(Sub()
+                 Dim main = ShowManager()
+                 RunDisplay(main)
+                 Dim d2 = Open(Of Display2)()
+                 Assert.EndsWith("Stars.swf", d2.AxShockwaveFlash2.Movie)
+                 Assert.Equal("Audio1 = " & Application.StartupPath & "\Manager\Audio\chime.mp3", Audio1(d2.AxShockwaveFlash2))
+                 CloseAll(main)
+             End Sub)
+    End Sub
+
     ' View in Content Setup opens the preview with that item; its Close brings the list back.
     <Fact>
     Public Sub View_in_content_setup_previews_the_item()
@@ -350,6 +424,27 @@ Public Class PlayerTests
              End Sub)
     End Sub
 
+    ' Each scroll pass rebuilds the banner text in a new font: the font it replaces is released, the new one stays usable.
+    <Fact>
+    Public Sub Banner_scroll_pass_releases_the_replaced_font()
+        ClearSchedule()
+        SetLocation(1, Loc1, True, False, "R3", transition:=1, showBanner:=True)
+        BannerText(1)
+        ScheduleTwo(Loc1)
+        OnUi(Sub()
+                 Dim main = ShowManager()
+                 RunDisplay(main)
+                 Dim banner = Open(Of DisplayBanner1)()
+                 Dim before = banner.lblText.Font
+                 banner.lblText.Left = -100000
+                 Tick(banner, "BannerScrollTimer_Tick", banner.BannerScrollTimer)
+                 Assert.NotSame(before, banner.lblText.Font)
+                 Assert.ThrowsAny(Of Exception)(Function() before.ToHfont())
+                 banner.lblText.Font.ToHfont()
+                 CloseAll(main)
+             End Sub)
+    End Sub
+
     ' Only ready rows of this location, within their dates, on today's weekday and in this hour's slot play; once all
     ' have been shown the list starts over.
     <Fact>
@@ -383,7 +478,7 @@ Public Class PlayerTests
         SetLocation(1, Loc1, True, False, "")
         ScheduleTwo(Loc1)
         Exec(LocalDb, "DELETE FROM AdSpread WHERE CampaignID = 9102")
-        Exec(LocalDb, "UPDATE Campaign SET Layout = '2AH', AdType2 = 'Horoscope', HoroscopeType2 = 'Random', AdFileName2 = 'Stars.swf' WHERE CampaignID = 9101")
+        Exec(LocalDb, "UPDATE Campaign SET Layout = '2AH', AdType2 = 'Horoscope', HoroscopeType2 = 'Random', AdFileName2 = 'Stars.swf', Audio2 = 'chime.mp3' WHERE CampaignID = 9101")
         OnUi(Sub()
                  Dim main = ShowManager()
                  RunDisplay(main)
@@ -393,6 +488,7 @@ Public Class PlayerTests
                  Assert.EndsWith("Bakery_Template.swf", d.AxShockwaveFlash1.Movie)
                  Assert.True(d.AxShockwaveFlash2.Visible)
                  Assert.EndsWith("Stars.swf", d.AxShockwaveFlash2.Movie)
+                 Assert.Equal("Audio1 = " & Application.StartupPath & "\Manager\Audio\chime.mp3", Audio1(d.AxShockwaveFlash2))
                  Assert.Equal({"Bakery Template"}, LoggedNames("1"))
                  CloseAll(main)
              End Sub)
