@@ -298,11 +298,11 @@ Partial Public Class Main
             xValue = "Exception: " & ex.Message
             Console.WriteLine(xValue)
             UpdateStatusLog(xFunctionName, xValue)
+        Finally
+            If curCulture.ToString <> "en-US" Then
+                System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
+            End If
         End Try
-
-        If curCulture.ToString <> "en-US" Then
-            System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
-        End If
 
     End Sub
 

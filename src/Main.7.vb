@@ -611,12 +611,13 @@ Partial Public Class Main
             xValue = "Exception: " & ex.Message
             Console.WriteLine(xValue)
             UpdateStatusLog(xFunctionName, xValue)
+        Finally
+            ' This puts back the culture saved in curCulture once the copy and its error handling
+            ' have finished, also after an early Exit Sub.
+            If curCulture.ToString <> "en-US" Then
+                System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
+            End If
         End Try
-        ' This puts back the culture saved in curCulture once the copy and its error handling have
-        ' finished.
-        If curCulture.ToString <> "en-US" Then
-            System.Threading.Thread.CurrentThread.CurrentCulture = curCulture
-        End If
 
     End Sub
 
