@@ -4,7 +4,7 @@ Partial Public Class AddContent
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Next mirrors the Back chain (AddContent.10.vb): it keeps what the page on show set, then
+    ''' Next mirrors the Back chain (AddContent.WizAddContent_BackButtonClick.vb): it keeps what the page on show set, then
     ''' moves to the page that chain steps back from. A page with no branch steps on by one.
     ''' </summary>
     Private Sub WizAddContent_NextButtonClick(ByVal sender As Wizard, ByVal args As WizardNextButtonClickEventArgs) Handles WizAddContent.NextButtonClick
@@ -108,7 +108,7 @@ Partial Public Class AddContent
     End Function
 
     ''' <summary>
-    ''' Applies xLayout as EditContentEdit.12.vb does: the preview, the section buttons and
+    ''' Applies xLayout as EditContentEdit.SetLayoutParameters.vb does: the preview, the section buttons and
     ''' xNumberOfPanels (the code's leading digit); a one-panel layout sets up section A.
     ''' </summary>
     Private Sub SetLayoutParameters()
@@ -252,7 +252,7 @@ Partial Public Class AddContent
 
     ''' <summary>
     ''' The layout buttons sit on several tab pages, so one checked button clears all the others,
-    ''' as the handlers in AddContent.12.vb do for the rest.
+    ''' as the handlers in AddContent.Layout2AVTo4BVAndBorderCheckedChanged.vb do for the rest.
     ''' </summary>
     Private Sub rbLayout1and2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbLayout1AH.CheckedChanged, rbLayout1AV.CheckedChanged, _
             rbLayout2AH.CheckedChanged, rbLayout2BH.CheckedChanged, rbLayout2CH.CheckedChanged, rbLayout2DH.CheckedChanged, rbLayout2EH.CheckedChanged, rbLayout2FH.CheckedChanged
@@ -276,7 +276,7 @@ Partial Public Class AddContent
     End Function
 
     ''' <summary>
-    ''' Upload slots 7 to 10, as slots 1 to 6 (AddContent.11.vb): path and name per section.
+    ''' Upload slots 7 to 10, as slots 1 to 6 (AddContent.ValidateLoadAndUploadImage1HTo6HClicks.vb): path and name per section.
     ''' </summary>
     Private Sub btnUploadImage7to10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUploadImage7.Click, btnUploadImage8.Click, btnUploadImage9.Click, btnUploadImage10.Click
         Dim f As String = PickUploadFile("Bitmap Files (*)|*.bmp;*.gif;*.jpg;*.png;*.jpeg")

@@ -163,7 +163,7 @@ Friend Module DisplayShared
         End Try
     End Sub
 
-    ''' <summary>The newest HoroscopeData row into one set of sign fields (Display.18.vb's GetHoroscope_X);
+    ''' <summary>The newest HoroscopeData row into one set of sign fields (Display.HoroscopeDataAndLogoTimers.vb's GetHoroscope_X);
     ''' with no row the fields keep their values.</summary>
     Friend Sub LoadHoroscope(ByVal tag As String, ByRef addedOn As String, ByRef aries As String, ByRef taurus As String, ByRef gemini As String,
                              ByRef cancer As String, ByRef leo As String, ByRef virgo As String, ByRef libra As String, ByRef scorpio As String,

@@ -4,7 +4,7 @@ Partial Public Class EditContentEdit
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Next mirrors the Back chain (EditContentEdit.6.vb): it keeps what the page on show set, then
+    ''' Next mirrors the Back chain (EditContentEdit.WizardEditContent_BackButtonClick.vb): it keeps what the page on show set, then
     ''' moves to the page that chain steps back from. A page with no branch steps on by one.
     ''' </summary>
     Private Sub WizardEditContent_NextButtonClick(ByVal sender As Wizard, ByVal args As WizardNextButtonClickEventArgs) Handles WizardEditContent.NextButtonClick
@@ -257,7 +257,7 @@ Partial Public Class EditContentEdit
     End Function
 
     ''' <summary>
-    ''' As in AddContent.6.vb: marks a title outside 4 to 45 characters.
+    ''' As in AddContent.tbTitle_Validating.vb: marks a title outside 4 to 45 characters.
     ''' </summary>
     Private Sub tbTitle_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbTitle.Validating
         If Me.tbTitle.Text.Length = 0 Then
@@ -270,7 +270,7 @@ Partial Public Class EditContentEdit
     End Sub
 
     ''' <summary>
-    ''' As in AddContent.12.vb: the border colour, kept as HTML colour text.
+    ''' As in AddContent.Layout2AVTo4BVAndBorderCheckedChanged.vb: the border colour, kept as HTML colour text.
     ''' </summary>
     Private Sub btnBorderColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBorderColor.Click
         dlgColor.Color = pnlBorderColor.BackColor
@@ -281,7 +281,7 @@ Partial Public Class EditContentEdit
     End Sub
 
     ''' <summary>
-    ''' As in AddContent.12.vb: the thickness from the button's name, and the preview inset at 2/5 of
+    ''' As in AddContent.Layout2AVTo4BVAndBorderCheckedChanged.vb: the thickness from the button's name, and the preview inset at 2/5 of
     ''' it inside the 550 x 315 area.
     ''' </summary>
     Private Sub rbBorder_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbBorder0.CheckedChanged, rbBorder5.CheckedChanged, rbBorder10.CheckedChanged, rbBorder20.CheckedChanged, rbBorder40.CheckedChanged

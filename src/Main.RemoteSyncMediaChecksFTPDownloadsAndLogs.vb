@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The rest of the remote sync that GetUpdates and GetStartupUpdates (Main.2.vb) call: the pulled
+''' The rest of the remote sync that GetUpdates and GetStartupUpdates (Main.ShowFormsStatusLogAndGetUpdates.vb) call: the pulled
 ''' tables, the entry points, the media families, the clean-up of old batches, the news and weather
 ''' feeds and the upload of the logs. The members of a family differ only in the column, folder
 ''' and ad type they work on, so each one hands these to a shared routine below it.
@@ -10,7 +10,7 @@ Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fill targets of the central pulls (Main.4, 5, 7 and 8), one per thread like condbixsaVex.
+    ''' Fill targets of the central pulls (Get_LocationDetails_Data, Get_CampaignDetails, Get_AdSpreadDetails_Data and Get_WeatherData), one per thread like condbixsaVex.
     ''' Each pull fills a new table, so a failed pass leaves no rows behind for the next one.
     ''' </summary>
     <ThreadStatic()> Shared dtLocationDetails As DataTable

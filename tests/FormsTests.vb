@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports ixsaVex
 Imports ixsaVex.Tests.MainWindowTests
 
-' The screens of issue 9, each opened from where the program opens it.
+' The home page, templates, reports, banners, playlist and reboot screens, each opened from where the program opens it.
 Public Class FormsTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Windows.Forms
 
-' Remote sync (issue "Remote sync"): the central stand-in holds a location, two campaigns and their
+' Remote sync: the central stand-in holds a location, two campaigns and their
 ' playlist rows; the FTP server holds the media of one campaign.
 Public Class SyncTests
     Implements IDisposable
