@@ -608,7 +608,8 @@ Partial Public Class EditContentEdit
 				CopyImage(xImageHeight, xImageWidth, ImagesForUploadNN2, ImagesForUploadPath, ImagesForUploadNN)
 			End If
 
-			' Both the slot's N field and the ad file name take the post-copy name.
+			' Both the slot's N field and the ad file name take the post-copy name, or the picked
+			' name when no copy ran.
 			xUploadCustomContentn = ImagesForUploadNN
 			xAdFileName = ImagesForUploadNN
 		End If
