@@ -82,10 +82,8 @@ Partial Public Class Main
             condbixsaVex = New SqlConnection(My.Settings.HoroscopeServiceConnectionString)
             condbixsaVex.Open()
             Dim xSqlString As String
-            ' The strDMS numbers do not follow the sign order. Each one is tied to a single sign
-            ' by its read below and by its insert parameter, so both places must change together.
-            Dim strDMS0000, strDMS0001, strDMS0002, strDMS0003, strDMS0004, strDMS0005, strDMS0006 As String
-            Dim strDMS0007, strDMS0008, strDMS0009, strDMS0010, strDMS0011, strDMS0012, strDMS0013 As String
+            Dim strLanguage, strAries, strTaurus, strGemini, strCancer, strLeo, strVirgo As String
+            Dim strLibra, strScorpio, strSagittarius, strCapricorn, strAquarius, strPisces As String
 
             xSqlString = "SELECT TOP 1 * FROM HoroscopeData ORDER BY HID DESC"
             Console.WriteLine(xSqlString)
@@ -104,74 +102,74 @@ Partial Public Class Main
                 ' A missing language falls back to "EN", and missing sign texts become empty
                 ' strings.
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Language")) = True Then
-                    strDMS0004 = "EN"
+                    strLanguage = "EN"
                 Else
-                    strDMS0004 = CStr(dtHoroscopeDataDetails.Rows(0)("Language"))
+                    strLanguage = CStr(dtHoroscopeDataDetails.Rows(0)("Language"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Aries")) = True Then
-                    strDMS0001 = ""
+                    strAries = ""
                 Else
-                    strDMS0001 = CStr(dtHoroscopeDataDetails.Rows(0)("Aries"))
+                    strAries = CStr(dtHoroscopeDataDetails.Rows(0)("Aries"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Taurus")) = True Then
-                    strDMS0010 = ""
+                    strTaurus = ""
                 Else
-                    strDMS0010 = CStr(dtHoroscopeDataDetails.Rows(0)("Taurus"))
+                    strTaurus = CStr(dtHoroscopeDataDetails.Rows(0)("Taurus"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Gemini")) = True Then
-                    strDMS0003 = ""
+                    strGemini = ""
                 Else
-                    strDMS0003 = CStr(dtHoroscopeDataDetails.Rows(0)("Gemini"))
+                    strGemini = CStr(dtHoroscopeDataDetails.Rows(0)("Gemini"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Cancer")) = True Then
-                    strDMS0002 = ""
+                    strCancer = ""
                 Else
-                    strDMS0002 = CStr(dtHoroscopeDataDetails.Rows(0)("Cancer"))
+                    strCancer = CStr(dtHoroscopeDataDetails.Rows(0)("Cancer"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Leo")) = True Then
-                    strDMS0005 = ""
+                    strLeo = ""
                 Else
-                    strDMS0005 = CStr(dtHoroscopeDataDetails.Rows(0)("Leo"))
+                    strLeo = CStr(dtHoroscopeDataDetails.Rows(0)("Leo"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Virgo")) = True Then
-                    strDMS0011 = ""
+                    strVirgo = ""
                 Else
-                    strDMS0011 = CStr(dtHoroscopeDataDetails.Rows(0)("Virgo"))
+                    strVirgo = CStr(dtHoroscopeDataDetails.Rows(0)("Virgo"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Libra")) = True Then
-                    strDMS0006 = ""
+                    strLibra = ""
                 Else
-                    strDMS0006 = CStr(dtHoroscopeDataDetails.Rows(0)("Libra"))
+                    strLibra = CStr(dtHoroscopeDataDetails.Rows(0)("Libra"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Scorpio")) = True Then
-                    strDMS0009 = ""
+                    strScorpio = ""
                 Else
-                    strDMS0009 = CStr(dtHoroscopeDataDetails.Rows(0)("Scorpio"))
+                    strScorpio = CStr(dtHoroscopeDataDetails.Rows(0)("Scorpio"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Sagittarius")) = True Then
-                    strDMS0008 = ""
+                    strSagittarius = ""
                 Else
-                    strDMS0008 = CStr(dtHoroscopeDataDetails.Rows(0)("Sagittarius"))
+                    strSagittarius = CStr(dtHoroscopeDataDetails.Rows(0)("Sagittarius"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Capricorn")) = True Then
-                    strDMS0007 = ""
+                    strCapricorn = ""
                 Else
-                    strDMS0007 = CStr(dtHoroscopeDataDetails.Rows(0)("Capricorn"))
+                    strCapricorn = CStr(dtHoroscopeDataDetails.Rows(0)("Capricorn"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Aquarius")) = True Then
-                    strDMS0000 = ""
+                    strAquarius = ""
                 Else
-                    strDMS0000 = CStr(dtHoroscopeDataDetails.Rows(0)("Aquarius"))
+                    strAquarius = CStr(dtHoroscopeDataDetails.Rows(0)("Aquarius"))
                 End If
                 If IsDBNull(dtHoroscopeDataDetails.Rows(0)("Pisces")) = True Then
-                    strDMS0012 = ""
+                    strPisces = ""
                 Else
-                    strDMS0012 = CStr(dtHoroscopeDataDetails.Rows(0)("Pisces"))
+                    strPisces = CStr(dtHoroscopeDataDetails.Rows(0)("Pisces"))
                 End If
 
                 ' Only the Aries and Pisces texts are length-checked. A batch is copied when both
                 ' are longer than 5 characters, whatever the other ten signs hold.
-                If Len(strDMS0001) > 5 And Len(strDMS0012) > 5 Then
+                If Len(strAries) > 5 And Len(strPisces) > 5 Then
                     Dim dbixsaVex As SqlConnection
                     Dim ConStrixsaVex As String
                     Dim MyConstrixsaVex As String
@@ -191,19 +189,19 @@ Partial Public Class Main
                     myCommandixsaVex.Parameters.AddWithValue("@UpdateRef", nxHoroscoperef)
                     ' Now.Date stores today's date with the time set to midnight.
                     myCommandixsaVex.Parameters.AddWithValue("@AddedOn", Now.Date)
-                    myCommandixsaVex.Parameters.AddWithValue("@Language", strDMS0004)
-                    myCommandixsaVex.Parameters.AddWithValue("@Aries", strDMS0001)
-                    myCommandixsaVex.Parameters.AddWithValue("@Taurus", strDMS0010)
-                    myCommandixsaVex.Parameters.AddWithValue("@Gemini", strDMS0003)
-                    myCommandixsaVex.Parameters.AddWithValue("@Cancer", strDMS0002)
-                    myCommandixsaVex.Parameters.AddWithValue("@Leo", strDMS0005)
-                    myCommandixsaVex.Parameters.AddWithValue("@Virgo", strDMS0011)
-                    myCommandixsaVex.Parameters.AddWithValue("@Libra", strDMS0006)
-                    myCommandixsaVex.Parameters.AddWithValue("@Scorpio", strDMS0009)
-                    myCommandixsaVex.Parameters.AddWithValue("@Sagittarius", strDMS0008)
-                    myCommandixsaVex.Parameters.AddWithValue("@Capricorn", strDMS0007)
-                    myCommandixsaVex.Parameters.AddWithValue("@Aquarius", strDMS0000)
-                    myCommandixsaVex.Parameters.AddWithValue("@Pisces", strDMS0012)
+                    myCommandixsaVex.Parameters.AddWithValue("@Language", strLanguage)
+                    myCommandixsaVex.Parameters.AddWithValue("@Aries", strAries)
+                    myCommandixsaVex.Parameters.AddWithValue("@Taurus", strTaurus)
+                    myCommandixsaVex.Parameters.AddWithValue("@Gemini", strGemini)
+                    myCommandixsaVex.Parameters.AddWithValue("@Cancer", strCancer)
+                    myCommandixsaVex.Parameters.AddWithValue("@Leo", strLeo)
+                    myCommandixsaVex.Parameters.AddWithValue("@Virgo", strVirgo)
+                    myCommandixsaVex.Parameters.AddWithValue("@Libra", strLibra)
+                    myCommandixsaVex.Parameters.AddWithValue("@Scorpio", strScorpio)
+                    myCommandixsaVex.Parameters.AddWithValue("@Sagittarius", strSagittarius)
+                    myCommandixsaVex.Parameters.AddWithValue("@Capricorn", strCapricorn)
+                    myCommandixsaVex.Parameters.AddWithValue("@Aquarius", strAquarius)
+                    myCommandixsaVex.Parameters.AddWithValue("@Pisces", strPisces)
                     myCommandixsaVex.Connection = dbixsaVex
                     Try
                         dbixsaVex.Open()
@@ -277,9 +275,7 @@ EndThisFunction:
         End Try
 
         If MoreThanOneHoroscope = True Then
-            ' Despite its name, this holds the UpdateRef that is kept. The delete below removes
-            ' everything else.
-            Dim UpdateRefToDelete As Integer
+            Dim UpdateRefToKeep As Integer
             Dim ConStrDMS0002 As String
             Dim MyConstrDMS0002 As String
             Dim StrSQLaa As String
@@ -292,9 +288,9 @@ EndThisFunction:
                 myAdapter.Fill(myDataSet, "daUpdateRef")
                 MaxRows = myDataSet.Tables("daUpdateRef").Rows.Count
                 If MaxRows = 0 Then
-                    UpdateRefToDelete = 0
+                    UpdateRefToKeep = 0
                 Else
-                    UpdateRefToDelete = CInt(myDataSet.Tables("daUpdateRef").Rows(0)("UpdateRef"))
+                    UpdateRefToKeep = CInt(myDataSet.Tables("daUpdateRef").Rows(0)("UpdateRef"))
                 End If
                 myDataSet.Dispose()
                 dbDMS0002.Close()
@@ -316,7 +312,7 @@ EndThisFunction:
                 ' Every row whose UpdateRef differs from the newest row's UpdateRef is removed, so
                 ' only one batch survives. For example, with rows tagged 41 and 42 and the highest
                 ' HID on a 42 row, all 41 rows are deleted.
-                MyConstrDMS0002 = "Delete FROM HoroscopeData WHERE UpdateRef <> '" & UpdateRefToDelete & "'"
+                MyConstrDMS0002 = "Delete FROM HoroscopeData WHERE UpdateRef <> '" & UpdateRefToKeep & "'"
                 Console.WriteLine(MyConstrDMS0002)
                 myCommandDMS0002 = New SqlCommand(MyConstrDMS0002)
                 myCommandDMS0002.Connection = dbDMS0002
