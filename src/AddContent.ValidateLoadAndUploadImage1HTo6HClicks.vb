@@ -142,15 +142,15 @@ Partial Public Class AddContent
                     ' height gives an infinite ratio; each side of the new Bitmap is then kept at
                     ' one pixel or more.
                     Dim dBLratio As Double = bmpIn.Width / picBox.Width
-                    Dim dBLetio As Double = bmpIn.Height / picBox.Height
+                    Dim dBLratioH As Double = bmpIn.Height / picBox.Height
                     Dim scale As Double
                     ' Scales by the larger ratio so both sides fit. For example, a 1600x900 image in a
                     ' 400x300 box gives ratios 4 and 3, so scale 4 and an output of 400x225.
-                    If dBLratio > 1 Or dBLetio > 1 Then
-                        If dBLratio > dBLetio Then
+                    If dBLratio > 1 Or dBLratioH > 1 Then
+                        If dBLratio > dBLratioH Then
                             scale = dBLratio
                         Else
-                            scale = dBLetio
+                            scale = dBLratioH
                         End If
                         ' CInt rounds half to even, so a very thin image could round a side to 0;
                         ' each side is kept at 1 or more, e.g. 10000x1 in a 100x100 box gives a

@@ -87,20 +87,18 @@ Partial Public Class Display2
             ' "daForecasts" names the table that Fill creates in this DataSet, and every read
             ' below looks it up by that same name.
             Dim xDataSet As New DataSet
-            Dim xDataRow As Integer
+            Dim xRowCount As Integer
 
             ' Fill opens the connection itself when it is closed, and closes it again once the
             ' rows are loaded.
             xDataAdapter.Fill(xDataSet, "daForecasts")
 
-            ' Despite its name, xDataRow holds the number of rows returned: 0 when the zip has no
-            ' record.
-            xDataRow = xDataSet.Tables("daForecasts").Rows.Count
+            xRowCount = xDataSet.Tables("daForecasts").Rows.Count
 
             ' Nothing compared with an Integer means 0, so this test is "at least one row". Only
             ' Rows(0) is read, and the query has no ORDER BY, so if several rows share a zip,
             ' which one is used is not fixed.
-            If xDataRow <> Nothing Then
+            If xRowCount <> Nothing Then
 
                 ' The IsDBNull test must come before each assignment. Converting DBNull to String
                 ' throws InvalidCastException, which would end the load at that column.

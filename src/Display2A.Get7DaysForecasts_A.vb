@@ -26,12 +26,12 @@ Partial Public Class Display2A
             Dim XdtForecasts As New DataSet
             ' The table name "daForecasts" must match every Tables("daForecasts") lookup below.
             XdaForecasts.Fill(XdtForecasts, "daForecasts")
-            Dim XweCode As Integer
+            Dim XRowCount As Integer
             ' Only the row count is kept. When several rows share the zip code, only Rows(0) is
             ' read and the rest are ignored.
-            XweCode = XdtForecasts.Tables("daForecasts").Rows.Count
+            XRowCount = XdtForecasts.Tables("daForecasts").Rows.Count
             ' With zero rows the whole copy is skipped, so no field is cleared.
-            If XweCode <> 0 Then
+            If XRowCount <> 0 Then
                 ' CStr on DBNull.Value throws InvalidCastException, so each column is tested
                 ' first. A database NULL becomes "" and the display shows blank text. Every block
                 ' below follows this same pattern.
