@@ -67,10 +67,9 @@ Public Class Templates
     Private Sub TemplatesDataGridView_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TemplatesDataGridView.CellClick
         Try
             If e.RowIndex > -1 And e.ColumnIndex = TemplatesDataGridView.Columns("ViewTemplateRowID").Index Then
-                ' Column 0 is RowID (designer order).
-                lblTemplateRowID.Text = TemplatesDataGridView(0, e.RowIndex).Value.ToString
+                lblTemplateRowID.Text = TemplatesDataGridView(RowIDDataGridViewTextBoxColumn.Index, e.RowIndex).Value.ToString
                 xFunctionName = "TP_ViewTemplate"
-                xValue = "Viewed: " & TemplatesDataGridView(2, e.RowIndex).Value.ToString
+                xValue = "Viewed: " & TemplatesDataGridView(DescriptionDataGridViewTextBoxColumn.Index, e.RowIndex).Value.ToString
                 Main.UpdateStatusLog(xFunctionName, xValue)
                 Main.ViewTemplateSample()
             End If

@@ -299,7 +299,7 @@ Public Class ContentTests
                  Answer = DialogResult.Yes
                  ClickCell(10000001, "DeleteCampaignID")
                  Assert.Equal({"Are you sure you want to delete 'Spring sale' from Content list?", "Are you sure you want to delete 'Spring sale' from Content list?"}, Messages)
-                 Assert.Equal({10000002}, Forms.EditContent.CampaignDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells(0).Value)).ToArray())
+                 Assert.Equal({10000002}, Forms.EditContent.CampaignDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("CampaignID").Value)).ToArray())
                  CloseForms()
              End Sub)
         Assert.Equal({10000002}, Rows(LocalDb, "SELECT CampaignID FROM Campaign").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
@@ -428,7 +428,7 @@ Public Class ContentTests
     Private Shared Sub ClickCell(id As Integer, column As String)
         Dim list = Forms.EditContent
         Dim grid = list.CampaignDataGridView
-        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = id)
+        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("CampaignID").Value) = id)
         CallPrivate(list, "CampaignDataGridView_CellClick", grid, New DataGridViewCellEventArgs(grid.Columns(column).Index, row.Index))
     End Sub
 

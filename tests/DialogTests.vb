@@ -309,7 +309,7 @@ Public Class DialogTests
                      StartMain().TSB_Template.PerformClick()
                      F.Templates.cbTemplateCategory.SelectedValue = category
                      Dim grid = F.Templates.TemplatesDataGridView
-                     Dim row = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = rowID)
+                     Dim row = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(F.Templates.RowIDDataGridViewTextBoxColumn.Index).Value) = rowID)
                      said = Messages(Sub() CallPrivate(F.Templates, "TemplatesDataGridView_CellClick", grid, New DataGridViewCellEventArgs(F.Templates.ViewTemplateRowID.Index, row.Index)))
                      player = F.TemplateShowFlash.AxShockwaveFlash1
                  Finally

@@ -52,7 +52,7 @@ Public Class FormsTests
                  main.TSB_Template.PerformClick()
                  Dim t = Application.OpenForms.OfType(Of Templates).Last()
                  Assert.Equal("Food", t.cbTemplateCategory.Text)
-                 Assert.Equal({"Menu board"}, t.TemplatesDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
+                 Assert.Equal({"Menu board"}, t.TemplatesDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(t.DescriptionDataGridViewTextBoxColumn.Index).Value)).ToArray())
                  CallPrivate(t, "TemplatesDataGridView_CellClick", t.TemplatesDataGridView, New DataGridViewCellEventArgs(t.ViewTemplateRowID.Index, 0))
                  Assert.Equal(rowID.ToString, t.lblTemplateRowID.Text)
                  Assert.True(IsOpen(Of TemplateShowFlash)())
@@ -107,7 +107,7 @@ Public Class FormsTests
                  ab.tbMessage.Text = "Open daily 9 to 5"
                  ab.btnSave.PerformClick()
                  Dim list = Application.OpenForms.OfType(Of EditBanner).Last()
-                 Assert.Contains(list.BannerDataGridView.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(4).Value) = "Opening hours")
+                 Assert.Contains(list.BannerDataGridView.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(list.TitleDataGridViewTextBoxColumn.Index).Value) = "Opening hours")
                  Assert.Contains("Open daily 9 to 5", DisplayShared.BannerText("1"))
                  Assert.Contains("Open daily 9 to 5", DisplayShared.BannerText("2"))
                  CloseMain(main)
@@ -125,7 +125,7 @@ Public Class FormsTests
                  Dim main = StartMain()
                  main.TSB_ScrollingBanner.PerformClick()
                  Dim list = Application.OpenForms.OfType(Of EditBanner).Last()
-                 Dim row = list.BannerDataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = id).Index
+                 Dim row = list.BannerDataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(list.BannerIDDataGridViewTextBoxColumn.Index).Value) = id).Index
                  CallPrivate(list, "BannerDataGridView_CellClick", list.BannerDataGridView, New DataGridViewCellEventArgs(list.EditBannerID.Index, row))
                  Dim ab = Application.OpenForms.OfType(Of AddBanner).Last()
                  Assert.Equal("Old text", ab.tbMessage.Text)
@@ -179,7 +179,7 @@ Public Class FormsTests
                  ap.cbLocation.SelectedValue = 1
                  ap.btnSave.PerformClick()
                  Dim list = Application.OpenForms.OfType(Of PlaylistSetup).Last()
-                 Assert.Contains(list.AdSpreadDataGridView.Rows.Cast(Of DataGridViewRow), Function(r) CInt(r.Cells(1).Value) = 9101)
+                 Assert.Contains(list.AdSpreadDataGridView.Rows.Cast(Of DataGridViewRow), Function(r) CInt(r.Cells(list.CampaignID.Index).Value) = 9101)
                  CloseMain(main)
              End Sub)
         Dim adSpreadID, campaignID, duration As Integer
@@ -248,9 +248,9 @@ Public Class FormsTests
                  Dim main = StartMain()
                  main.TSB_ScrollingBanner.PerformClick()
                  Dim list = Application.OpenForms.OfType(Of EditBanner).Last()
-                 Dim row = list.BannerDataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = id).Index
+                 Dim row = list.BannerDataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(list.BannerIDDataGridViewTextBoxColumn.Index).Value) = id).Index
                  Assert.Single(Answering(DialogResult.Yes, Sub() CallPrivate(list, "BannerDataGridView_CellClick", list.BannerDataGridView, New DataGridViewCellEventArgs(list.DeleteBannerID.Index, row))))
-                 Assert.DoesNotContain(Application.OpenForms.OfType(Of EditBanner).Last().BannerDataGridView.Rows.Cast(Of DataGridViewRow), Function(r) CInt(r.Cells(0).Value) = id)
+                 Assert.DoesNotContain(Application.OpenForms.OfType(Of EditBanner).Last().BannerDataGridView.Rows.Cast(Of DataGridViewRow), Function(r) CInt(r.Cells("BannerIDDataGridViewTextBoxColumn").Value) = id)
                  CloseMain(main)
              End Sub)
         Assert.Equal(0, CInt(Scalar(LocalDb, "SELECT (SELECT COUNT(*) FROM BannerFeed WHERE BannerID = @p0) + (SELECT COUNT(*) FROM CustomMessage WHERE BannerID = @p0) + (SELECT COUNT(*) FROM NewsChannel WHERE BannerID = @p0)", id)))

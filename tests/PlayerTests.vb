@@ -373,7 +373,7 @@ Public Class PlayerTests
                  Dim ec = Global.ixsaVex.My.MyProject.Forms.EditContent
                  ec.Show()
                  Dim grid = ec.CampaignDataGridView
-                 Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 9102).Index
+                 Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("CampaignID").Value) = 9102).Index
                  CallPrivate(ec, "CampaignDataGridView_CellClick", grid, New DataGridViewCellEventArgs(grid.Columns("ViewCampaignID").Index, row))
                  Dim demo = Open(Of DemoDisplay)()
                  Assert.True(demo.pbShowPlaylistPicture.Visible)
@@ -396,7 +396,7 @@ Public Class PlayerTests
                  Dim ps = Global.ixsaVex.My.MyProject.Forms.PlaylistSetup
                  ps.Show()
                  Dim grid = ps.AdSpreadDataGridView
-                 Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(1).Value) = 9101).Index
+                 Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("CampaignID").Value) = 9101).Index
                  CallPrivate(ps, "AdSpreadDataGridView_CellClick", grid, New DataGridViewCellEventArgs(grid.Columns("ViewAdSpreadID").Index, row))
                  Dim demo = Open(Of DemoDisplay)()
                  Assert.True(demo.AxShockwaveFlash1.Visible)
