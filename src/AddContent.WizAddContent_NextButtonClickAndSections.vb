@@ -8,30 +8,30 @@ Partial Public Class AddContent
     ''' moves to the page that chain steps back from. A page with no branch steps on by one.
     ''' </summary>
     Private Sub WizAddContent_NextButtonClick(ByVal sender As Wizard, ByVal args As WizardNextButtonClickEventArgs) Handles WizAddContent.NextButtonClick
-        Dim x As Integer = WizAddContent.CurrentPageIndex
-        Dim item As Integer = Array.IndexOf(InfoPages(), WizAddContent.WizardPages(x)) + 1
+        Dim current As Integer = WizAddContent.CurrentPageIndex
+        Dim item As Integer = Array.IndexOf(InfoPages(), WizAddContent.WizardPages(current)) + 1
         Dim target As WizardPage = Nothing
         Dim adType As String = "", adFile As String = ""
 
-        If x = ContentTitle.PageIndex Then
+        If current = ContentTitle.PageIndex Then
             ' The title rule of tbTitle_Validating (4 to 45 characters) keeps the wizard here.
             tbTitle_Validating(tbTitle, New System.ComponentModel.CancelEventArgs)
             If epValidation.GetError(tbTitle).Length > 0 Then target = ContentTitle
-        ElseIf x = SelectLayout.PageIndex Then
+        ElseIf current = SelectLayout.PageIndex Then
             For Each rb As RadioButton In LayoutRadios()
                 If rb.Checked Then xLayout = rb.Name.Substring(8)
             Next
             SetLayoutParameters()
             ShowPanelChoices()
             target = SetBorder
-        ElseIf x = SetBorder.PageIndex Then
+        ElseIf current = SetBorder.PageIndex Then
             If xNumberOfPanels > 1 Then target = SelectPanelToSetup Else target = EnterContentType()
-        ElseIf x = SelectPanelToSetup.PageIndex Then
+        ElseIf current = SelectPanelToSetup.PageIndex Then
             For Each rb As RadioButton In New RadioButton() {rbSetupSectionA, rbSetupSectionB, rbSetupSectionC, rbSetupSectionD}
                 If rb.Checked Then xPresentSection = Microsoft.VisualBasic.Right(rb.Name, 1)
             Next
             target = EnterContentType()
-        ElseIf x = SelectContentType.PageIndex Then
+        ElseIf current = SelectContentType.PageIndex Then
             xPresentAdType = If(rbURL.Checked, "URL", If(rbCustom.Checked, "Custom", "Template"))
             GetSectionAd(adType, adFile)
             If xPresentAdType = "URL" Then
@@ -42,7 +42,7 @@ Partial Public Class AddContent
             Else
                 target = SelectTemplate1
             End If
-        ElseIf x = SelectTemplate1.PageIndex Then
+        ElseIf current = SelectTemplate1.PageIndex Then
             ' lbTemplate has no data source of its own: it lists the chosen category's templates.
             target = SelectTemplate1
             If lbTemplateCategory.SelectedValue IsNot Nothing Then
@@ -58,7 +58,7 @@ Partial Public Class AddContent
                     target = SelectTemplate2
                 End If
             End If
-        ElseIf x = SelectTemplate2.PageIndex Then
+        ElseIf current = SelectTemplate2.PageIndex Then
             target = SelectTemplate2
             If lbTemplate.SelectedItem IsNot Nothing Then
                 UseTemplate(CType(lbTemplate.SelectedItem, DataRowView).Row)
@@ -66,7 +66,7 @@ Partial Public Class AddContent
                 AutosizeImage(IO.Path.GetFullPath(xMapPath & "\Manager\Flash\" & xTemplateImage), pbTemplate)
                 target = SelectTemplate3
             End If
-        ElseIf x = SelectTemplate3.PageIndex Then
+        ElseIf current = SelectTemplate3.PageIndex Then
             StartItems()
             target = AfterItem(0)
         ElseIf item > 0 Then
@@ -74,16 +74,16 @@ Partial Public Class AddContent
                                      AddressOf AddInfo6Data, AddressOf AddInfo7Data, AddressOf AddInfo8Data, AddressOf AddInfo9Data, AddressOf AddInfo10Data}
             saves(item - 1).Invoke()
             target = AfterItem(item)
-        ElseIf x = AddAudio.PageIndex Then
+        ElseIf current = AddAudio.PageIndex Then
             target = SectionDone()
-        ElseIf x = UploadCustomContent.PageIndex Then
+        ElseIf current = UploadCustomContent.PageIndex Then
             SetSectionAd(Nothing, Nothing)
             target = SectionDone()
-        ElseIf x = AddURL.PageIndex Then
+        ElseIf current = AddURL.PageIndex Then
             ' The URL is kept as the section's ad file name, which the players navigate to.
             SetSectionAd("URL", tbURL.Text)
             target = SectionDone()
-        ElseIf x = ProceedToNextPanel.PageIndex Then
+        ElseIf current = ProceedToNextPanel.PageIndex Then
             target = ProceedToNextPanel
             If rbDONE.Checked Then target = WizFinish
             For Each rb As RadioButton In New RadioButton() {rbNextPanelA, rbNextPanelB, rbNextPanelC, rbNextPanelD}

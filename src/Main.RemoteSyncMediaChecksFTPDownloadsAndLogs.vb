@@ -66,9 +66,9 @@ Partial Public Class Main
     ''' </summary>
     Private Sub IsUpdateAvailable()
         Try
-            For Each xLocUniqueIDRow As String In Get_RegisteredLocations()
+            For Each xKey As String In Get_RegisteredLocations()
                 Dim myAdapter As New SqlDataAdapter("SELECT UpdateAvailable FROM Location WHERE LocUniqueID = @LocUniqueID AND UpdateAvailable = 1", My.Settings.RemoteServiceConnectionString)
-                myAdapter.SelectCommand.Parameters.AddWithValue("@LocUniqueID", xLocUniqueIDRow)
+                myAdapter.SelectCommand.Parameters.AddWithValue("@LocUniqueID", xKey)
                 Dim myTable As New DataTable
                 myAdapter.Fill(myTable)
                 If myTable.Rows.Count > 0 Then xUpdateAvailable = True
@@ -88,9 +88,9 @@ Partial Public Class Main
     Private Sub SetUpdateDone()
         Try
             Dim myConnection As New SqlConnection(My.Settings.RemoteServiceConnectionString)
-            For Each xLocUniqueIDRow As String In Get_RegisteredLocations()
+            For Each xKey As String In Get_RegisteredLocations()
                 Dim myCommand As New SqlCommand("UPDATE Location SET UpdateAvailable = 0 WHERE LocUniqueID = @LocUniqueID", myConnection)
-                myCommand.Parameters.AddWithValue("@LocUniqueID", xLocUniqueIDRow)
+                myCommand.Parameters.AddWithValue("@LocUniqueID", xKey)
                 myConnection.Open()
                 myCommand.ExecuteNonQuery()
                 myConnection.Close()
@@ -354,10 +354,10 @@ Partial Public Class Main
     ''' <summary>
     ''' Sets one Yes/No flag column of a campaign to 'Yes'.
     ''' </summary>
-    Private Sub SetCampaignFlag(ByVal xFlagColumn As String, ByVal xCampaignIDRow As Object, ByVal myConnection As SqlConnection)
+    Private Sub SetCampaignFlag(ByVal xFlagColumn As String, ByVal xCampaignID As Object, ByVal myConnection As SqlConnection)
         Dim myCommand As New SqlCommand("UPDATE Campaign SET " & xFlagColumn & " = @Available WHERE CampaignID = @CampaignID", myConnection)
         myCommand.Parameters.AddWithValue("@Available", "Yes")
-        myCommand.Parameters.AddWithValue("@CampaignID", xCampaignIDRow)
+        myCommand.Parameters.AddWithValue("@CampaignID", xCampaignID)
         Console.WriteLine(myCommand.CommandText)
         myConnection.Open()
         Try
