@@ -93,6 +93,13 @@ Public Class PlayerTests
         main.Dispose()
     End Sub
 
+    ' Audio1 as a panel whose item has Audio 'chime.mp3' hands it to its movie.
+    Private Shared ReadOnly Property ChimeAudio As String
+        Get
+            Return "Audio1 = " & Application.StartupPath & "\Manager\Audio\chime.mp3"
+        End Get
+    End Property
+
     ' What a movie was given as Audio1: the Flash stand-in keeps each SetVariable call.
     Private Shared Function Audio1(flash As Control) As String
         Dim vars = CType(flash.GetType().GetField("_variables", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(flash), List(Of String))
@@ -213,7 +220,7 @@ Public Class PlayerTests
                  Dim b = Open(Of Display1B)()
                  For Each flash In {a.AxShockwaveFlash2, b.AxShockwaveFlash2}
                      Assert.EndsWith("Stars.swf", flash.Movie)
-                     Assert.Equal("Audio1 = " & Application.StartupPath & "\Manager\Audio\chime.mp3", Audio1(flash))
+                     Assert.Equal(ChimeAudio, Audio1(flash))
                  Next
                  CloseAll(main)
              End Sub)
@@ -265,7 +272,7 @@ Public Class PlayerTests
                  Tick(a, "DisplayTimer2_Tick", a.DisplayTimer2)
                  For Each flash In {a.AxShockwaveFlash2, b.AxShockwaveFlash2}
                      Assert.EndsWith("Stars.swf", flash.Movie)
-                     Assert.Equal("Audio1 = " & Application.StartupPath & "\Manager\Audio\chime.mp3", Audio1(flash))
+                     Assert.Equal(ChimeAudio, Audio1(flash))
                  Next
                  CloseAll(main)
              End Sub)
@@ -357,7 +364,7 @@ Public Class PlayerTests
                  RunDisplay(main)
                  Dim d2 = Open(Of Display2)()
                  Assert.EndsWith("Stars.swf", d2.AxShockwaveFlash2.Movie)
-                 Assert.Equal("Audio1 = " & Application.StartupPath & "\Manager\Audio\chime.mp3", Audio1(d2.AxShockwaveFlash2))
+                 Assert.Equal(ChimeAudio, Audio1(d2.AxShockwaveFlash2))
                  CloseAll(main)
              End Sub)
     End Sub
@@ -488,7 +495,7 @@ Public Class PlayerTests
                  Assert.EndsWith("Bakery_Template.swf", d.AxShockwaveFlash1.Movie)
                  Assert.True(d.AxShockwaveFlash2.Visible)
                  Assert.EndsWith("Stars.swf", d.AxShockwaveFlash2.Movie)
-                 Assert.Equal("Audio1 = " & Application.StartupPath & "\Manager\Audio\chime.mp3", Audio1(d.AxShockwaveFlash2))
+                 Assert.Equal(ChimeAudio, Audio1(d.AxShockwaveFlash2))
                  Assert.Equal({"Bakery Template"}, LoggedNames("1"))
                  CloseAll(main)
              End Sub)
