@@ -67,8 +67,8 @@ Partial Public Class EditContentEdit
             oWidth = imgSource.Width
             oHeight = imgSource.Height
 
-            ' figure out if the image should be sized in height or width
-            If xImageWidth > xImageHeight Then bWidth = IIf(bHeight, False, True)
+            ' figure out if the image should be sized in height or width (a square box by width)
+            If xImageWidth >= xImageHeight Then bWidth = IIf(bHeight, False, True)
             If xImageWidth < xImageHeight Then bHeight = IIf(bWidth, False, True)
 
             ' define resize measurements
@@ -172,8 +172,8 @@ Partial Public Class EditContentEdit
             oWidth = imgSource.Width
             oHeight = imgSource.Height
 
-            'figure out if image should be sized in height or width
-            If xLogoWidth > xLogoHeight Then bWidth = IIf(bHeight, False, True)
+            'figure out if image should be sized in height or width (a square box by width)
+            If xLogoWidth >= xLogoHeight Then bWidth = IIf(bHeight, False, True)
             If xLogoWidth < xLogoHeight Then bHeight = IIf(bWidth, False, True)
 
             ' define resize measurements

@@ -267,6 +267,39 @@ Public Class ContentTests
                      {row("Layout"), row("AdType"), row("MediaType"), row("AdFileName"), row("AdType2"), row("MediaType2"), row("AdFileName2")})
     End Sub
 
+    ' A template whose image box is square: the new picture is fitted to the box width.
+    <Fact>
+    Public Sub Edit_fits_new_picture_into_a_square_box()
+        Dim cat = SeedTemplates(ImageSize:=100)
+        Exec(LocalDb, "UPDATE Templates SET ImageWidth = ImageHeight")
+        SeedCampaign(10000001, "Summer menu", "1AH", "Template", "ASP", "board.swf")
+        Dim pic = Picture("square.png", 300, 200)
+        OnUi(Sub()
+                 Dim ec = OpenEditContent(10000001)
+                 Dim w = ec.WizardEditContent
+                 For i = 1 To 4
+                     NextPage(w)
+                 Next
+                 ec.lbTemplateCategory.SelectedValue = cat
+                 For i = 1 To 3
+                     NextPage(w)
+                 Next
+                 Assert.Equal(ec.UploadImage1.PageIndex, w.CurrentPageIndex)
+                 Files.Enqueue(pic)
+                 ec.btnUploadImage1H.PerformClick()
+                 For i = 1 To 3
+                     NextPage(w)
+                 Next
+                 PressWizard(w, "&Finish")
+                 Assert.Equal({"Content was successfully edited"}, Messages)
+                 CloseForms()
+             End Sub)
+        Dim row = Rows(LocalDb, "SELECT * FROM Campaign").Rows(0)
+        Using img = Image.FromFile(ManagerFile("Images", row("Image1")))
+            Assert.Equal(New Size(100, 67), img.Size)
+        End Using
+    End Sub
+
     ' Cancel lies inside the wizard's button strip (the form scales by font) and leaves without saving.
     <Fact>
     Public Sub Edit_cancel_closes_the_wizard_without_saving()
