@@ -10,9 +10,12 @@ Imports System.Management
 Partial Public Class EditScreenEdit
     Inherits System.Windows.Forms.Form
 
+    ' Set when either location could not be saved, so the Finish handler does not report success.
+    Dim xSaveFailed As Boolean = False
+
     Private Sub EditScreenNow()
 
-        Dim xSaveFailed As Boolean = False
+        xSaveFailed = False
 
         Try
 
@@ -914,9 +917,10 @@ Partial Public Class EditScreenEdit
             Main.UpdateStatusLog(xFunctionName, xValue)
 
         Catch ex As Exception
-            ' Catches errors from either Open call and from the status log call. Like the inner
-            ' handlers, it only writes the message, so the method always returns normally.
+            ' Catches errors from either Open call and from the status log call. It writes the
+            ' message and marks the save failed for the caller; the method returns normally.
             Console.WriteLine(ex.Message)
+            xSaveFailed = True
         End Try
 
     End Sub

@@ -17,6 +17,8 @@ Partial Public Class EditScreenEdit
         ' Len returns 0 for Nothing, so an unset name also reports that setup failed.
         If Len(xLocationName) < 1 Then
             MessageBox.Show("Screen was not setup, due to insufficient information.")
+        ElseIf xSaveFailed Then
+            MessageBox.Show("Screen was not setup, due to an error while saving.")
         ElseIf xUpdateLocation1 And xUpdateLocation2 Then
             MessageBox.Show("Both Screens were successfully setup")
         Else

@@ -235,4 +235,28 @@ Public Class ScreenTests
         Assert.Equal(edits, Scalar(LocalDb, "SELECT COUNT(*) FROM Logs WHERE FunctionName = 'ES_EditScreen'"))
     End Sub
 
+    ' A Finish whose database cannot be opened reports that nothing was saved, and logs no edit.
+    <Fact>
+    Public Sub Finish_that_cannot_reach_the_database_does_not_report_success()
+        StoreSchedule()
+        Dim edits = Scalar(LocalDb, "SELECT COUNT(*) FROM Logs WHERE FunctionName = 'ES_EditScreen'")
+        Dim db = LocalDb
+        WithMain(Sub(m, texts)
+                     m.EditScreenAction()
+                     Dim ed = Open(Of EditScreenEdit)()
+                     ClickNext(ed)
+                     ed.tbScreenName.Text = "Never Saved"
+                     ClickNext(ed)
+                     Global.ixsaVex.My.MySettings.Default("ixsaVexConnectionString") = "Data Source=127.0.0.1,1;Connect Timeout=2"
+                     Try
+                         ClickNext(ed, finish:=True)
+                     Finally
+                         Global.ixsaVex.My.MySettings.Default("ixsaVexConnectionString") = db
+                     End Try
+                     Assert.Equal({"Screen was not setup, due to an error while saving."}, texts.ToArray())
+                 End Sub)
+        Assert.Equal("Front Window", Scalar(LocalDb, "SELECT LocationName FROM Location WHERE LocationID = 1"))
+        Assert.Equal(edits, Scalar(LocalDb, "SELECT COUNT(*) FROM Logs WHERE FunctionName = 'ES_EditScreen'"))
+    End Sub
+
 End Class
