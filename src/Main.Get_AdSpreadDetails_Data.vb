@@ -477,11 +477,11 @@ Partial Public Class Main
 
 
                     Console.WriteLine("AdName: " & xCampaignName)
-                    ' A row without a campaign name ends the whole method. Rows after it are not
-                    ' copied, rows before it stay inserted, and no "Done" entry is logged.
+                    ' A row without a campaign name is skipped: the jump goes to the counter
+                    ' below, so rows after it are still copied and the "Done" entry is logged.
                     If Len(xCampaignName) < 1 Then
                         Console.WriteLine("AdSpread was not updated, due to insufficient information.")
-                        Exit Sub
+                        GoTo IncRowsLabel
                     End If
 
                     'SQL
@@ -576,6 +576,7 @@ Partial Public Class Main
 
                     ' The counter only advances after the insert attempt, so a failed row is not
                     ' retried.
+IncRowsLabel:
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
                     ' Both this exit and the While condition end at incRows = MaxRows, so each
@@ -589,7 +590,7 @@ Partial Public Class Main
 
             Loop
 
-            ' Clearing the shared table lets the next run's Fill start from an empty table.
+            ' Empties the table once the pass is done; the next run fills a new one.
             dtAdSpreadDetails.Clear()
             dtAdSpreadDetails.Dispose()
 

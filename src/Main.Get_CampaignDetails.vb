@@ -2309,18 +2309,17 @@ Partial Public Class Main
                             xSunday = CType(dtCampaignDetails.Rows(incRows).Item("Sunday"), Boolean)
                         End If
 
-                        ' Printed before the check below, so the console shows the name of the row
-                        ' that stopped the pass.
+                        ' Printed before the check below, so the console also shows the name of a
+                        ' row that is skipped.
                         Console.WriteLine("AdName: " + xAdName)
 
                         ' Len returns 0 for both an empty string and Nothing, and a NULL AdName
-                        ' was already turned into "" above. Leaving here ends the whole pass, not
-                        ' just this row. Later rows are not inserted, rows already inserted in
-                        ' this pass stay, and the "Get Content" status entry at the end is not
-                        ' written.
+                        ' was already turned into "" above. Such a row is skipped: the jump goes
+                        ' to the counter below, so later rows are still inserted and the "Get
+                        ' Content" status entry at the end is still written.
                         If Len(xAdName) < 1 Then
                             Console.WriteLine("Campaign was not updated, due to insufficient information.")
-                            Exit Sub
+                            GoTo IncRowsLabel
                         End If
 
                         'Process rowFetched
@@ -2685,6 +2684,7 @@ Partial Public Class Main
                         ' advances the loop. If the increment sat inside the Try, a failing row
                         ' would be attempted again without end. With MaxRows 3, rows 0, 1 and 2
                         ' are sent, and the third increment makes incRows 3.
+IncRowsLabel:
                         incRows = incRows + 1
 
                         Console.WriteLine("incRows2: " + CType(incRows, String))
@@ -2704,7 +2704,7 @@ Partial Public Class Main
 
             End If
 
-            ' Emptying this shared table is what lets the next call's Fill start from zero rows.
+            ' Empties the table once the pass is done; the next call fills a new one.
             dtCampaignDetails.Clear()
             dtCampaignDetails.Dispose()
 

@@ -2959,9 +2959,8 @@ Partial Public Class Main
                     ' ends up here.
                     Console.WriteLine(err.Message)
                 Finally
-                    ' Clearing the table here lets the next call's Fill start from an empty table,
-                    ' so Rows(0) is that call's row. This runs only on paths that reach the inner
-                    ' Try.
+                    ' Empties this call's table. The next call fills a new one, so Rows(0) is
+                    ' that call's row whether or not this runs.
                     dtLocationDetails.Clear()
                     dtLocationDetails.Dispose()
                     ' Conn1 is assigned before the inner Try starts, so it is never Nothing here.

@@ -2685,9 +2685,8 @@ Partial Public Class Main
                 End While
                 Loop While WeatherDataDetails
 
-                ' Fill adds to existing rows rather than replacing them. Clearing here makes the
-                ' next call start from an empty table, so rows for this zip are not processed
-                ' again under another zip's call.
+                ' Empties this zip's rows once the pass is done. The next call fills a new
+                ' table, so they are not processed again under another zip's call.
                 dtWeatherDataDetails.Clear()
                 dtWeatherDataDetails.Dispose()
 

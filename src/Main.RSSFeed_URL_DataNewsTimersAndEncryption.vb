@@ -14,6 +14,8 @@ Partial Public Class Main
 
     Private xSyncFrequency As Integer
 
+    Private CustomAndRSSThread As System.Threading.Thread
+
 #End Region
 
     Private Sub Get_RSSFeed_URL_Data(ByVal xLocationID As Integer, ByVal xLocUniqueID As String, ByVal xHost As String, ByVal xNewUpdateRef As Integer)
@@ -159,7 +161,7 @@ Partial Public Class Main
 
                     If Len(xTitle) < 1 Then
                         Console.WriteLine("RSSFeed was not updated, due to insufficient information.")
-                        Exit Sub
+                        GoTo NextFeedRow
                     Else
                         'continue
                     End If
@@ -244,6 +246,7 @@ Partial Public Class Main
                         UpdateStatusLog(xFunctionName, xValue)
                     End Try
 
+NextFeedRow:
                     'increment the row index
                     incRows = incRows + 1
                     Console.WriteLine("incRows2: " & incRows)
@@ -494,10 +497,10 @@ Partial Public Class Main
         'Custom messages and RSS messages get updated at a faster pace on a normal basis.
         Try
             isAvailable = My.Computer.Network.IsAvailable
-            'Start the retreival
-            Dim returnThread As System.Threading.Thread
-            returnThread = New System.Threading.Thread(AddressOf Me.Get_CustomMessage_And_RSS)
-            returnThread.Start()
+            'Start the retreival, unless the previous one is still running
+            If CustomAndRSSThread IsNot Nothing AndAlso CustomAndRSSThread.IsAlive Then Exit Sub
+            CustomAndRSSThread = New System.Threading.Thread(AddressOf Me.Get_CustomMessage_And_RSS)
+            CustomAndRSSThread.Start()
         Catch ex As Exception
             Console.WriteLine(xValue)
         End Try

@@ -545,11 +545,10 @@ IncRowsLabel:
 
                 System.Console.WriteLine("Title: " & Title)
 
-                ' An empty or NULL title ends the whole location, not just this row. Rows inserted
-                ' before it stay, and the rows after it are skipped.
+                ' A row with an empty or NULL title is skipped; the rows after it still go in.
                 If Len(Title) < 1 Then
                     System.Console.WriteLine("Custom Message was not updated, due to insufficient information.")
-                    Exit Sub
+                    GoTo NextMessageRow
                 End If
 
                 Dim ConnectionString As String
@@ -574,6 +573,7 @@ IncRowsLabel:
                 cmdInsert.ExecuteNonQuery()
                 cmdInsert.Connection.Close()
 
+NextMessageRow:
                 incRows = incRows + 1
                 System.Console.WriteLine("incRows2: " & incRows)
 

@@ -307,6 +307,25 @@ Public Class SyncTests
         Assert.Equal(1, CInt(Scalar(LocalDb, "SELECT COUNT(*) FROM BannerFeed WHERE IsRSSFeed = 1 AND Title = 'Sync feed'")))
     End Sub
 
+    ' A central campaign without an AdName, and a playlist row without a CampaignName, are skipped on their own:
+    ' the rows after them are still pulled and the content and playlist steps still log "Done".
+    <Fact>
+    Public Sub Campaign_and_playlist_rows_without_a_name_skip_only_that_row()
+        SeedCentral()
+        Exec(CentralDb, "UPDATE Campaign SET AdName = '' WHERE CampaignID = 9101")
+        Exec(CentralDb, "UPDATE AdSpread SET CampaignName = '' WHERE CampaignID = 9101 AND LocUniqueID = @p0", Key)
+        Dim content = LogCount("Get Content"), playlist = LogCount("Get Playlist")
+        OnUi(Sub()
+                 Dim main = StartedMain()
+                 Sync(Sub() CallPrivate(main, "GetRemoteUpdatesToolStripMenuItem_Click", main, EventArgs.Empty))
+                 main.Close()
+             End Sub)
+        Assert.Equal("9102|9103", Flat(Rows(LocalDb, "SELECT CampaignID FROM Campaign WHERE CampaignID IN (9101, 9102, 9103) ORDER BY CampaignID")))
+        Assert.Equal("9102", Flat(Rows(LocalDb, "SELECT CampaignID FROM AdSpread WHERE LocUniqueID = @p0 ORDER BY CampaignID", Key)))
+        Assert.True(LogCount("Get Content") > content, "Get Content")
+        Assert.True(LogCount("Get Playlist") > playlist, "Get Playlist")
+    End Sub
+
     ' A central location whose account is 'N' is not pulled: no settings, no licence flags, no content.
     <Fact>
     Public Sub Location_with_account_N_is_not_pulled()
@@ -319,6 +338,25 @@ Public Class SyncTests
              End Sub)
         Assert.Equal(",False,", Flat(Rows(LocalDb, "SELECT Host, Licensed, AccountType FROM Location WHERE LocationID = 1")))
         Assert.Equal(0, CInt(Scalar(LocalDb, "SELECT COUNT(*) FROM Campaign WHERE CampaignID IN (9101, 9102)")))
+    End Sub
+
+    ' A central custom message and an RSS feed without a title are skipped; the valid rows after them still arrive.
+    <Fact>
+    Public Sub Untitled_custom_message_and_feed_do_not_stop_the_rows_after_them()
+        SeedCentral()
+        Exec(CentralDb, "DELETE FROM CustomMessage WHERE LocUniqueID = @p0", Key)
+        Exec(CentralDb, "INSERT INTO CustomMessage (Host, LocUniqueID, Active, BannerID, Title, Message) VALUES (@p0, @p1, 1, 1, NULL, 'No title')", Owner, Key)
+        Exec(CentralDb, "INSERT INTO CustomMessage (Host, LocUniqueID, Active, BannerID, Title, Message) VALUES (@p0, @p1, 1, 1, 'Sync note', 'Sync message text')", Owner, Key)
+        Exec(CentralDb, "DELETE FROM RSSFeed WHERE LocUniqueID = @p0", Key)
+        Exec(CentralDb, "INSERT INTO RSSFeed (Host, LocUniqueID, Active, BannerID, Title, URL, FeedFolderID) VALUES (@p0, @p1, 1, 2, '', 'http://127.0.0.1/untitled.xml', 1)", Owner, Key)
+        Exec(CentralDb, "INSERT INTO RSSFeed (Host, LocUniqueID, Active, BannerID, Title, URL, FeedFolderID) VALUES (@p0, @p1, 1, 2, 'Sync feed', 'http://127.0.0.1/sync.xml', 1)", Owner, Key)
+        OnUi(Sub()
+                 Dim main = StartedMain()
+                 Sync(Sub() CallPrivate(main, "GetRemoteUpdatesToolStripMenuItem_Click", main, EventArgs.Empty))
+                 main.Close()
+             End Sub)
+        Assert.Equal("Sync message text", Flat(Rows(LocalDb, "SELECT Message FROM CustomMessage WHERE LocUniqueID = @p0", Key)))
+        Assert.Equal("http://127.0.0.1/sync.xml", Flat(Rows(LocalDb, "SELECT URL FROM NewsChannel WHERE LocUniqueID = @p0", Key)))
     End Sub
 
 End Class
