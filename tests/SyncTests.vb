@@ -86,6 +86,15 @@ Public Class SyncTests
         Assert.True(WaitFor(Function() LogCount("Get Update") > done, 60), "sync did not finish")
     End Sub
 
+    ' Starts Main, runs one sync from the Tools menu and closes Main again.
+    Private Shared Sub MenuSync()
+        OnUi(Sub()
+                 Dim main = StartedMain()
+                 Sync(Sub() CallPrivate(main, "GetRemoteUpdatesToolStripMenuItem_Click", main, EventArgs.Empty))
+                 main.Close()
+             End Sub)
+    End Sub
+
     ' The rows of a table as "a,b|c,d".
     Private Shared Function Flat(dt As DataTable) As String
         Return String.Join("|", dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)))
@@ -117,11 +126,7 @@ Public Class SyncTests
             Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(f), ".gitkeep")), "shipped: " & f)
         Next
         Dim textLog = "C:\ixsaVexLogs\" & Format(Now, "MMddyyyy") & ".txt"
-        OnUi(Sub()
-                 Dim main = StartedMain()
-                 Sync(Sub() CallPrivate(main, "GetRemoteUpdatesToolStripMenuItem_Click", main, EventArgs.Empty))
-                 main.Close()
-             End Sub)
+        MenuSync()
         Dim loc = Rows(LocalDb, "SELECT Host, LocationName, Licensed, AccountType, SyncFrequency FROM Location WHERE LocationID = 1").Rows(0)
         Assert.Equal({Owner, "Sync Lobby", "True", "R3", "60"}, loc.ItemArray.Select(Function(v) v.ToString).ToArray)
         Assert.Equal("True|False|True", Flat(Rows(LocalDb, "SELECT ReadyForDisplay FROM Campaign WHERE CampaignID IN (9101, 9102, 9103) ORDER BY CampaignID")))
@@ -297,11 +302,7 @@ Public Class SyncTests
     Public Sub Second_screen_without_rows_keeps_the_first_screens_playlist_and_feeds()
         SeedCentral()
         Exec(LocalDb, "UPDATE Location SET LocUniqueID = 'SYNC-TEST-02' WHERE LocationID = 2")
-        OnUi(Sub()
-                 Dim main = StartedMain()
-                 Sync(Sub() CallPrivate(main, "GetRemoteUpdatesToolStripMenuItem_Click", main, EventArgs.Empty))
-                 main.Close()
-             End Sub)
+        MenuSync()
         Assert.Equal(2, CInt(Scalar(LocalDb, "SELECT COUNT(*) FROM AdSpread WHERE LocUniqueID = @p0", Key)))
         Assert.Equal("Sync feed", Scalar(LocalDb, "SELECT Title FROM NewsChannel WHERE LocUniqueID = @p0", Key))
         Assert.Equal(1, CInt(Scalar(LocalDb, "SELECT COUNT(*) FROM BannerFeed WHERE IsRSSFeed = 1 AND Title = 'Sync feed'")))
@@ -315,11 +316,7 @@ Public Class SyncTests
         Exec(CentralDb, "UPDATE Campaign SET AdName = '' WHERE CampaignID = 9101")
         Exec(CentralDb, "UPDATE AdSpread SET CampaignName = '' WHERE CampaignID = 9101 AND LocUniqueID = @p0", Key)
         Dim content = LogCount("Get Content"), playlist = LogCount("Get Playlist")
-        OnUi(Sub()
-                 Dim main = StartedMain()
-                 Sync(Sub() CallPrivate(main, "GetRemoteUpdatesToolStripMenuItem_Click", main, EventArgs.Empty))
-                 main.Close()
-             End Sub)
+        MenuSync()
         Assert.Equal("9102|9103", Flat(Rows(LocalDb, "SELECT CampaignID FROM Campaign WHERE CampaignID IN (9101, 9102, 9103) ORDER BY CampaignID")))
         Assert.Equal("9102", Flat(Rows(LocalDb, "SELECT CampaignID FROM AdSpread WHERE LocUniqueID = @p0 ORDER BY CampaignID", Key)))
         Assert.True(LogCount("Get Content") > content, "Get Content")
@@ -331,11 +328,7 @@ Public Class SyncTests
     Public Sub Location_with_account_N_is_not_pulled()
         SeedCentral()
         Exec(CentralDb, "UPDATE Location SET AccountType = 'N' WHERE LocUniqueID = @p0", Key)
-        OnUi(Sub()
-                 Dim main = StartedMain()
-                 Sync(Sub() CallPrivate(main, "GetRemoteUpdatesToolStripMenuItem_Click", main, EventArgs.Empty))
-                 main.Close()
-             End Sub)
+        MenuSync()
         Assert.Equal(",False,", Flat(Rows(LocalDb, "SELECT Host, Licensed, AccountType FROM Location WHERE LocationID = 1")))
         Assert.Equal(0, CInt(Scalar(LocalDb, "SELECT COUNT(*) FROM Campaign WHERE CampaignID IN (9101, 9102)")))
     End Sub
@@ -350,11 +343,7 @@ Public Class SyncTests
         Exec(CentralDb, "DELETE FROM RSSFeed WHERE LocUniqueID = @p0", Key)
         Exec(CentralDb, "INSERT INTO RSSFeed (Host, LocUniqueID, Active, BannerID, Title, URL, FeedFolderID) VALUES (@p0, @p1, 1, 2, '', 'http://127.0.0.1/untitled.xml', 1)", Owner, Key)
         Exec(CentralDb, "INSERT INTO RSSFeed (Host, LocUniqueID, Active, BannerID, Title, URL, FeedFolderID) VALUES (@p0, @p1, 1, 2, 'Sync feed', 'http://127.0.0.1/sync.xml', 1)", Owner, Key)
-        OnUi(Sub()
-                 Dim main = StartedMain()
-                 Sync(Sub() CallPrivate(main, "GetRemoteUpdatesToolStripMenuItem_Click", main, EventArgs.Empty))
-                 main.Close()
-             End Sub)
+        MenuSync()
         Assert.Equal("Sync message text", Flat(Rows(LocalDb, "SELECT Message FROM CustomMessage WHERE LocUniqueID = @p0", Key)))
         Assert.Equal("http://127.0.0.1/sync.xml", Flat(Rows(LocalDb, "SELECT URL FROM NewsChannel WHERE LocUniqueID = @p0", Key)))
     End Sub
